@@ -1,0 +1,301 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class MY_USE
+    Inherits System.Windows.Forms.Form
+
+    'Form 重写 Dispose，以清理组件列表。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(Disposing)
+    End Sub
+
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
+    '注意:  以下过程是 Windows 窗体设计器所必需的
+    '可以使用 Windows 窗体设计器修改它。
+    '不要使用代码编辑器修改它。
+    Public ToolTip1 As System.Windows.Forms.ToolTip
+    Public WithEvents TreeView1 As System.Windows.Forms.TreeView
+    Public WithEvents MY_ADD As System.Windows.Forms.Button
+    Public WithEvents MY_SAVE As System.Windows.Forms.Button
+    Public WithEvents MY_ETID As System.Windows.Forms.Button
+    Public WithEvents MY_CLEA As System.Windows.Forms.Button
+    Public WithEvents MY_DELE As System.Windows.Forms.Button
+    Public WithEvents Text2 As System.Windows.Forms.TextBox
+    Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+    Public WithEvents Text1 As System.Windows.Forms.TextBox
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents Frame2 As System.Windows.Forms.GroupBox
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MY_USE))
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.TreeView1 = New System.Windows.Forms.TreeView()
+        Me.MY_ADD = New System.Windows.Forms.Button()
+        Me.MY_SAVE = New System.Windows.Forms.Button()
+        Me.MY_ETID = New System.Windows.Forms.Button()
+        Me.MY_CLEA = New System.Windows.Forms.Button()
+        Me.MY_DELE = New System.Windows.Forms.Button()
+        Me.Text2 = New System.Windows.Forms.TextBox()
+        Me.Frame1 = New System.Windows.Forms.GroupBox()
+        Me.Frame2 = New System.Windows.Forms.GroupBox()
+        Me.RadioButton2 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton1 = New System.Windows.Forms.RadioButton()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Text1 = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
+        Me.Frame2.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'TreeView1
+        '
+        Me.TreeView1.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TreeView1.HideSelection = False
+        Me.TreeView1.ImageIndex = 0
+        Me.TreeView1.ImageList = Me.ImageList1
+        Me.TreeView1.LabelEdit = True
+        Me.TreeView1.Location = New System.Drawing.Point(16, 16)
+        Me.TreeView1.Name = "TreeView1"
+        Me.TreeView1.SelectedImageIndex = 1
+        Me.TreeView1.Size = New System.Drawing.Size(145, 344)
+        Me.TreeView1.TabIndex = 7
+        '
+        'MY_ADD
+        '
+        Me.MY_ADD.BackColor = System.Drawing.SystemColors.Control
+        Me.MY_ADD.Cursor = System.Windows.Forms.Cursors.Default
+        Me.MY_ADD.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.MY_ADD.Location = New System.Drawing.Point(176, 250)
+        Me.MY_ADD.Name = "MY_ADD"
+        Me.MY_ADD.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.MY_ADD.Size = New System.Drawing.Size(89, 41)
+        Me.MY_ADD.TabIndex = 5
+        Me.MY_ADD.Text = "(&A)增加记录"
+        Me.MY_ADD.UseVisualStyleBackColor = False
+        '
+        'MY_SAVE
+        '
+        Me.MY_SAVE.BackColor = System.Drawing.SystemColors.Control
+        Me.MY_SAVE.Cursor = System.Windows.Forms.Cursors.Default
+        Me.MY_SAVE.Enabled = False
+        Me.MY_SAVE.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.MY_SAVE.Location = New System.Drawing.Point(272, 250)
+        Me.MY_SAVE.Name = "MY_SAVE"
+        Me.MY_SAVE.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.MY_SAVE.Size = New System.Drawing.Size(89, 41)
+        Me.MY_SAVE.TabIndex = 4
+        Me.MY_SAVE.Text = "(&S)保存记录"
+        Me.MY_SAVE.UseVisualStyleBackColor = False
+        '
+        'MY_ETID
+        '
+        Me.MY_ETID.BackColor = System.Drawing.SystemColors.Control
+        Me.MY_ETID.Cursor = System.Windows.Forms.Cursors.Default
+        Me.MY_ETID.Enabled = False
+        Me.MY_ETID.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.MY_ETID.Location = New System.Drawing.Point(176, 202)
+        Me.MY_ETID.Name = "MY_ETID"
+        Me.MY_ETID.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.MY_ETID.Size = New System.Drawing.Size(89, 41)
+        Me.MY_ETID.TabIndex = 3
+        Me.MY_ETID.Text = "(&E)编辑"
+        Me.MY_ETID.UseVisualStyleBackColor = False
+        '
+        'MY_CLEA
+        '
+        Me.MY_CLEA.BackColor = System.Drawing.SystemColors.Control
+        Me.MY_CLEA.Cursor = System.Windows.Forms.Cursors.Default
+        Me.MY_CLEA.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.MY_CLEA.Location = New System.Drawing.Point(272, 202)
+        Me.MY_CLEA.Name = "MY_CLEA"
+        Me.MY_CLEA.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.MY_CLEA.Size = New System.Drawing.Size(89, 41)
+        Me.MY_CLEA.TabIndex = 2
+        Me.MY_CLEA.Text = "(&C)取消"
+        Me.MY_CLEA.UseVisualStyleBackColor = False
+        '
+        'MY_DELE
+        '
+        Me.MY_DELE.BackColor = System.Drawing.SystemColors.Control
+        Me.MY_DELE.Cursor = System.Windows.Forms.Cursors.Default
+        Me.MY_DELE.Enabled = False
+        Me.MY_DELE.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.MY_DELE.Location = New System.Drawing.Point(176, 298)
+        Me.MY_DELE.Name = "MY_DELE"
+        Me.MY_DELE.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.MY_DELE.Size = New System.Drawing.Size(89, 49)
+        Me.MY_DELE.TabIndex = 1
+        Me.MY_DELE.Text = "(&D)删除记录"
+        Me.MY_DELE.UseVisualStyleBackColor = False
+        '
+        'Text2
+        '
+        Me.Text2.AcceptsReturn = True
+        Me.Text2.BackColor = System.Drawing.Color.Yellow
+        Me.Text2.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.Text2.Enabled = False
+        Me.Text2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Text2.Location = New System.Drawing.Point(240, 40)
+        Me.Text2.MaxLength = 0
+        Me.Text2.Name = "Text2"
+        Me.Text2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Text2.Size = New System.Drawing.Size(121, 21)
+        Me.Text2.TabIndex = 0
+        '
+        'Frame1
+        '
+        Me.Frame1.BackColor = System.Drawing.SystemColors.Control
+        Me.Frame1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Frame1.Location = New System.Drawing.Point(168, 183)
+        Me.Frame1.Name = "Frame1"
+        Me.Frame1.Padding = New System.Windows.Forms.Padding(0)
+        Me.Frame1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Frame1.Size = New System.Drawing.Size(209, 177)
+        Me.Frame1.TabIndex = 6
+        Me.Frame1.TabStop = False
+        Me.Frame1.Text = "操作框"
+        '
+        'Frame2
+        '
+        Me.Frame2.BackColor = System.Drawing.SystemColors.Control
+        Me.Frame2.Controls.Add(Me.RadioButton2)
+        Me.Frame2.Controls.Add(Me.RadioButton1)
+        Me.Frame2.Controls.Add(Me.Label3)
+        Me.Frame2.Controls.Add(Me.Text1)
+        Me.Frame2.Controls.Add(Me.Label2)
+        Me.Frame2.Controls.Add(Me.Label1)
+        Me.Frame2.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Frame2.Location = New System.Drawing.Point(168, 16)
+        Me.Frame2.Name = "Frame2"
+        Me.Frame2.Padding = New System.Windows.Forms.Padding(0)
+        Me.Frame2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Frame2.Size = New System.Drawing.Size(201, 147)
+        Me.Frame2.TabIndex = 8
+        Me.Frame2.TabStop = False
+        Me.Frame2.Text = "输入框"
+        '
+        'RadioButton2
+        '
+        Me.RadioButton2.AutoSize = True
+        Me.RadioButton2.Location = New System.Drawing.Point(78, 117)
+        Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.Size = New System.Drawing.Size(71, 16)
+        Me.RadioButton2.TabIndex = 14
+        Me.RadioButton2.Text = "查询权限"
+        Me.RadioButton2.UseVisualStyleBackColor = True
+        '
+        'RadioButton1
+        '
+        Me.RadioButton1.AutoSize = True
+        Me.RadioButton1.Checked = True
+        Me.RadioButton1.Location = New System.Drawing.Point(78, 95)
+        Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(71, 16)
+        Me.RadioButton1.TabIndex = 13
+        Me.RadioButton1.TabStop = True
+        Me.RadioButton1.Text = "编辑权限"
+        Me.RadioButton1.UseVisualStyleBackColor = True
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.BackColor = System.Drawing.SystemColors.Control
+        Me.Label3.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label3.Font = New System.Drawing.Font("宋体", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label3.ForeColor = System.Drawing.Color.Red
+        Me.Label3.Location = New System.Drawing.Point(24, 104)
+        Me.Label3.Name = "Label3"
+        Me.Label3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label3.Size = New System.Drawing.Size(48, 16)
+        Me.Label3.TabIndex = 12
+        Me.Label3.Text = "权限:"
+        '
+        'Text1
+        '
+        Me.Text1.AcceptsReturn = True
+        Me.Text1.BackColor = System.Drawing.Color.Yellow
+        Me.Text1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.Text1.Enabled = False
+        Me.Text1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Text1.Location = New System.Drawing.Point(72, 56)
+        Me.Text1.MaxLength = 0
+        Me.Text1.Name = "Text1"
+        Me.Text1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Text1.Size = New System.Drawing.Size(121, 21)
+        Me.Text1.TabIndex = 11
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.BackColor = System.Drawing.SystemColors.Control
+        Me.Label2.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label2.Font = New System.Drawing.Font("宋体", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.Red
+        Me.Label2.Location = New System.Drawing.Point(24, 56)
+        Me.Label2.Name = "Label2"
+        Me.Label2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label2.Size = New System.Drawing.Size(48, 16)
+        Me.Label2.TabIndex = 10
+        Me.Label2.Text = "密码:"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.BackColor = System.Drawing.SystemColors.Control
+        Me.Label1.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label1.Font = New System.Drawing.Font("宋体", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.Red
+        Me.Label1.Location = New System.Drawing.Point(24, 24)
+        Me.Label1.Name = "Label1"
+        Me.Label1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label1.Size = New System.Drawing.Size(48, 16)
+        Me.Label1.TabIndex = 9
+        Me.Label1.Text = "户名:"
+        '
+        'ImageList1
+        '
+        Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
+        Me.ImageList1.Images.SetKeyName(0, "BOOK01A.ICO")
+        Me.ImageList1.Images.SetKeyName(1, "BOOK01B.ICO")
+        '
+        'MY_USE
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.SystemColors.Control
+        Me.ClientSize = New System.Drawing.Size(387, 372)
+        Me.Controls.Add(Me.TreeView1)
+        Me.Controls.Add(Me.MY_ADD)
+        Me.Controls.Add(Me.MY_SAVE)
+        Me.Controls.Add(Me.MY_ETID)
+        Me.Controls.Add(Me.MY_CLEA)
+        Me.Controls.Add(Me.MY_DELE)
+        Me.Controls.Add(Me.Text2)
+        Me.Controls.Add(Me.Frame1)
+        Me.Controls.Add(Me.Frame2)
+        Me.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Location = New System.Drawing.Point(4, 23)
+        Me.Name = "MY_USE"
+        Me.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "录入用户"
+        Me.Frame2.ResumeLayout(False)
+        Me.Frame2.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+End Class
