@@ -27,8 +27,8 @@ Public Module Module1
     Public RDOSERVER As String
     Public MY_SERVERDATA As String
     Public RDOSERVER_TG As String
-    Public SoftwareVersion As String = "V7.0"
-    Public UseSqlOrVfpBoot As Boolean = False
+    Public SFWVILISBN As String = "V7.0"
+    Public setsqlorvfpboot As Boolean = False
     Public SCHOOL_NAME As String
     Public SqlPassword As String
     Public UID As String
@@ -129,7 +129,7 @@ Public Module Module1
             FileClose(FHANDLE)
             vfpadoconnid = "Driver={Microsoft Visual FoxPro Driver};UID=;PWD=;SourceDB=" + vfpdatapath + "jwgl31.dbc;SourceType=DBC;Exclusive=No;BackgroundFetch=Yes;Collate=Machine;Null=Yes;Deleted=Yes;Provider =MSDataShape"
             VfpSqlConnectionString = vfpadoconnid
-            UseSqlOrVfpBoot = True
+            setsqlorvfpboot = True
         Else
             mypage.Server.Transfer("aspfile/vfpdatapath.ASPX")
         End If
@@ -138,7 +138,7 @@ Public Module Module1
     Public Sub MYCONNADO()
 
     End Sub
-    Public Sub ResetVfpConnection()
+    Public Sub MYCONNADOvfp()
 
     End Sub
     Public Function getbytearrayfromfilefield(ByVal filefield As HtmlInputFile) As Byte()

@@ -170,7 +170,7 @@ Public Class indexweb
             RDOSERVER = Trim(inbuf(1))
             MY_SERVERDATA = Trim(inbuf(2))
             UID = Trim(inbuf(3))
-            PWD = Trim(inbuf(4))
+            SqlPassword = Trim(inbuf(4))
             RDOSERVER_TG = Val(Trim(inbuf(5)))
 
         End If
@@ -227,7 +227,7 @@ Public Class indexweb
 
 
             vfpadoconnid = "Driver={Microsoft Visual FoxPro Driver};UID=;PWD=;SourceDB=" & sc_name2 & "jwgl31.dbc;SourceType=DBC;Exclusive=No;BackgroundFetch=Yes;Collate=Machine;Null=Yes;Deleted=Yes;Provider =MSDataShape"
-            vfpsqlconnid = vfpadoconnid
+            VfpSqlConnectionString = vfpadoconnid
         End If
 
     End Sub
