@@ -532,6 +532,8 @@ End Class
   End Property
 
 
+  <Column(DbType:="Bit")> Public Property USECHECK() As System.Nullable(Of Boolean)
+
   Public Event PropertyChanging As PropertyChangingEventHandler Implements System.ComponentModel.INotifyPropertyChanging.PropertyChanging
 
   Public Event PropertyChanged As PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
@@ -633,4 +635,56 @@ End Class
       RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs(propertyName))
     End If
   End Sub
+End Class
+
+<Table(Name:="dbo.JX")> Partial Public Class JX
+  <Column(AutoSync:=AutoSync.OnInsert, UpdateCheck:=UpdateCheck.Never, DbType:="Int NOT NULL IDENTITY", IsPrimaryKey:=True, IsDbGenerated:=True)> Public Property ID() As Integer
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="VarChar(12)")> Public Property 科目() As String
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="VarChar(12)")> Public Property 年级() As String
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="VarChar(50)")> Public Property 章节() As String
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="VarChar(50)")> Public Property 单元() As String
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="VarChar(50)")> Public Property 课时() As String
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="Int")> Public Property 课时号码() As System.Nullable(Of Integer)
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="Text")> Public Property 教学目的() As String
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="Text")> Public Property 教学重点() As String
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="Text")> Public Property 教学难点() As String
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="VarChar(50)")> Public Property 课题名称() As String
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="Image")> Public Property 内容() As Byte()
+End Class
+<Table(Name:="dbo.TQ")> Partial Public Class TQ
+  <Column(AutoSync:=AutoSync.OnInsert, UpdateCheck:=UpdateCheck.Never, DbType:="Int NOT NULL IDENTITY", IsPrimaryKey:=True, IsDbGenerated:=True)> Public Property ID() As Integer
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="VarChar(12)")> Public Property 科目() As String
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="VarChar(12)")> Public Property 年级() As String
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="VarChar(50)")> Public Property 章节() As String
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="VarChar(50)")> Public Property 单元() As String
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="VarChar(50)")> Public Property 题目类型() As String
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="Int")> Public Property 题目号码() As System.Nullable(Of Integer)
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="VarChar(50)")> Public Property 题目难度() As String
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="Float")> Public Property 题目信度() As System.Nullable(Of Double)
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="Float")> Public Property 题目效度() As System.Nullable(Of Double)
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="DateTime")> Public Property 用题时间() As System.Nullable(Of Date)
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="Int")> Public Property 用题次数() As System.Nullable(Of Integer)
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="DateTime")> Public Property 输入时间() As System.Nullable(Of Date)
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="Image")> Public Property 题目内容() As Byte()
+  <Column(UpdateCheck:=UpdateCheck.Never, DbType:="Image")> Public Property 题目答案() As Byte()
+End Class
+<Table(Name:="dbo.KM")> Partial Public Class KM
+  <Column(AutoSync:=AutoSync.OnInsert, DbType:="Int NOT NULL IDENTITY", IsPrimaryKey:=True, IsDbGenerated:=True)> Public Property ID() As Integer
+  <Column(DbType:="VarChar(12)")> Public Property 科目() As String
+  <Column(DbType:="VarChar(12)")> Public Property 年级() As String
+  <Column(DbType:="VarChar(50)")> Public Property 章节() As String
+End Class
+<Table(Name:="dbo.TS")> Partial Public Class TS
+  <Column(AutoSync:=AutoSync.OnInsert, DbType:="Int NOT NULL IDENTITY", IsPrimaryKey:=True, IsDbGenerated:=True)> Public Property ID() As Integer
+  <Column(DbType:="VarChar(12)")> Public Property 科目() As String
+  <Column(DbType:="VarChar(50)")> Public Property 题型() As String
+End Class
+<Table(Name:="dbo.试卷")> Partial Public Class 试卷
+  <Column(AutoSync:=AutoSync.OnInsert, DbType:="Int NOT NULL IDENTITY", IsPrimaryKey:=True, IsDbGenerated:=True)> Public Property ID() As Integer
+  <Column(DbType:="VarChar(50)")> Public Property 试卷名称() As String
+  <Column(DbType:="Char(12)")> Public Property 考试类型() As String
+  <Column(DbType:="VarChar(50)")> Public Property 试卷难度() As String
+  <Column(DbType:="Float")> Public Property 试卷总分() As System.Nullable(Of Double)
+  <Column(DbType:="Char(12)")> Public Property 年级() As String
+  <Column(DbType:="Char(12)")> Public Property 科目() As String
 End Class

@@ -897,7 +897,7 @@ Friend Class MY_LINE
 
         ' A zero-size selection is skipped, since a Bitmap needs a positive size.
         If (PPP1.Width > 0) And (PPP1.Height > 0) Then
-            copybmp = New Bitmap(PPP1.Width, PPP1.Height)
+            copybmp = New Bitmap(CInt(PPP1.Width), CInt(PPP1.Height))
             gh = Graphics.FromImage(copybmp)
             gh.DrawImage(bmp, 0, 0, PPP1, GraphicsUnit.Pixel)
             Clipboard.SetImage(copybmp)
@@ -905,7 +905,7 @@ Friend Class MY_LINE
 
             ' The clipped Clear paints only the selected area with the background colour.
             gh1.SetClip(PPP1)
-            BIT2 = New Bitmap(PPP1.Width, PPP1.Height)
+            BIT2 = New Bitmap(CInt(PPP1.Width), CInt(PPP1.Height))
             gh = Graphics.FromImage(BIT2)
             gh.DrawImage(bmp, 0, 0, PPP1, GraphicsUnit.Pixel)
             gh1.Clear(MYBMPBACKCOLO)
@@ -926,7 +926,7 @@ Friend Class MY_LINE
         x11.Width = Math.Abs(SCLECTmypoints(3).X - SCLECTmypoints(0).X)
         x11.Height = Math.Abs(SCLECTmypoints(1).Y - SCLECTmypoints(0).Y)
 
-        copybmp = New Bitmap(x11.Width, x11.Height)
+        copybmp = New Bitmap(CInt(x11.Width), CInt(x11.Height))
         gh = Graphics.FromImage(copybmp)
         gh.DrawImage(bmp, 0, 0, x11, GraphicsUnit.Pixel)
 

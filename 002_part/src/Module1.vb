@@ -171,7 +171,7 @@ Public Module Module1
         Dim filename As String = ""
         If Not filefield.PostedFile Is Nothing Then
             ' Get file name without the client path
-            filename = Replace(filefield.PostedFile.FileName, StrReverse(Mid(StrReverse(filefield.PostedFile.FileName), InStr(1, StrReverse(filefield.PostedFile.FileName), "\"))), "")
+            filename = Mid(filefield.PostedFile.FileName, InStrRev(filefield.PostedFile.FileName, "\") + 1)
         End If
         Return filename
     End Function
@@ -198,6 +198,8 @@ Public Module Module1
 
         End If
         response.OutputStream.Write(data, 0, lenght)
+        ' Mono lets the callers' On Error Resume Next swallow End's abort, so the page would append its HTML.
+        response.Flush() : response.SuppressContent = True
         response.End()
         response = Nothing
     End Sub
@@ -1147,7 +1149,7 @@ Public Module Module1
         myDraw.DrawString(strMYDATA2, MyFont, Brushes.Black, myLeft + 30, myHieht + 40)
         gotoimg2 = mybmp
     End Function
-    Public Function gotoimg3(ByVal MYDATMAX As Double, ByVal MYDATA1eeee1() As Double, ByVal MYDATA1eeee2() As Double, ByVal strMYDATA1() As String, ByVal strMYDATA2() As String) As Drawing.Image
+    Public Function gotoimg3(ByVal MYDATMAX As Double, ByVal MYDATA1eeee1() As Double, ByVal MYDATA1eeee2() As Double, ByVal strMYDATA1() As String, ByVal strMYDATA2() As String, Optional ByVal LT3D As Boolean = True) As Drawing.Image
         Dim mybmp As Drawing.Image
         Dim i As Integer
         Dim mydatarey As Double
@@ -1255,7 +1257,7 @@ Public Module Module1
                 If MyHiehtArr(i) <> myHieht Then
                     Dim rect As New System.Drawing.RectangleF(CSng(myLeft), CSng(j), 16, 6)
                     Dim lgb As New System.Drawing.Drawing2D.LinearGradientBrush(rect, gridiantColor1, gridiantColor2, LinearGradientMode.Horizontal)
-                    myDraw.FillEllipse(lgb, rect)
+                    If LT3D Then myDraw.FillEllipse(lgb, rect) Else myDraw.FillRectangle(lgb, rect)
                 End If
             Next
             myDraw.DrawString(MYDATA1eeee1(i), MyFont, Brushes.Red, myLeft, MyHiehtArr(i) - 12)
@@ -1283,7 +1285,7 @@ Public Module Module1
                 If MyHieht1(i) <> myHieht Then
                     Dim rect As New System.Drawing.RectangleF(CSng(myLeft + 16), CSng(j), 16, 6)
                     Dim lgb As New System.Drawing.Drawing2D.LinearGradientBrush(rect, gridiantColor1, gridiantColor2, LinearGradientMode.Horizontal)
-                    myDraw.FillEllipse(lgb, rect)
+                    If LT3D Then myDraw.FillEllipse(lgb, rect) Else myDraw.FillRectangle(lgb, rect)
                 End If
             Next
             myDraw.DrawString(MYDATA1eeee2(i), MyFont, Brushes.Red, myLeft + 16, MyHieht1(i) - 12)
@@ -1299,7 +1301,7 @@ Public Module Module1
         myDraw.DrawString(strMYDATA2(2), MyFont, Brushes.Black, myLeft + 30, myHieht + 45)
         gotoimg3 = mybmp
     End Function
-    Public Function gotoimg21(ByVal MYDATMAX As Double, ByVal MYDATAeeee() As Double, ByVal strMYDATA() As String, ByVal strMYDATA2 As String) As Drawing.Image
+    Public Function gotoimg21(ByVal MYDATMAX As Double, ByVal MYDATAeeee() As Double, ByVal strMYDATA() As String, ByVal strMYDATA2 As String, Optional ByVal LT3D As Boolean = True) As Drawing.Image
         Dim mybmp As Drawing.Image
         Dim i As Integer
         Dim mydatarey As Double
@@ -1384,13 +1386,13 @@ Public Module Module1
                 If MyHiehtArr(i) <> myHieht Then
                     gridiantColor1 = ColorTranslator.FromWin32(RGB(255, 0, 255))
                     gridiantColor2 = ColorTranslator.FromWin32(RGB(100, 0, 100))
-                    x(0).X = myLeft
+                    x(0).X = myLeft - IIf(LT3D, 0, 10)
                     x(0).Y = j
                     x(1).X = myLeft - 10
                     x(1).Y = j + 7
                     x(2).X = myLeft + 10
                     x(2).Y = j + 7
-                    x(3).X = myLeft + 20
+                    x(3).X = myLeft + IIf(LT3D, 20, 10)
                     x(3).Y = j
                     Dim rect As New System.Drawing.RectangleF(CSng(myLeft - 10), CSng(j), 30, 7)
                     Dim lgb As New System.Drawing.Drawing2D.LinearGradientBrush(rect, gridiantColor1, gridiantColor2, LinearGradientMode.Horizontal)
@@ -1406,7 +1408,7 @@ Public Module Module1
                 x1(2).Y = MyHiehtArr(i) + 7
                 x1(3).X = myLeft + 20
                 x1(3).Y = MyHiehtArr(i)
-                myDraw.DrawPolygon(Pens.Black, x1)
+                If LT3D Then myDraw.DrawPolygon(Pens.Black, x1)
 
                 x2(0).X = myLeft - 10
                 x2(0).Y = MyHiehtArr(i) + 7
@@ -1428,7 +1430,7 @@ Public Module Module1
                 x3(2).Y = myHieht
                 x3(3).X = myLeft + 10
                 x3(3).Y = myHieht + 5
-                myDraw.DrawPolygon(Pens.Black, x3)
+                If LT3D Then myDraw.DrawPolygon(Pens.Black, x3)
             End If
 
             myDraw.DrawString(MYDATAeeee(i), MyFont, Brushes.Red, myLeft + 2, MyHiehtArr(i) - 15)
@@ -1440,7 +1442,7 @@ Public Module Module1
         myDraw.DrawString(strMYDATA2, MyFont, Brushes.Black, myLeft + 30, myHieht + 40)
         gotoimg21 = mybmp
     End Function
-    Public Function gotoimg31(ByVal MYDATAeeee() As Double, ByVal strMYDATA() As String, ByVal strMYDATA2 As String) As Drawing.Image
+    Public Function gotoimg31(ByVal MYDATAeeee() As Double, ByVal strMYDATA() As String, ByVal strMYDATA2 As String, Optional ByVal LT3D As Boolean = True) As Drawing.Image
         Dim Total As Double
         Dim Angle() As Single
         Dim sRect As Drawing.Rectangle
@@ -1508,7 +1510,7 @@ Public Module Module1
         g1.Clear(Drawing.Color.AliceBlue)
         mysolid = New Drawing.SolidBrush(Drawing.Color.Green)
         sRect = New Drawing.Rectangle((100), (20), 300, 300)
-        myleft = 40
+        myleft = IIf(LT3D, 40, 0)
         For k = myleft To 0 Step -1
             For i = 1 To Angle.GetUpperBound(0)
                 Dim myhash = New System.Drawing.Drawing2D.HatchBrush(System.Drawing.Drawing2D.HatchStyle.Percent50, Col(i - 1))

@@ -193,13 +193,13 @@ Partial Public Class wjnameserver
         Dim mysqlstr As String
         Dim mybook As Boolean
         Dim myitems As DataGridItem
-        Dim oConn As OleDbConnection
+        Dim oConn As SqlClient.SqlConnection
         Dim binaryData() As Byte
         Dim Counter As Integer
 
         Dim fName, File_Type As String
-        Dim oCmd As OleDbCommand
-        Dim oRead As OleDbDataReader
+        Dim oCmd As SqlClient.SqlCommand
+        Dim oRead As SqlClient.SqlDataReader
 
 
         For Each myitems In DataGrid1.Items
@@ -218,8 +218,8 @@ Partial Public Class wjnameserver
 
                     mysqlstr = " select * from  " & Session("MYSQLDATANAME") & "   where id=" & CLng(Trim(myitems.Cells(7).Text))
 
-                    oConn = New OleDbConnection(sqlconnid)
-                    oCmd = New OleDbCommand(mysqlstr, oConn)
+                    oConn = New SqlClient.SqlConnection(sqlconnid)
+                    oCmd = New SqlClient.SqlCommand(mysqlstr, oConn)
                     oCmd.CommandType = CommandType.Text
                     Counter = 0
                     File_Type = ""

@@ -18,7 +18,7 @@ Public Class LISTQSWEBVIEW
 
 #End Region
 
-    Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load, Me.Load
+    Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '在此处放置创建页面的用户代码
         If Not Page.IsPostBack Then '当连接第一次时，相关变量初始化 
             Session("usenamw_index_true") = True '定义session初始化，用于给session定义

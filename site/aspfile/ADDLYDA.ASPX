@@ -1,0 +1,1 @@
+addlyda.ASPX

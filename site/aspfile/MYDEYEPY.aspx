@@ -1,0 +1,18 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="校园资源信息管理系统.mydeyepy" %>
+<html>
+<head><meta http-equiv="Content-Type" content="text/html; charset=utf-8" /><title>学生德育</title></head>
+<body>
+<form id="Form1" runat="server">
+<h3><asp:Label ID="Label1" runat="server" Text="学生德育管理" /></h3>
+<p><asp:Label ID="Label2" runat="server" Text="学年度" /> <asp:DropDownList ID="DropDownList3" runat="server" />
+<asp:Label ID="Label3" runat="server" Text="学期" /> <asp:DropDownList ID="DropDownList4" runat="server">
+  <asp:ListItem>第一学期</asp:ListItem><asp:ListItem>第二学期</asp:ListItem></asp:DropDownList>
+<asp:Label ID="Label4" runat="server" Text="年级" /> <asp:DropDownList ID="DropDownList1" runat="server" />
+<asp:Label ID="Label5" runat="server" Text="班级" /> <asp:DropDownList ID="DropDownList2" runat="server" /></p>
+<p><asp:Button ID="BUTTON1" runat="server" Text="德育与评语录入" />
+<asp:Button ID="Button2" runat="server" Text="奖励与处分录入" />
+<asp:Button ID="BUTTON4" runat="server" Text="打印评语条" />
+<asp:Button ID="Button3" runat="server" Text="返回主菜单" /></p>
+</form>
+</body>
+</html>

@@ -1,0 +1,1 @@
+MYMAIN.aspx

@@ -1,0 +1,17 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="校园资源信息管理系统.listdataQSnewview1" %>
+<html>
+<head><meta http-equiv="Content-Type" content="text/html; charset=utf-8" /><title>学生成绩表</title></head>
+<body>
+<form id="Form1" runat="server">
+<h3><asp:Label ID="Label1" runat="server" /></h3>
+<p><asp:Label ID="Label2" runat="server" />
+<asp:LinkButton ID="Linkbutton1" runat="server" Text="导出Excel" />
+<asp:LinkButton ID="Linkbutton2" runat="server" Text="打印" />
+<asp:LinkButton ID="LinkButton5" runat="server" Text="返回" /></p>
+<asp:DataGrid ID="DataGrid1" runat="server" AllowPaging="True">
+  <PagerStyle Mode="NumericPages" />
+</asp:DataGrid>
+<asp:DataGrid ID="DataGrid2" runat="server" />
+</form>
+</body>
+</html>

@@ -1,0 +1,1 @@
+MYHULIST.aspx
