@@ -178,7 +178,10 @@ Friend Class MY_TQ_JXLX
 			Next i
 		End If
 		' Counts only checked third-level leaves (type, then unit, then question) under checked
-		' top-level nodes. For example, two units with 3 and 2 checked questions give 5.
+		' top-level nodes. For example, two units with 3 and 2 checked questions give 5. The ticks
+		' are the questions of the lesson MYLOCAJXTQID: its JX_TQ links to this chapter's questions
+		' are written again, one per leaf counted.
+		DELETABLE("DELETE FROM JX_TQ where JXID=" & MYLOCAJXTQID & " AND TQID IN (SELECT ID FROM TQ where 年级='" & SqlText(VB.Trim(CoBKIM.Text)) & "' AND 科目='" & SqlText(MY_KIM_CONS) & "' AND 章节='" & SqlText(VB.Trim(MY_ZHJA.Text)) & "')", SQLDATACONNSTRING)
 		m = 0
 		For i = 0 To TreeView1.Nodes.Count - 1
 			On Error Resume Next
@@ -191,6 +194,7 @@ Friend Class MY_TQ_JXLX
 							For k = 1 To node2.GetNodeCount(CType(False, Boolean))
 								If node3.Checked And node3.GetNodeCount(CType(False, Boolean)) = 0 Then
 									m = m + 1
+									INSERTTABLE("INSERT INTO JX_TQ (JXID,TQID) VALUES (" & MYLOCAJXTQID & "," & Val(Mid(node3.Name, 8)) & ")", SQLDATACONNSTRING)
 								End If
 								node3 = node3.NextNode
 							Next k
@@ -245,8 +249,8 @@ Friend Class MY_TQ_JXLX
 			MY_NATO.Text = adotq.Rows(0)("题目难度").ToString
 			MY_XYTO.Text = adotq.Rows(0)("题目信度").ToString
 			MY_XATO.Text = adotq.Rows(0)("题目效度").ToString
-			MY_LYSH.Rtf = Decrypt(CType(adotq.Rows(0)("题目内容"), Byte()), "YOUR_KEY")
-			MY_TAOW.Rtf = Decrypt(CType(adotq.Rows(0)("题目答案"), Byte()), "YOUR_KEY")
+			MY_LYSH.Rtf = Decrypt(CType(adotq.Rows(0)("题目内容"), Byte()), "KEY_HERE")
+			MY_TAOW.Rtf = Decrypt(CType(adotq.Rows(0)("题目答案"), Byte()), "KEY_HERE")
 			ProgressBar1.Value = 100
 			
 		Else

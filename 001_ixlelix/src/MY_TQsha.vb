@@ -151,7 +151,7 @@ Friend Class MY_TQsha
                 adotq = READTABLE(my_sql, sqlDATACONNSTRING)
                 If adotq.Rows.Count <> 0 Then
 
-                    Clipboard.SetText(Decrypt(CType(adotq.Rows(0).Item("题目内容"), Byte()), "ws23rf46"), TextDataFormat.Rtf)
+                    Clipboard.SetText(Decrypt(CType(adotq.Rows(0).Item("题目内容"), Byte()), "KEY_HERE"), TextDataFormat.Rtf)
 
                 End If
                 adotq.Dispose()
@@ -233,7 +233,7 @@ Friend Class MY_TQsha
                 adotq = READTABLE(my_sql, sqlDATACONNSTRING)
                 If adotq.Rows.Count <> 0 Then
 
-                    Clipboard.SetText(Decrypt(CType(adotq.Rows(0).Item("题目答案"), Byte()), "ws23rf46"), TextDataFormat.Rtf)
+                    Clipboard.SetText(Decrypt(CType(adotq.Rows(0).Item("题目答案"), Byte()), "KEY_HERE"), TextDataFormat.Rtf)
 
                 End If
                 adotq.Dispose()
@@ -539,8 +539,8 @@ Friend Class MY_TQsha
             MY_NATO.Text = Trim(adotq.Rows(0).Item("题目难度"))
             MY_XYTO.Text = Str(adotq.Rows(0).Item("题目信度"))
             MY_XATO.Text = Str(adotq.Rows(0).Item("题目效度"))
-            MY_LYSH.Rtf = Decrypt(CType(adotq.Rows(0).Item("题目内容"), Byte()), "ws23rf46")
-            MY_TAOW.Rtf = Decrypt(CType(adotq.Rows(0).Item("题目答案"), Byte()), "ws23rf46")
+            MY_LYSH.Rtf = Decrypt(CType(adotq.Rows(0).Item("题目内容"), Byte()), "KEY_HERE")
+            MY_TAOW.Rtf = Decrypt(CType(adotq.Rows(0).Item("题目答案"), Byte()), "KEY_HERE")
         Else
             ' No bank row for this node, so the kept position is dropped.
             ID_STR_loca = ""
@@ -600,8 +600,8 @@ Friend Class MY_TQsha
         My_sql = "SELECT * FROM TQ WHERE ID=" & CStr(op1)
         adotq = READTABLE(My_sql, sqlDATACONNSTRING)
         If adotq.Rows.Count <> 0 Then
-            MY_LYSH.Rtf = Decrypt(CType(adotq.Rows(0).Item("题目内容"), Byte()), "ws23rf46")
-            MY_TAOW.Rtf = Decrypt(CType(adotq.Rows(0).Item("题目答案"), Byte()), "ws23rf46")
+            MY_LYSH.Rtf = Decrypt(CType(adotq.Rows(0).Item("题目内容"), Byte()), "KEY_HERE")
+            MY_TAOW.Rtf = Decrypt(CType(adotq.Rows(0).Item("题目答案"), Byte()), "KEY_HERE")
         Else
             MY_LYSH.Text = ""
             MY_TAOW.Text = ""

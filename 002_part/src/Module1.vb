@@ -916,6 +916,7 @@ Public Module Module1
         MYPAGEOBJ.Response.Buffer = True
         MYPAGEOBJ.EnableViewState = False
         MYPAGEOBJ.Response.ContentEncoding = System.Text.Encoding.GetEncoding("utf-7")
+        MYPAGEOBJ.Response.Charset = "utf-7" ' Mono names the charset in Content-Type only when set, Windows does for written text
         MYPAGEOBJ.Response.ContentType = "application/vnd.ms-excel"
         MYPAGEOBJ.Response.AppendHeader("Content-Disposition", "attachment;filename=" & HttpUtility.UrlEncode("MYFILE.xls"))
         MYPAGEOBJ.Response.Write(DATANAME)
@@ -942,6 +943,7 @@ Public Module Module1
         mypage.Response.Clear()
         mypage.Response.Buffer = True
         mypage.Response.ContentEncoding = System.Text.Encoding.GetEncoding("utf-7")
+        mypage.Response.Charset = "utf-7" ' Mono names the charset in Content-Type only when set, Windows does for written text
         mypage.Response.ContentType = "application/vnd.ms-excel"
         mypage.Response.AppendHeader("Content-Disposition", "attachment;filename=" & HttpUtility.UrlEncode("file.xls")) 'to specify 'filename for saving
         mypage.EnableViewState = False
@@ -1051,6 +1053,7 @@ Public Module Module1
         mypage.Response.Write("<p align='center'>第(" & pagejishu & ")页</p>")
         mypage.Response.Write("</body>")
         mypage.Response.Write("</HTML>")
+        On Error GoTo 0 ' under Mono, On Error Resume Next swallows End's abort and the page's own HTML would follow
         mypage.Response.End()
     End Sub
     Public Function gotoimg2(ByVal MYDATMAX As Double, ByVal MYDATAeeee() As Double, ByVal strMYDATA() As String, ByVal strMYDATA2 As String) As Drawing.Image
@@ -1601,6 +1604,7 @@ Public Module Module1
         mypage.Response.Write("</FONT>")
         mypage.Response.Write("</body>")
         mypage.Response.Write("</HTML>")
+        On Error GoTo 0 ' under Mono, On Error Resume Next swallows End's abort and the page's own HTML would follow
         mypage.Response.End()
     End Sub
     Public Sub MY_CHECKnew12_sql(ByVal MYPAGE As System.Web.UI.Page)

@@ -75,6 +75,10 @@ Public Class WEBQS1
         Dim tb As TextBox
         Dim qsnum, fzcj As Double
         Dim qsumname, xuehao, banbie, xuenian, xueqi As String
+        ' Mono's DataGrid ignores the DataColumns' ReadOnly and edits every generated column: take the key cells' values from their TextBoxes.
+        For i As Integer = 2 To 7
+            If e.Item.Cells(i).Controls.Count > 0 Then e.Item.Cells(i).Text = CType(e.Item.Cells(i).Controls(0), TextBox).Text
+        Next
         tb = CType(CType(e.Item.Cells(1).Controls(0), TextBox), TextBox)
         fzcj = Convert.ToDouble(tb.Text)
         qsumname = Trim(e.Item.Cells(2).Text)

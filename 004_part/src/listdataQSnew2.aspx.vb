@@ -545,6 +545,13 @@ Partial Public Class listdataQSnew2
         ' The page size comes from the session and is not checked here.
         DataGrid1.PageSize = Session("PAGECOUN")
         DataGrid1.DataSource = MYNEW_QS
+        ' Mono's DataGrid reads each field through DataBinder.Eval, which trims the name and takes 初三(1) for an
+        ' indexer: the grid shows a copy whose class columns have full-width parentheses.
+        Dim GRIDCOPY As DataTable = MYNEW_QS.Copy()
+        For Each c As DataColumn In GRIDCOPY.Columns
+            c.ColumnName = Trim(c.ColumnName).Replace("(", "（").Replace(")", "）")
+        Next
+        DataGrid1.DataSource = GRIDCOPY
         DataGrid1.DataBind()
         Dim DataView As DataView = New DataView
         DataView.Table = MYNEW_QS

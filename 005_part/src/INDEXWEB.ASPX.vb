@@ -134,6 +134,9 @@ Public Class indexweb
                     Session(Trim(rst3.Rows(I2).Item("科目"))) = True
                 Next
                 rst3.Dispose()
+                ' Under Mono, On Error Resume Next swallows the transfer's ThreadAbortException and this page
+                ' would go on to render after the target; switching the handler off ends it as on .NET.
+                On Error GoTo 0
                 Server.Transfer("MYMAIN.aspx")
 
 
@@ -259,6 +262,7 @@ Public Class indexweb
 
                         End If
                         rst1.Dispose()
+                        On Error GoTo 0
                         Server.Transfer("LISTDATAHU2.ASPX")
                     Else
                         Dim mymsg As String
@@ -284,6 +288,7 @@ Public Class indexweb
                         Session("MY_PISF_no") = rst2.Rows(0).Item("学号")
                         Session("MY_PISF_DADE_YAE") = Trim(TextBox10.Text)
                         rst2.Dispose()
+                        On Error GoTo 0
                         Server.Transfer("LISTDATALJSNEW3.ASPX")
                     Else
                         Dim mymsg As String

@@ -1,7 +1,7 @@
 ' SQL Server Express stand-in for this project (issue 3). No SQL Server can be had on Linux, so this small server answers
 ' what System.Data.SqlClient and LINQ to SQL send for ".\SQLEXPRESS" with "User Instance=True" and hands the SQL to SQLite:
 ' the SQL Browser on UDP 127.0.0.1:1434 (instance SQLEXPRESS -> TCP port), TDS 7.4 on TCP 127.0.0.1:PORT without encryption,
-' the user-instance redirect to the Unix socket RUN_DIR/sqlexpress.sock, and there the login whose AttachDbFilename names
+' the user-instance redirect to the Unix socket RUN_DIR/sqlexpress.sock (lower-case path), and there the login whose AttachDbFilename names
 ' the database. Each attached .MDF path is one SQLite database file, made from the schema.sql in the same folder when it
 ' does not exist yet. Windows sign-in is not checked (the client still needs gss-ntlmssp and NTLM_USER_FILE).
 ' Usage: mono sqlserver.exe RUN_DIR [PORT]          (start.sh / stop.sh beside this file)
@@ -11,7 +11,10 @@ Module Program
 
     Sub Main(args As String())
         If args.Length > 1 Then Port = CInt(args(1))
-        SocketPath = Path.Combine(Path.GetFullPath(args(0)), "sqlexpress.sock")
+        ' Mono's SqlClient lower-cases the data source, so the socket the client is sent to must have a lower-case path;
+        ' for another run dir it goes to /tmp with a link from RUN_DIR/sqlexpress.sock.
+        Dim wanted = Path.Combine(Path.GetFullPath(args(0)), "sqlexpress.sock")
+        SocketPath = If(wanted = wanted.ToLowerInvariant(), wanted, "/tmp/sqlexpress-" & Port & ".sock")
         Database.Init()
         Dim tcp As New TcpListener(IPAddress.Loopback, Port)
         tcp.Start()
@@ -20,6 +23,10 @@ Module Program
         Dim unix As New Socket(AddressFamily.Unix, SocketType.Stream, ProtocolType.Unspecified)
         unix.Bind(New Mono.Unix.UnixEndPoint(SocketPath))
         unix.Listen(50)
+        If SocketPath <> wanted Then
+            File.Delete(wanted)
+            Mono.Unix.Native.Syscall.symlink(SocketPath, wanted)
+        End If
         Start(Sub() Browse(udp))
         Start(Sub() AcceptLoop(Function() unix.Accept()))
         Console.WriteLine("listening: tcp 127.0.0.1:" & Port & ", udp 127.0.0.1:1434, " & SocketPath)

@@ -228,7 +228,8 @@ Public Class ColType
             Case "int", "bigint", "smallint", "tinyint", "bit", "float", "real", "datetime", "smalldatetime"
                 Dim d As DateTime? = Nothing
                 If Not isNull AndAlso Name.EndsWith("datetime") Then d = ToDate(v) : isNull = d Is Nothing
-                If isNull Then w.Write(CByte(0)) : Return
+                If isNull AndAlso Not Fixed() Then w.Write(CByte(0)) : Return
+                If isNull Then v = 0L : d = New DateTime(1900, 1, 1)
                 If Not Fixed() Then w.Write(CByte(Size()))
                 Select Case Name
                     Case "int" : w.Write(CInt(ToLong(v)))

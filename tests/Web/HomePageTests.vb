@@ -129,13 +129,16 @@ Public Class HomePageTests
                        Dim b As New Browser
                        b.Open("/INDEX.ASPX")
                        b.Post("__EVENTTARGET", "Webindex11$LinkButton10")
-                       Return b.Post("DropDownList1", user, "TextBox2", "pw", "TextBox9", b.Captcha("Button5"), "Button1", "登陆")
+                       b.Post("DropDownList1", user, "TextBox2", "pw", "TextBox9", b.Captcha("Button5"), "Button1", "登陆")
+                       Return b
                    End Function
         Dim school = New Text.RegularExpressions.Regex("__doPostBack\((?:'|&#39;)LinkButton1(?:'|&#39;)")
         Dim fullMenu = menu(full), restrictedMenu = menu(restricted)
-        StringAssert.Contains("综合信息平台", fullMenu)
-        Assert.IsTrue(school.IsMatch(fullMenu))
-        StringAssert.Contains("综合信息平台", restrictedMenu)
-        Assert.IsFalse(school.IsMatch(restrictedMenu))
+        StringAssert.Contains("综合信息平台", fullMenu.Html)
+        Assert.IsTrue(school.IsMatch(fullMenu.Html))
+        StringAssert.Contains("综合信息平台", restrictedMenu.Html)
+        Assert.IsFalse(school.IsMatch(restrictedMenu.Html))
+        restrictedMenu.Post("__EVENTTARGET", "LinkButton10")
+        Assert.AreEqual("/index.aspx", restrictedMenu.Url.AbsolutePath)
     End Sub
 End Class

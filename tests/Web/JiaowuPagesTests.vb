@@ -14,7 +14,6 @@ Public Class JiaowuPagesTests
         Public ReadOnly Jar As New Net.CookieContainer
         Public Url As Uri = SiteUrl
         Public Html As String = ""
-        Public Shared DebugN As Integer 'DEBUG
 
         Public Sub Open(url As String, Optional body As String = Nothing)
             Dim req = CType(Net.WebRequest.Create(New Uri(Me.Url, url)), Net.HttpWebRequest)
@@ -30,10 +29,9 @@ Public Class JiaowuPagesTests
                     Me.Url = resp.ResponseUri
                     Html = r.ReadToEnd()
                 End Using
-                DebugN += 1 : File.WriteAllText("/tmp/jt/dump/" & DebugN.ToString("000") & ".html", url & vbLf & If(body, "") & vbLf & Html) 'DEBUG
             Catch ex As Net.WebException When ex.Response IsNot Nothing
                 Using r As New StreamReader(ex.Response.GetResponseStream())
-                    Assert.Fail(url & ": " & Text.RegularExpressions.Regex.Replace(r.ReadToEnd(), "<[^>]+>|\s+", " "))
+                    Throw New Exception(url & ": " & Text.RegularExpressions.Regex.Replace(r.ReadToEnd(), "<[^>]+>|\s+", " "))
                 End Using
             End Try
         End Sub
@@ -63,7 +61,7 @@ Public Class JiaowuPagesTests
             all("__EVENTARGUMENT") = ""
             If fields IsNot Nothing Then
                 For Each kv In fields
-                    all(kv.Key) = If(kv.Value, Attr(Rx(form, "<input[^>]*name=""" & kv.Key & """[^>]*>")(0).Value, "value"))
+                    all(kv.Key) = If(kv.Value, Attr(Rx(form, "<input[^>]*name=""" & Text.RegularExpressions.Regex.Escape(kv.Key) & """[^>]*>")(0).Value, "value"))
                 Next
             End If
             Dim action = Attr(Text.RegularExpressions.Regex.Match(form, "<form[^>]*>").Value, "action")
@@ -122,11 +120,18 @@ Public Class JiaowuPagesTests
         Return grade
     End Function
 
-    ' Home page, INDEXWEB login with the captcha shown on its button, MYMAIN.
+    ' Home page, INDEXWEB login with the captcha shown on its button, MYMAIN. (A fresh site's first home-page
+    ' load writes the machine code into bin/, which restarts the application and ends the session: open again.)
     Private Shared Function Login() As Browser
         Dim b As New Browser
-        b.Open("INDEX.ASPX")
-        b.Open("aspfile/INDEXWEB.ASPX")
+        Dim t = DateTime.Now
+        Do
+            Try
+                b.Open("INDEX.ASPX")
+                b.Open("aspfile/INDEXWEB.ASPX")
+            Catch ex As Exception When DateTime.Now - t < TimeSpan.FromMinutes(3)
+            End Try
+        Loop Until b.Html.Contains("name=""Button6""")
         b.Post("", F("DropDownList1", User, "TextBox2", "pw7", "TextBox9", Browser.Attr(Browser.Rx(b.Html, "<input[^>]*name=""Button6""[^>]*>")(0).Value, "value"), "Button1", Nothing))
         StringAssert.Contains("综合信息平台", b.Html)
         Return b
@@ -160,7 +165,7 @@ Public Class JiaowuPagesTests
         b.Post("Linkbutton7")
         Dim subjects = Browser.Rx(b.Html, "<input[^>]*name=""(CheckBoxList1\$\d+)""[^>]*>(?:(?!<input).)*?<label[^>]*>(语文|数学)</label>")
         Assert.AreEqual(2, subjects.Count)
-        b.Post("", F("DropDownList4", "第一学期", "DropDownList5", "中段", "DropDownList1", grade, "DropDownList2", "(1)", subjects(0).Groups(1).Value, "on", subjects(1).Groups(1).Value, "on", "Button1", Nothing))
+        b.Post("", F("DropDownList4", "第一学期", "DropDownList5", "中段", "DropDownList1", grade, "DropDownList2", "(1)", subjects(0).Groups(1).Value, Nothing, subjects(1).Groups(1).Value, Nothing, "Button1", Nothing))
         Dim rows = b.Rows()
         Dim head = rows.First(Function(r) r.Contains("总分")).ToList()
         Dim expect = New Dictionary(Of String, String()) From {{"甲" & s, {"185", "1"}}, {"乙" & s, {"150", "3"}}, {"丙" & s, {"178", "2"}}}

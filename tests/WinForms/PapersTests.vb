@@ -1,0 +1,173 @@
+' Test papers and moving questions of the Windows Forms program (issue 11), in local mode against the SQL Server
+' stand-in: the module's globals set as frmLogin sets them for 本机SQL2005数据库, on a fresh bank (a temp
+' DATA/数学题库.MDF made from the shipped DATA/schema.sql). The forms are driven through their controls and handlers;
+' each modal form the program opens gets its step from a timer once it shows, and message boxes are answered Yes.
+<TestFixture>
+Public Class PapersTests
+    Private Shared ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "papers-" & Guid.NewGuid().ToString("N"))
+    Private WithEvents Driver As New Windows.Forms.Timer With {.Interval = 100}
+    Private ReadOnly Steps As New List(Of KeyValuePair(Of String, Action(Of Form)))
+
+    <OneTimeSetUp>
+    Public Sub MakeBank()
+        Directory.CreateDirectory(Path.Combine(Dir, "DATA"))
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../001_ixlelix/src/DATA/schema.sql"), Path.Combine(Dir, "DATA/schema.sql"))
+        LogInLocalMode()
+        Sql("INSERT INTO TS (科目,题型) VALUES ('数学科','选择题')")
+        Sql("INSERT INTO 考试类型 (考试级别) VALUES ('期中考试')")
+    End Sub
+
+    <OneTimeTearDown>
+    Public Sub RemoveBank()
+        Directory.Delete(Dir, True)
+    End Sub
+
+    <SetUp>
+    Public Sub LogInLocalMode()
+        ' As frmLogin.cmdLogin_Click sets them for the bank 数学题库, with Dir as Application.StartupPath.
+        ixlelix.Module1.MY_KIM_CONS_NAME = "数学题库"
+        ixlelix.Module1.MY_KIM_CONS = Mid("数学题库", 1, 2) + "科"
+        ixlelix.Module1.SQLDATACONNSTRING = "Data Source=.\SQLEXPRESS;AttachDbFilename=" & Dir & "\DATA\" & "数学题库" & ".MDF;Integrated Security=True;Connect Timeout=130;User Instance=True"
+        ixlelix.Module1.LINQTOSQLDATACONNSTRING = ixlelix.Module1.SQLDATACONNSTRING
+        ixlelix.Module1.WEBSERVERorSQLSERVER = False
+        ixlelix.Module1.WEBSERVERorSQLSERVER_SCE = True
+        Driver.Start()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseForms()
+        Driver.Stop()
+        Steps.Clear()
+        For Each form In Application.OpenForms.Cast(Of Form).ToList()
+            form.Dispose()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Answers message boxes Yes, and hands the next step its form once that form shows (through BeginInvoke, so a
+    ''' step that opens a modal form does not hold up the timer).
+    ''' </summary>
+    Private Sub Drive() Handles Driver.Tick
+        For Each form In Application.OpenForms.Cast(Of Form).ToList()
+            If form.GetType().Name = "MessageBoxForm" Then
+                form.DialogResult = DialogResult.Yes
+            ElseIf Steps.Count > 0 AndAlso form.Visible AndAlso form.GetType().Name = Steps(0).Key Then
+                Dim run = Steps(0).Value
+                Steps.RemoveAt(0)
+                form.BeginInvoke(run, form)
+            End If
+        Next
+    End Sub
+
+    Private Shared Sub Sql(ByVal statement As String)
+        Assert.IsTrue(ixlelix.Module1.INSERTTABLE(statement, ixlelix.Module1.SQLDATACONNSTRING))
+    End Sub
+
+    Private Shared Function Rows(ByVal sql As String) As DataRowCollection
+        Return ixlelix.Module1.READTABLE(sql, ixlelix.Module1.SQLDATACONNSTRING).Rows
+    End Function
+
+    ''' <summary>
+    ''' A new grade with one chapter and unit, as MY_NEJ, MY_KIM and MY_KIMJX store them, and questions 选择题1..n
+    ''' there, as the bank holds them; gives the grade.
+    ''' </summary>
+    Private Shared Function NewGrade(ByVal chapter As String, ByVal unit As String, ByVal questions As Integer) As String
+        Dim grade = "年级" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Sql("INSERT INTO NEJ (科目,年级)VALUES ('数学科','" & grade & "')")
+        Sql("INSERT INTO KM (科目,年级,章节) VALUES ('数学科','" & grade & "','" & chapter & "')")
+        Sql("INSERT INTO KIMJX (科目,年级,章节,单元) VALUES ('数学科','" & grade & "','" & chapter & "','" & unit & "')")
+        For n = 1 To questions
+            Sql("INSERT INTO TQ (科目,年级,章节,单元,题目类型,题目号码,题目难度,题目信度,题目效度,用题次数) VALUES ('数学科','" & grade & "','" & chapter & "','" & unit & "','选择题'," & n & ",'容易题',0.8,0.9,0)")
+        Next
+        Return grade
+    End Function
+
+    Private Shared Function Open(ByVal name As String) As Form
+        Return Activator.CreateInstance(Type.GetType("ixlelix." & name & ", ixlelix"), True)
+    End Function
+
+    Private Shared Function Find(Of T As Control)(ByVal form As Form, ByVal name As String) As T
+        Return form.Controls.Find(name, True)(0)
+    End Function
+
+    ''' <summary>
+    ''' 人工组卷: my_TQ_auto1 makes the paper with two sections and opens MY_TQ_auto, where ticking the grade picks all
+    ''' its questions into the first section at 5 points each; gives the paper's ID.
+    ''' </summary>
+    Private Function BuildPaper(ByVal grade As String, ByVal name As String) As Integer
+        Steps.Add(New KeyValuePair(Of String, Action(Of Form))("my_TQ_auto1", Sub(f)
+                                                                                  Find(Of TextBox)(f, "Text1").Text = name
+                                                                                  Find(Of ComboBox)(f, "CoBKIM").SelectedItem = grade
+                                                                                  Find(Of TextBox)(f, "Text4").Text = "2"
+                                                                                  Find(Of Button)(f, "Command1").PerformClick()
+                                                                              End Sub))
+        Steps.Add(New KeyValuePair(Of String, Action(Of Form))("MY_TQ_auto", Sub(f)
+                                                                                 Dim root = Find(Of TreeView)(f, "TreeView1").Nodes(0)
+                                                                                 root.Checked = True
+                                                                                 f.GetType().GetMethod("TreeView1_AfterCheck", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {root.TreeView, New TreeViewEventArgs(root, TreeViewAction.ByMouse)})
+                                                                                 Find(Of TextBox)(f, "Text5").Text = "5"
+                                                                                 Find(Of Button)(f, "Command1").PerformClick()
+                                                                                 Find(Of Button)(f, "Command2").PerformClick()
+                                                                             End Sub))
+        Open("my_TQ_auto1").ShowDialog()
+        Assert.AreEqual(0, Steps.Count)
+        Return ixlelix.Module1.MY_DATA3_ID
+    End Function
+
+    <Test>
+    Public Sub PaperBuiltInMy_TQ_auto1AndMY_TQ_autoHoldsItsSectionsAndQuestions()
+        Dim grade = NewGrade("第一章", "第一单元", 2)
+        Dim paper = BuildPaper(grade, "期中试卷")
+        Dim head = Rows("SELECT * FROM 试卷 WHERE ID=" & paper)(0)
+        Assert.AreEqual({"期中试卷", "期中考试", "100", grade}, {Trim(head("试卷名称")), Trim(head("考试类型")), CStr(head("试卷总分")), Trim(head("年级"))})
+        Dim sections = Rows("SELECT * FROM 大题描述 WHERE 试卷ID=" & paper & " ORDER BY ID")
+        Assert.AreEqual({"第1题", "选择题", "2", "10"}, {Trim(sections(0)("题目说明")), Trim(sections(0)("题目类型")), CStr(sections(0)("题目数量")), CStr(sections(0)("大题分数"))})
+        Assert.AreEqual({"第2题", "", "0", "0"}, {Trim(sections(1)("题目说明")), Trim(sections(1)("题目类型")), CStr(sections(1)("题目数量")), CStr(sections(1)("大题分数"))})
+        Assert.AreEqual(2, sections.Count)
+        Dim bank = Rows("SELECT * FROM TQ WHERE 年级='" & grade & "' ORDER BY ID")
+        Dim questions = Rows("SELECT * FROM 试题库 WHERE 试卷ID=" & paper & " ORDER BY ID")
+        Assert.AreEqual({sections(0)("ID"), sections(0)("ID")}, {questions(0)("试题ID"), questions(1)("试题ID")})
+        Assert.AreEqual({bank(0)("ID"), bank(1)("ID")}, {questions(0)("题库ID"), questions(1)("题库ID")})
+        Assert.AreEqual({1, 1}, {bank(0)("用题次数"), bank(1)("用题次数")})
+        Assert.AreEqual(Today, bank(0)("用题时间"))
+    End Sub
+
+    <Test>
+    Public Sub PaperDeletedInMY_TQshaLosesItsSectionsAndQuestions()
+        Dim grade = NewGrade("第一章", "第一单元", 2)
+        Dim paper = BuildPaper(grade, "月考试卷")
+        Dim papers = Open("MY_TQsha")
+        papers.Show()
+        Find(Of ComboBox)(papers, "CoBKIM").SelectedItem = grade
+        Dim tree = Find(Of TreeView)(papers, "TreeView1")
+        tree.SelectedNode = tree.Nodes.Find("TREEKEY1" & Str(paper), False)(0)
+        Find(Of Button)(papers, "Command2").PerformClick()
+        Assert.AreEqual(0, Rows("SELECT * FROM 试卷 WHERE ID=" & paper).Count)
+        Assert.AreEqual(0, Rows("SELECT * FROM 大题描述 WHERE 试卷ID=" & paper).Count)
+        Assert.AreEqual(0, Rows("SELECT * FROM 试题库 WHERE 试卷ID=" & paper).Count)
+        Assert.AreEqual(0, tree.Nodes.Count)
+    End Sub
+
+    <Test>
+    Public Sub QuestionMovedInMY_TQTFChangesOnlyItsGradeChapterAndUnit()
+        Dim from = NewGrade("第一章", "第一单元", 2)
+        Dim target = NewGrade("第二章", "第三单元", 0)
+        Dim before = Rows("SELECT * FROM TQ WHERE 年级='" & from & "' ORDER BY ID")
+        Dim move = Open("MY_TQTF")
+        move.Show()
+        Find(Of ComboBox)(move, "CoBKIM").SelectedItem = from
+        Find(Of TreeView)(move, "TreeView1").Nodes.Find("tree_id" & Str(before(0)("ID")), True)(0).Checked = True
+        Find(Of ComboBox)(move, "ComboBox1").SelectedItem = target
+        Find(Of Button)(move, "Command1").PerformClick()
+        Dim moved = Rows("SELECT * FROM TQ WHERE ID=" & before(0)("ID"))(0)
+        For Each column As DataColumn In moved.Table.Columns
+            Select Case column.ColumnName
+                Case "年级", "章节", "单元"
+                Case Else
+                    Assert.AreEqual(before(0)(column.ColumnName), moved(column), column.ColumnName)
+            End Select
+        Next
+        Assert.AreEqual({target, "第二章", "第三单元"}, {moved("年级"), moved("章节"), moved("单元")})
+        Assert.AreEqual(before(1).ItemArray, Rows("SELECT * FROM TQ WHERE ID=" & before(1)("ID"))(0).ItemArray)
+    End Sub
+End Class

@@ -1,0 +1,157 @@
+' Questions, lesson plans, the exercise demo, the rich-text table and the drawing primitives of the Windows Forms
+' program (issue 10), in local mode against the SQL Server stand-in: the module's globals set as frmLogin sets them for
+' 本机SQL2005数据库, on a fresh bank (a temp DATA/数学题库.MDF made from the shipped DATA/schema.sql). The forms are
+' driven through their controls and handlers as a user drives them; their message boxes are answered Yes.
+<TestFixture>
+Public Class QuestionsDrawingTests
+    Private Shared ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "questions-" & Guid.NewGuid().ToString("N"))
+    Private WithEvents Answerer As New Windows.Forms.Timer With {.Interval = 100}
+
+    <OneTimeSetUp>
+    Public Sub MakeBank()
+        Directory.CreateDirectory(Path.Combine(Dir, "DATA"))
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../001_ixlelix/src/DATA/schema.sql"), Path.Combine(Dir, "DATA/schema.sql"))
+        LogInLocalMode()
+        Assert.IsTrue(ixlelix.Module1.INSERTTABLE("INSERT INTO TS (科目,题型) VALUES ('数学科','选择题')", ixlelix.Module1.SQLDATACONNSTRING))
+    End Sub
+
+    <OneTimeTearDown>
+    Public Sub RemoveBank()
+        Directory.Delete(Dir, True)
+    End Sub
+
+    <SetUp>
+    Public Sub LogInLocalMode()
+        ' As frmLogin.cmdLogin_Click sets them for the bank 数学题库, with Dir as Application.StartupPath.
+        ixlelix.Module1.MY_KIM_CONS_NAME = "数学题库"
+        ixlelix.Module1.MY_KIM_CONS = Mid("数学题库", 1, 2) + "科"
+        ixlelix.Module1.SQLDATACONNSTRING = "Data Source=.\SQLEXPRESS;AttachDbFilename=" & Dir & "\DATA\" & "数学题库" & ".MDF;Integrated Security=True;Connect Timeout=130;User Instance=True"
+        ixlelix.Module1.LINQTOSQLDATACONNSTRING = ixlelix.Module1.SQLDATACONNSTRING
+        ixlelix.Module1.WEBSERVERorSQLSERVER = False
+        ixlelix.Module1.WEBSERVERorSQLSERVER_SCE = True
+        Answerer.Start()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseForms()
+        Answerer.Stop()
+        For Each form In Application.OpenForms.Cast(Of Form).ToList()
+            form.Dispose()
+        Next
+    End Sub
+
+    Private Sub AnswerYes() Handles Answerer.Tick
+        For Each form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+            form.DialogResult = DialogResult.Yes
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A new grade with chapter 第一章 and its unit 第一单元, as MY_NEJ, MY_KIM and MY_KIMJX store them.
+    ''' </summary>
+    Private Shared Function NewGrade() As String
+        Dim grade = "年级" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        For Each statement In {"INSERT INTO NEJ (科目,年级)VALUES ('数学科','" & grade & "')", "INSERT INTO KM (科目,年级,章节) VALUES ('数学科','" & grade & "','第一章')", "INSERT INTO KIMJX (科目,年级,章节,单元) VALUES ('数学科','" & grade & "','第一章','第一单元')"}
+            Assert.IsTrue(ixlelix.Module1.INSERTTABLE(statement, ixlelix.Module1.SQLDATACONNSTRING))
+        Next
+        Return grade
+    End Function
+
+    Private Shared Function Open(ByVal name As String) As Form
+        Open = Activator.CreateInstance(Type.GetType("ixlelix." & name & ", ixlelix"), True)
+        Open.Show()
+    End Function
+
+    Private Shared Function Find(Of T As Control)(ByVal form As Form, ByVal name As String) As T
+        Return form.Controls.Find(name, True)(0)
+    End Function
+
+    Private Shared Function Id(ByVal sql As String) As Integer
+        Return ixlelix.Module1.READTABLE(sql, ixlelix.Module1.SQLDATACONNSTRING).Rows(0)("ID")
+    End Function
+
+    <Test>
+    Public Sub QuestionSavedInMY_TQReadsBackInMY_TQ_JXLXAndMY_TQsha()
+        Dim grade = NewGrade()
+        Dim tq = Open("MY_TQ")
+        Find(Of ComboBox)(tq, "CoBKIM").SelectedItem = grade
+        Find(Of Button)(tq, "MY_ADD").PerformClick()
+        Dim question = Find(Of RichTextBox)(tq, "MY_LYSH")
+        question.Rtf = "{\rtf1\ansi 1+1={\b ?}\par}"
+        Find(Of RichTextBox)(tq, "MY_TAOW").Rtf = "{\rtf1\ansi 2\par}"
+        Find(Of Button)(tq, "MY_SAVE").PerformClick()
+        Dim key = "tree_id" & Str(Id("SELECT ID FROM TQ WHERE 年级='" & grade & "' AND 题目号码=1"))
+
+        Dim demo = Open("MY_TQ_JXLX")
+        Find(Of ComboBox)(demo, "CoBKIM").SelectedItem = grade
+        Dim tree = Find(Of TreeView)(demo, "TreeView1")
+        tree.SelectedNode = tree.Nodes.Find(key, True)(0)
+        Assert.AreEqual(question.Rtf, Find(Of RichTextBox)(demo, "MY_LYSH").Rtf)
+        Assert.AreEqual("2", Find(Of RichTextBox)(demo, "MY_TAOW").Text.Trim())
+
+        Dim papers = Open("MY_TQsha")
+        Find(Of ComboBox)(papers, "ComboBox1").SelectedItem = grade
+        Dim bank = Find(Of TreeView)(papers, "TreeView2")
+        bank.SelectedNode = bank.Nodes.Find(key, True)(0)
+        Assert.AreEqual(question.Rtf, Find(Of RichTextBox)(papers, "MY_LYSH").Rtf)
+    End Sub
+
+    <Test>
+    Public Sub LessonPlanSavedInMY_JXFindsTheQuestionTickedInMY_TQ_JXLX()
+        Dim grade = NewGrade()
+        Assert.IsTrue(ixlelix.Module1.INSERTTABLE("INSERT INTO TQ (科目,年级,章节,单元,题目类型,题目号码) VALUES ('数学科','" & grade & "','第一章','第一单元','选择题',1)", ixlelix.Module1.SQLDATACONNSTRING))
+        Dim key = "tree_id" & Str(Id("SELECT ID FROM TQ WHERE 年级='" & grade & "'"))
+        Dim plan = Open("MY_JX")
+        Find(Of ComboBox)(plan, "CoBKIM").SelectedItem = grade
+        Find(Of Button)(plan, "MY_ADD").PerformClick()
+        Find(Of TextBox)(plan, "MY_LECH").Text = "有理数的加法"
+        Find(Of RichTextBox)(plan, "MY_LYSH").Rtf = "{\rtf1\ansi 3+(-2)=1\par}"
+        Find(Of Button)(plan, "MY_SAVE").PerformClick()
+        Dim lesson = Id("SELECT ID FROM JX WHERE 年级='" & grade & "' AND 课题名称='有理数的加法'")
+        ' The rebuilt tree reselects the new plan, which makes it the lesson of 习题演示.
+        Assert.AreEqual(lesson, ixlelix.Module1.MYLOCAJXTQID)
+
+        Dim demo = Open("MY_TQ_JXLX")
+        Find(Of ComboBox)(demo, "CoBKIM").SelectedItem = grade
+        Dim leaf = Find(Of TreeView)(demo, "TreeView1").Nodes.Find(key, True)(0)
+        Assert.IsFalse(leaf.Checked)
+        leaf.Checked = True
+        demo.GetType().GetMethod("TreeView1_AfterCheck", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(demo, {leaf.TreeView, New TreeViewEventArgs(leaf, TreeViewAction.ByMouse)})
+        demo.Dispose()
+
+        demo = Open("MY_TQ_JXLX")
+        Find(Of ComboBox)(demo, "CoBKIM").SelectedItem = grade
+        Assert.IsTrue(Find(Of TreeView)(demo, "TreeView1").Nodes.Find(key, True)(0).Checked)
+        Assert.AreEqual("配套习题检索： 已选(1)题", Find(Of Label)(demo, "Label1").Text)
+    End Sub
+
+    <Test>
+    Public Sub RICHinsertTableGivesATableOfTheAskedRowsAndColumns()
+        Dim rtf = ixlelix.Module1.RICHinsertTable(3, 4, 2, 1)
+        Assert.AreEqual(3, Text.RegularExpressions.Regex.Matches(rtf, "\\row(?![a-z])").Count)
+        Assert.AreEqual(12, Text.RegularExpressions.Regex.Matches(rtf, "\\cell(?![a-z])").Count)
+        Assert.AreEqual(12, Text.RegularExpressions.Regex.Matches(rtf, "\\cellx").Count)
+        ' Loaded, each row ends in a line break (Mono's RichTextBox shows the cells of a row as one line).
+        Dim box As New RichTextBox With {.Rtf = rtf}
+        Assert.AreEqual(3, box.Text.Count(Function(c) c = vbLf))
+    End Sub
+
+    <Test>
+    Public Sub MYPSET_XYDrawsAtThePixelOfTheAxisFormula()
+        ixlelix.Module1.bmp = New Bitmap(400, 400)
+        ixlelix.Module1.X0 = 200 : ixlelix.Module1.Y0 = 200 : ixlelix.Module1.XY_coun = 5
+        ixlelix.Module1.gjzbx_long_X = 1 : ixlelix.Module1.gjzbx_long_Y = 2
+        ' px = X0 + x / gjzbx_long_X * X0 / (2 * XY_coun), py = Y0 - y / gjzbx_long_Y * Y0 / (2 * XY_coun): (3, 4) is (260, 160).
+        Dim img As Bitmap = ixlelix.Module1.MYPSET_XY(3, 4, 2, Color.Red)
+        Assert.AreEqual(Color.Red.ToArgb(), img.GetPixel(260, 160).ToArgb())
+        Assert.AreEqual(0, img.GetPixel(250, 160).A)
+    End Sub
+
+    <Test>
+    Public Sub JABCGivesTheAnglesOfATriangle()
+        ' A(0, 0), B(4, 0), C(0, 3): 90° at A, atan(3/4) = 36.87° at B, 53.13° at C.
+        Assert.AreEqual(90, ixlelix.Module1.JABC(4, 0, 0, 0, 0, 3), 0.001)
+        Assert.AreEqual(36.9, ixlelix.Module1.JABC(0, 0, 4, 0, 0, 3), 0.001)
+        Assert.AreEqual(53.1, ixlelix.Module1.JABC(0, 0, 0, 3, 4, 0), 0.001)
+    End Sub
+End Class
