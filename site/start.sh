@@ -21,7 +21,9 @@ EOF
 ss -lun | grep -q '127.0.0.1:1434 ' || sh "$here/../stubs/sqlserver/start.sh" "$RUN"
 [ -f "$RUN/ntlm_user" ] || echo 'WORKGROUP:user:pass' > "$RUN/ntlm_user"
 export NTLM_USER_FILE=$RUN/ntlm_user
-(cd "$SITE"; MONO_IOMAP=all exec fastcgi-mono-server4 /applications=/:"$SITE" /socket=tcp:127.0.0.1:$FCGI_PORT /printlog /loglevels=Standard) > "$RUN/fcgi.log" 2>&1 &
+# No file watching: the licence check writes bin/App_Webjvbrhlbwr.dll on the first counted load, and a watched bin/
+# would restart the application in the middle of that request (restart the site after a rebuild instead).
+(cd "$SITE"; MONO_IOMAP=all MONO_MANAGED_WATCHER=disabled exec fastcgi-mono-server4 /applications=/:"$SITE" /socket=tcp:127.0.0.1:$FCGI_PORT /printlog /loglevels=Standard) > "$RUN/fcgi.log" 2>&1 &
 echo $! > "$RUN/fcgi.pid"
 until ss -ltn | grep -q "127.0.0.1:$FCGI_PORT "; do sleep 0.1; done
 cat > "$RUN/nginx.conf" <<EOF

@@ -82,8 +82,9 @@ Friend Class MY_LINE
         ' is cleared only at the end of Load, so the Resize events raised by setting Height and
         ' Width still keep that bitmap.
         If LOCO_TO_IMAGE_LINE = False Then
-            ' 720 matches the designer size of PictureBox1.
-            bmp = New Bitmap(720, 720)
+            ' The size PictureBox1 has after the form's scaling (720 as designed; Mono scales the
+            ' form to its own font), so the picture is not stretched away from the mouse.
+            bmp = New Bitmap(MYW, MYH)
             X0 = bmp.Width / 2
             Y0 = bmp.Height / 2
             Dim g = System.Drawing.Graphics.FromImage(bmp)
@@ -944,7 +945,8 @@ Friend Class MY_LINE
         ' The image is drawn with its top-left corner at the last press point.
         If Clipboard.ContainsImage Then
             g = Graphics.FromImage(bmp)
-            g.DrawImage(Clipboard.GetImage, MOUS_X1, MOUS_Y1)
+            ' Mono's clipboard gives no image back; the one cut or copied here is drawn then.
+            g.DrawImage(If(Clipboard.GetImage, copybmp), MOUS_X1, MOUS_Y1)
             PictureBox1.Image = bmp
             撤消ToolStripMenuItem.Enabled = True
             untibmp()
@@ -1098,7 +1100,7 @@ Friend Class MY_LINE
         ' paste handler tries as RTF.
         If Clipboard.ContainsImage Then
             粘贴ToolStripMenuItem.Enabled = True
-        ElseIf (Clipboard.GetDataObject().GetFormats().Length = 0) Then
+        ElseIf (If(Clipboard.GetDataObject()?.GetFormats().Length, 0) = 0) Then
             粘贴ToolStripMenuItem.Enabled = False
         Else
             粘贴ToolStripMenuItem.Enabled = True
@@ -1409,7 +1411,7 @@ Friend Class MY_LINE
 
         If Clipboard.ContainsImage Then
             粘贴ToolStripMenuItem5.Enabled = True
-        ElseIf (Clipboard.GetDataObject().GetFormats().Length = 0) Then
+        ElseIf (If(Clipboard.GetDataObject()?.GetFormats().Length, 0) = 0) Then
             粘贴ToolStripMenuItem5.Enabled = False
         Else
             粘贴ToolStripMenuItem5.Enabled = True

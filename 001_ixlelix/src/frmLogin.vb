@@ -101,6 +101,7 @@ Friend Class frmLogin
         Dim drow As DataRow
 
         'Get the datatable of DataSource available
+        Try
         dtable = oSqlDSEnum.GetDataSources
 
         cobServer.Items.Clear()
@@ -112,6 +113,8 @@ Friend Class frmLogin
                 cobServer.Items.Add(drow.Item(0) & "\" & drow.Item(1))
             End If
         Next
+        Catch ex As Exception
+        End Try
         Dim i As Integer
         Dim j As Short
         For i = 1 To 5
@@ -173,7 +176,11 @@ Friend Class frmLogin
         Dim mywritestr As String
         MY_FILEPATH = Application.StartupPath
         myreadstr = Mid(MY_FILEPATH, 1, 1) + ":"
-        getval = getdriveserial(myreadstr)
+        Try
+            getval = getdriveserial(myreadstr)
+        Catch exval As Exception
+            getval = 0
+        End Try
         If getval = 0 Then
             If Dir(MY_FILEPATH & "\jwgl.998", FileAttribute.Normal) = "" Then
 
@@ -212,13 +219,13 @@ Friend Class frmLogin
                 ffin = ffin + 1
             Next
             If Dir(MY_WINVFP_VAL, FileAttribute.Normal) <> "" Then
-                MY_FIND_WINVFP = DecryptFile1(MY_WINVFP_VAL, "")
+                MY_FIND_WINVFP = DecryptFile1(MY_WINVFP_VAL, "jwglsong")
             End If
             If Dir(MY_WINSER_VAL, FileAttribute.Normal) <> "" Then
-                MY_FIND_WINSER = DecryptFile1(MY_WINSER_VAL, "")
+                MY_FIND_WINSER = DecryptFile1(MY_WINSER_VAL, "jwglsong")
             End If
             If Dir(MY_FIND_WIN_WIN, FileAttribute.Normal) <> "" Then
-                MY_FIND_WINVFPIN = DecryptFile1(MY_FIND_WIN_WIN, "")
+                MY_FIND_WINVFPIN = DecryptFile1(MY_FIND_WIN_WIN, "jwglsong")
             End If
             If Val(MY_FIND_WINVFP) >= Val(MY_FIND_WINSER) Then
                 MY_FIND_WINVFPMIN = Val(MY_FIND_WINVFP)

@@ -17,7 +17,7 @@ Partial Public Class LISTBWWJ
 
 #End Region
 
-    Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load, Me.Load
+    Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Only the first load counts a view; the download click is a postback and leaves the count
         ' alone.
         If Page.IsPostBack = False Then

@@ -77,14 +77,16 @@ Public Class HomePageTests
             b.Post("TextBox2", "示例中学", "Button1", "新增")
             StringAssert.Contains("数据新增成功", b.Html)
         End If
-        ' The first counted load writes the machine code into bin/, which restarts the application (sessions end).
-        Dim machineCode = Path.Combine(SiteDir, "bin/App_Webjvbrhlbwr.dll")
-        If File.Exists(machineCode) Then Return
-        b.Open("/INDEX.ASPX")
-        Dim t = DateTime.Now
-        Do While b.Open("/aspfile/USER1.ASPX").Contains("用户注册") AndAlso DateTime.Now - t < TimeSpan.FromSeconds(30)
-            Threading.Thread.Sleep(500)
-        Loop
+        ' The first counted load writes the machine code into bin/App_Webjvbrhlbwr.dll: Mono restarts the application
+        ' at once (sessions end) and that request may get no answer.
+        If File.Exists(Path.Combine(SiteDir, "bin/App_Webjvbrhlbwr.dll")) Then Return
+        Dim first = Net.WebRequest.Create(New Uri(SiteUrl, "INDEX.ASPX"))
+        first.Timeout = 5000
+        Try
+            first.GetResponse().Close()
+        Catch ex As Net.WebException
+        End Try
+        Threading.Thread.Sleep(3000)
     End Sub
 
     <Test>

@@ -130,6 +130,7 @@ Public Class JiaowuPagesTests
                 b.Open("INDEX.ASPX")
                 b.Open("aspfile/INDEXWEB.ASPX")
             Catch ex As Exception When DateTime.Now - t < TimeSpan.FromMinutes(3)
+                Threading.Thread.Sleep(1000)
             End Try
         Loop Until b.Html.Contains("name=""Button6""")
         b.Post("", F("DropDownList1", User, "TextBox2", "pw7", "TextBox9", Browser.Attr(Browser.Rx(b.Html, "<input[^>]*name=""Button6""[^>]*>")(0).Value, "value"), "Button1", Nothing))
