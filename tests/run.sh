@@ -26,4 +26,6 @@ if ! ss -ltn | grep -q '127.0.0.1:8080 '; then
   trap "bash site/stop.sh; $stop" EXIT
   bash site/start.sh
 fi
-mono tests/bin/Release/net48/Tests.exe "$@"
+# Tests that open forms need a display: an Xvfb one when none is set.
+if [ -n "${DISPLAY:-}" ]; then mono tests/bin/Release/net48/Tests.exe "$@"
+else xvfb-run -a -s "-screen 0 1280x1024x24" mono tests/bin/Release/net48/Tests.exe "$@"; fi

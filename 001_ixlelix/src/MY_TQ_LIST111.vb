@@ -1,6 +1,6 @@
 ''' <summary>
-''' Stand-alone RTF window of frmLogin's 打开RTF文件: frmLogin loads the file into RTextTQ before
-''' Show, so Load leaves the text as it is.
+''' Stand-alone RTF window of frmLogin's 打开RTF文件: frmLogin shows it, then loads the file into
+''' RTextTQ, so Load leaves the text as it is.
 ''' MY_CHARE, addtable and MY_LINE insert into RTextTQ while MY_Boolean_NAME is "MY_WORD_TQ_LIST111".
 ''' </summary>
 Friend Class MY_TQ_LIST111

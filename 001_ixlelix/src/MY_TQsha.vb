@@ -750,7 +750,7 @@ Friend Class MY_TQsha
                         ' Keeps the per-question score. For example, 大题分数 20 over 题目数量 5 is 4;
                         ' adding 3 checked questions writes 8 and 32.
                         kong_fen = accesnej.Rows(dividing).Item("大题分数") / accesnej.Rows(dividing).Item("题目数量")
-                        My_sql = "UPDATE 大题描述 SET 题目数量= " & accesnej.Rows(dividing).Item("题目数量") + node_id & " ,大题分数=" & (accesnej.Rows(dividing).Item("题目数量") + node_id) * kong_fen & " WHERE 试卷ID=" & CStr(MY_DATA3_ID)
+                        My_sql = "UPDATE 大题描述 SET 题目数量= " & accesnej.Rows(dividing).Item("题目数量") + node_id & " ,大题分数=" & (accesnej.Rows(dividing).Item("题目数量") + node_id) * kong_fen & " WHERE ID=" & CStr(accesnej.Rows(dividing).Item("ID"))
                         INSERTTABLE(My_sql, sqlDATACONNSTRING)
                         sit = True
                         Exit For
@@ -810,7 +810,7 @@ Friend Class MY_TQsha
 
                         kong_NATO = accesnej.Rows(dividing).Item("大题分数") / accesnej.Rows(dividing).Item("题目数量")
 
-                        My_sql = "UPDATE 大题描述 SET 题目数量= " & accesnej.Rows(dividing).Item("题目数量") + node_id & " ,大题分数=" & (accesnej.Rows(dividing).Item("题目数量") + node_id) * kong_NATO & " WHERE 试卷ID=" & CStr(MY_DATA3_ID)
+                        My_sql = "UPDATE 大题描述 SET 题目数量= " & accesnej.Rows(dividing).Item("题目数量") + node_id & " ,大题分数=" & (accesnej.Rows(dividing).Item("题目数量") + node_id) * kong_NATO & " WHERE ID=" & CStr(accesnej.Rows(dividing).Item("ID"))
                         INSERTTABLE(My_sql, sqlDATACONNSTRING)
                         sit = True
                         MY_DATA1_ID = accesnej.Rows(dividing).Item("ID")

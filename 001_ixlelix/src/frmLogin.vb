@@ -148,10 +148,10 @@ Friend Class frmLogin
         OpenFileDialog1.DefaultExt = "RTF"
         OpenFileDialog1.Filter = "RTF文件|*.RTF"
 
+        MY_TQ_LIST111.Show()
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             MY_TQ_LIST111.RTextTQ.LoadFile(OpenFileDialog1.FileName, RichTextBoxStreamType.RichText)
         End If
-        MY_TQ_LIST111.Show()
     End Sub
     Private Sub MY_CHECK()
 

@@ -1,8 +1,8 @@
 ' Stand-in for Microsoft Word's automation classes (Microsoft.Office.Interop.Word), which need
 ' Windows, COM and an installed Word. It has only the members MY_TQsha calls: Application,
 ' Documents.Add, Selection.Paste and Visible. Each Paste appends what is on the clipboard (RTF,
-' else text) to the document; making the application visible saves the document as an .rtf file
-' and says where.
+' else text) to the document; making the application visible saves the document's text as an .rtf
+' file and says where.
 Public Class Application
     Public ReadOnly Documents As New Documents
     Public ReadOnly Property Selection As Selection
@@ -33,7 +33,9 @@ Public Class Document
     Public FileName As String
     Public Sub Save()
         FileName = IO.Path.Combine(IO.Path.GetTempPath(), "Document" & Now.ToString("yyyyMMddHHmmss") & ".rtf")
-        Selection.Text.SaveFile(FileName, System.Windows.Forms.RichTextBoxStreamType.RichText)
+        ' Mono's RichTextBox writes characters above 255 and pasted paragraph ends wrongly in its RTF, so the
+        ' document's text is written here: \uN? per character above 127 and for \ { }, \par per line end.
+        IO.File.WriteAllText(FileName, "{\rtf1\ansi " & String.Concat(Selection.Text.Text.Select(Function(c) If(c = vbLf, "\par" & vbCrLf, If(AscW(c) > 127 Or "\{}".Contains(c), "\u" & BitConverter.ToInt16(BitConverter.GetBytes(c), 0) & "?", CStr(c))))) & "}")
         MsgBox(FileName, MsgBoxStyle.Information, "Word")
     End Sub
 End Class
