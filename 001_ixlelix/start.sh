@@ -20,6 +20,12 @@ if [ -z "$DISPLAY" ]; then
   echo "DISPLAY=:$n (screenshot: DISPLAY=:$n import -window root shot.png)"
   sleep 1
 fi
+# A printer is a device that isn't here: Mono's print preview still needs a queue, so a PDF one (cups-pdf) is made.
+if command -v cupsd >/dev/null; then
+  pgrep -x cupsd >/dev/null || cupsd
+  lpstat -v PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
+  lpadmin -d PDF
+fi
 trap "$stop" EXIT
 cd "$here/src/bin/Release/net48"
 mono ixlelix.exe
