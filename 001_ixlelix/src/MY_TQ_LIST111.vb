@@ -4,24 +4,9 @@
 ''' MY_CHARE, addtable and MY_LINE insert into RTextTQ while MY_Boolean_NAME is "MY_WORD_TQ_LIST111".
 ''' </summary>
 Friend Class MY_TQ_LIST111
-    Inherits System.Windows.Forms.Form
+    Inherits MY_TQ_LIST11
 
-    Private Sub MY_TQ_LIST111_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        MY_Boolean_NAME = "MY_WORD_TQ_LIST111"
-    End Sub
-
-    Private Sub Toolbar1_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MY_SELFONT3.Click, MY_SELFONT2.Click, MY_SELFONT1.Click
-        Dim Button As System.Windows.Forms.ToolStripItem = eventSender
-        ' Another editor may have taken MY_Boolean_NAME since Load, so the tool opened here is
-        ' pointed back at this window.
-        MY_Boolean_NAME = "MY_WORD_TQ_LIST111"
-        Select Case Button.Name
-            Case "MY_SELFONT1"
-                MY_CHARE.Show()
-            Case "MY_SELFONT2"
-                addtable.ShowDialog()
-            Case "MY_SELFONT3"
-                MY_LINE.Show()
-        End Select
+    Public Sub New()
+        Text = "RTF文件"
     End Sub
 End Class
