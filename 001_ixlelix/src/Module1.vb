@@ -15,8 +15,6 @@ Public Module Module1
     Public httpsqpip As String
     Public MY_MAIN_school As String
     Public MY_MAIN_CAPTION As String
-    Public MY_FILEPATH As String
-    Public getval As Integer
     Public MYusecheckbool As Boolean
     Public adonej, adokm, adotq, adots, accesnej, accestq, acceskm As DataTable
     '窗体之间的选择状态
