@@ -3,7 +3,7 @@
 ' logged in, so the fixture seeds it (and the school, classes, subjects, students and a teacher the
 ' jobs need, which no page of the project enters) through 002's READ_table/INasDEL.
 <TestFixture>
-Public Class JiaowuPagesTests
+Partial Public Class JiaowuPagesTests
     Private Shared ReadOnly SiteUrl As New Uri("http://127.0.0.1:8080/")
     Private Shared ReadOnly SiteDir As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../site"))
     Private Shared ReadOnly Db As String = "Data Source=.\SQLEXPRESS;AttachDbFilename=" & Path.Combine(SiteDir, "data/sqldata2011.MDF") & ";Integrated Security=True;Connect Timeout=60;User Instance=True"

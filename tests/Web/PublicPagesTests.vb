@@ -1,6 +1,6 @@
 ' Jobs of the public aspfile pages (issue 6) through the running site (site/start.sh, http://127.0.0.1:8080/).
 <TestFixture>
-Public Class PublicPagesTests
+Partial Public Class PublicPagesTests
     Private Shared ReadOnly SiteUrl As New Uri("http://127.0.0.1:8080/")
     Private Shared ReadOnly SiteDir As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../site"))
 
