@@ -2,7 +2,7 @@
 # Starts the Windows Forms program (远程教学与题库管理平台, build it first: dotnet build all.sln -c Release) under Mono:
 # the SQL Server Express stand-in for 本机SQL2005数据库 (unless one runs; run dir $SQLRUN, default /tmp/ixlelix-sql),
 # NTLM_USER_FILE for the Windows sign-in, an Xvfb display (1280x1024, its number printed) when DISPLAY is not set,
-# then ixlelix.exe in its build folder (sqlserver.txt and the trial files land there). Stops what it started on exit.
+# then ixlelix.exe in its build folder (sqlserver.txt lands there; the trial files: README). Stops what it started on exit.
 set -e
 here=$(cd "$(dirname "$0")" && pwd)
 run=${SQLRUN:-/tmp/ixlelix-sql}

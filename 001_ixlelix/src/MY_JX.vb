@@ -366,7 +366,7 @@ Friend Class MY_JX
                         ' The same key string must be used here and in the Decrypt calls in
                         ' MY_CLEA_Click and TreeView1_AfterSelect, or stored plans cannot be
                         ' opened again.
-                        .Item("内容") = Encrypt(Trim(MY_LYSH.Rtf), "YOUR_KEY")
+                        .Item("内容") = Encrypt(Trim(RtfUnicode(MY_LYSH)), "YOUR_KEY")
                         .Item("课时号码") = KEY_TQ_kc
                     End With
                     ADD_DAYA.Rows.Clear()
@@ -399,7 +399,7 @@ Friend Class MY_JX
                     .Item("教学目的") = Trim(Text1.Text)
                     .Item("教学重点") = Trim(Text2.Text)
                     .Item("教学难点") = Trim(Text3.Text)
-                    .Item("内容") = Encrypt(Trim(MY_LYSH.Rtf), "YOUR_KEY")
+                    .Item("内容") = Encrypt(Trim(RtfUnicode(MY_LYSH)), "YOUR_KEY")
                 End With
                 If JXDATATABL(adotq, MY_KIM_CONS_NAME, LINQTOSQLDATACONNSTRING, False) Then
                     MsgBox("编辑数据成功更新远程题库", MsgBoxStyle.OkOnly, "成功存库")

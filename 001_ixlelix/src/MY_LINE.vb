@@ -960,7 +960,7 @@ Friend Class MY_LINE
             rt.Paste()
             rt.SelectAll()
             gh = Graphics.FromImage(bmp)
-            gh.DrawImage(rtfgoimage_set(rt.SelectedRtf), MOUS_X1, MOUS_Y1)
+            gh.DrawImage(rtfgoimage_set(RtfUnicode(rt)), MOUS_X1, MOUS_Y1)
             rt.Dispose()
 
             PictureBox1.Image = bmp

@@ -337,8 +337,8 @@ Friend Class MY_TQ
                     .Item("题目难度") = Trim(MY_NATO.Text)
                     .Item("题目信度") = Val(MY_XYTO.Text)
                     .Item("题目效度") = Val(MY_XATO.Text)
-                    .Item("题目内容") = Encrypt(Trim(MY_LYSH.Rtf), "KEY_HERE")
-                    .Item("题目答案") = Encrypt(Trim(MY_TAOW.Rtf), "KEY_HERE")
+                    .Item("题目内容") = Encrypt(Trim(RtfUnicode(MY_LYSH)), "KEY_HERE")
+                    .Item("题目答案") = Encrypt(Trim(RtfUnicode(MY_TAOW)), "KEY_HERE")
                     .Item("题目号码") = Val(Trim(Text1.Text))
                     .Item("输入时间") = CDate(System.DateTime.Today)
                     .Item("用题次数") = 0
@@ -370,8 +370,8 @@ Friend Class MY_TQ
                     .Item("题目难度") = Trim(MY_NATO.Text)
                     .Item("题目信度") = Val(MY_XYTO.Text)
                     .Item("题目效度") = Val(MY_XATO.Text)
-                    .Item("题目内容") = Encrypt(Trim(MY_LYSH.Rtf), "KEY_HERE")
-                    .Item("题目答案") = Encrypt(Trim(MY_TAOW.Rtf), "KEY_HERE")
+                    .Item("题目内容") = Encrypt(Trim(RtfUnicode(MY_LYSH)), "KEY_HERE")
+                    .Item("题目答案") = Encrypt(Trim(RtfUnicode(MY_TAOW)), "KEY_HERE")
                     .Item("题目号码") = Val(Trim(Text1.Text))
                     .Item("输入时间") = CDate(System.DateTime.Today)
                     .Item("用题次数") = 0

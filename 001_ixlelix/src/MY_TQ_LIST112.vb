@@ -11,6 +11,6 @@ Friend Class MY_TQ_LIST112
     End Sub
 
     Private Sub MY_TQ_LIST112_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        RTextTQ.Rtf = MY_JX.MY_LYSH.Rtf
+        RTextTQ.Rtf = RtfUnicode(MY_JX.MY_LYSH)
     End Sub
 End Class

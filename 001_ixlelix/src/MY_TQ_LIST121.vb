@@ -13,6 +13,6 @@ Friend Class MY_TQ_LIST121
     Private Sub MY_TQ_LIST121_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' Every font size (\fsN, in half points) is doubled, e.g. \fs24 (12 pt) becomes \fs48.
         ' ZoomFactor would do this on Windows, but Mono's RichTextBox ignores it.
-        RTextTQ.Rtf = System.Text.RegularExpressions.Regex.Replace(MY_TQ_JXLX.MY_LYSH.Rtf, "\\fs(\d+)", Function(m As System.Text.RegularExpressions.Match) "\fs" & CInt(m.Groups(1).Value) * 2)
+        RTextTQ.Rtf = System.Text.RegularExpressions.Regex.Replace(RtfUnicode(MY_TQ_JXLX.MY_LYSH), "\\fs(\d+)", Function(m As System.Text.RegularExpressions.Match) "\fs" & CInt(m.Groups(1).Value) * 2)
     End Sub
 End Class

@@ -148,6 +148,15 @@ Public Module Module1
     End Function
 
     ''' <summary>
+    ''' The box's RTF with each character above U+00FF written as \uN?: Mono's RichTextBox writes it as \' and four
+    ''' hex digits, which RTF readers (Mono's own too) take as one byte and two letters. Only escapes whose
+    ''' character is in the box's text are taken, so a two-digit escape followed by letters stays.
+    ''' </summary>
+    Public Function RtfUnicode(ByVal box As RichTextBox) As String
+        Return System.Text.RegularExpressions.Regex.Replace(box.Rtf, "\\'([0-9A-Fa-f]{4})", Function(m As System.Text.RegularExpressions.Match) If(Convert.ToInt32(m.Groups(1).Value, 16) > 255 AndAlso box.Text.Contains(ChrW(Convert.ToInt32(m.Groups(1).Value, 16))), "\u" & Convert.ToInt32(m.Groups(1).Value, 16) & "?", m.Value))
+    End Function
+
+    ''' <summary>
     ''' The text of an RTF fragment drawn in its first font and colour on a transparent image.
     ''' </summary>
     Public Function rtfgoimage_set(ByVal rtf As String) As Image

@@ -76,9 +76,10 @@ Public Class QuestionsDrawingTests
         Dim tq = Open("MY_TQ")
         Find(Of ComboBox)(tq, "CoBKIM").SelectedItem = grade
         Find(Of Button)(tq, "MY_ADD").PerformClick()
-        Dim question = Find(Of RichTextBox)(tq, "MY_LYSH")
-        question.Rtf = "{\rtf1\ansi 1+1={\b ?}\par}"
-        Find(Of RichTextBox)(tq, "MY_TAOW").Rtf = "{\rtf1\ansi 2\par}"
+        ' Chinese, and × and ² (two-digit escapes) followed by letters that read as hex digits.
+        Dim question = "计算：(-3)+5=？ 5×ab，3²cd，25℃"
+        Find(Of RichTextBox)(tq, "MY_LYSH").Text = question
+        Find(Of RichTextBox)(tq, "MY_TAOW").Text = "答：2"
         Find(Of Button)(tq, "MY_SAVE").PerformClick()
         Dim key = "tree_id" & Str(Id("SELECT ID FROM TQ WHERE 年级='" & grade & "' AND 题目号码=1"))
 
@@ -86,14 +87,14 @@ Public Class QuestionsDrawingTests
         Find(Of ComboBox)(demo, "CoBKIM").SelectedItem = grade
         Dim tree = Find(Of TreeView)(demo, "TreeView1")
         tree.SelectedNode = tree.Nodes.Find(key, True)(0)
-        Assert.AreEqual(question.Rtf, Find(Of RichTextBox)(demo, "MY_LYSH").Rtf)
-        Assert.AreEqual("2", Find(Of RichTextBox)(demo, "MY_TAOW").Text.Trim())
+        Assert.AreEqual(question, Find(Of RichTextBox)(demo, "MY_LYSH").Text.TrimEnd())
+        Assert.AreEqual("答：2", Find(Of RichTextBox)(demo, "MY_TAOW").Text.TrimEnd())
 
         Dim papers = Open("MY_TQsha")
         Find(Of ComboBox)(papers, "ComboBox1").SelectedItem = grade
         Dim bank = Find(Of TreeView)(papers, "TreeView2")
         bank.SelectedNode = bank.Nodes.Find(key, True)(0)
-        Assert.AreEqual(question.Rtf, Find(Of RichTextBox)(papers, "MY_LYSH").Rtf)
+        Assert.AreEqual(question, Find(Of RichTextBox)(papers, "MY_LYSH").Text.TrimEnd())
     End Sub
 
     <Test>
@@ -105,11 +106,16 @@ Public Class QuestionsDrawingTests
         Find(Of ComboBox)(plan, "CoBKIM").SelectedItem = grade
         Find(Of Button)(plan, "MY_ADD").PerformClick()
         Find(Of TextBox)(plan, "MY_LECH").Text = "有理数的加法"
-        Find(Of RichTextBox)(plan, "MY_LYSH").Rtf = "{\rtf1\ansi 3+(-2)=1\par}"
+        Find(Of RichTextBox)(plan, "MY_LYSH").Text = "例：3+(-2)=1，温差5℃"
         Find(Of Button)(plan, "MY_SAVE").PerformClick()
         Dim lesson = Id("SELECT ID FROM JX WHERE 年级='" & grade & "' AND 课题名称='有理数的加法'")
         ' The rebuilt tree reselects the new plan, which makes it the lesson of 习题演示.
         Assert.AreEqual(lesson, ixlelix.Module1.MYLOCAJXTQID)
+        Dim again = Open("MY_JX")
+        Find(Of ComboBox)(again, "CoBKIM").SelectedItem = grade
+        Dim plans = Find(Of TreeView)(again, "TreeView1")
+        plans.SelectedNode = plans.Nodes.Find("tree_id" & Str(lesson), True)(0)
+        Assert.AreEqual("例：3+(-2)=1，温差5℃", Find(Of RichTextBox)(again, "MY_LYSH").Text.TrimEnd())
 
         Dim demo = Open("MY_TQ_JXLX")
         Find(Of ComboBox)(demo, "CoBKIM").SelectedItem = grade
