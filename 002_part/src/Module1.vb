@@ -1761,7 +1761,7 @@ Public Module Module1
         Else
 
             a = 523782343
-            b = Val(Trim(DecryptFile1(MY_FILEPATH + "\DATA\注册码.JWGL", "YOURKEY3")))
+            b = Val(Trim(DecryptFile1(MY_FILEPATH + "\DATA\注册码.JWGL", "bghdsong")))
             If Math.Abs(Int((getval - a) / 4)) + 245 <> b Then
                 MY_CHECKnew12_sql(MYPAGE)
                 MY_CHECK = True

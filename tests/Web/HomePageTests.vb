@@ -106,6 +106,23 @@ Public Class HomePageTests
         End Try
     End Sub
 
+    ' A registration code is never below 245: "1" is wrong on every machine.
+    <Test>
+    Public Sub RegistrationRefusesAWrongCodeAndTheTrialGoesOn()
+        Dim file = Path.Combine(SiteDir, "data/注册码.JWGL")
+        Dim b As New Browser
+        b.Open("/INDEX.ASPX")
+        b.Open("aspfile/JWGLADDJUS.ASPX")
+        StringAssert.Contains("注册不成功", b.Post("TextBox1", "1", "Button1", "注册"))
+        Assert.IsFalse(IO.File.Exists(file))
+        Try
+            校园资源信息管理系统.Module1.EncryptFile1("1", file, "bghdsong")
+            StringAssert.Contains("试用版", b.Open("/INDEX.ASPX"))
+        Finally
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
     <Test>
     Public Sub PortalUserRegistersAndLogsInOnlyWithTheRightCaptcha()
         Dim name = Tag()
