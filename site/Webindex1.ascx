@@ -1,5 +1,6 @@
 <%@ Control Language="C#" AutoEventWireup="false" Inherits="校园资源信息管理系统.Webindex1" %>
 <div>
+<embed src="IMGE/AJWFLASH.swf" type="application/x-shockwave-flash" width="760" height="120" />
 <h2><asp:Label ID="Label1" runat="server" /></h2>
 <asp:LinkButton ID="LinkButton1" runat="server" Text="首页" />
 | <asp:LinkButton ID="LinkButton2" runat="server" Text="学校领导" />

@@ -656,12 +656,12 @@ Public Module Module1
         End Try
     End Function
     Public Function WJNAME_UPDATE(ByVal OBJLOCASTR As DataTable, ByVal OBJSQLCONN As String, ByVal DATANAME As String) As Boolean
-        Dim myacconn As New OleDbConnection
-        Dim acdataAddapter As New OleDbDataAdapter
-        Dim SelectCommand2 As New OleDbCommand
-        Dim InsertCommand2 As New OleDbCommand
-        Dim UpdateCommand2 As New OleDbCommand
-        Dim DeleteCommand2 As New OleDbCommand
+        Dim myacconn As New SqlClient.SqlConnection
+        Dim acdataAddapter As New SqlClient.SqlDataAdapter
+        Dim SelectCommand2 As New SqlClient.SqlCommand
+        Dim InsertCommand2 As New SqlClient.SqlCommand
+        Dim UpdateCommand2 As New SqlClient.SqlCommand
+        Dim DeleteCommand2 As New SqlClient.SqlCommand
         acdataAddapter.DeleteCommand = DeleteCommand2
         acdataAddapter.InsertCommand = InsertCommand2
         acdataAddapter.SelectCommand = SelectCommand2
@@ -683,102 +683,102 @@ Public Module Module1
         acdataAddapter.UpdateCommand = UpdateCommand2
         SelectCommand2.CommandText = "SELECT id, 文件标题, 年级, 文件作者, 发布日期, 文件路径, 点击次数, 科目, 文件类型, 内容题要, 文件内容, 文件格式, 文件长度, 文件名称 FROM " + DATANAME
         SelectCommand2.Connection = myacconn
-        InsertCommand2.CommandText = "INSERT INTO " & DATANAME & " (文件标题, 年级, 文件作者, 发布日期, 文件路径, 点击次数, 科目, 文件类型, 内容题要, 文件内容, 文件格式, 文件长度, 文件名称) VALUES (?, ?, ?, ?, ?, " & _
-        "?, ?, ?, ?, ?, ?, ?, ?); SELECT id, 文件标题, 年级, 文件作者, 发布日期, 文件路径, 点击次数, 科目, 文件类型, 内容题要, 文件内容, 文件格式, 文件长度, 文件名称 FROM " + DATANAME + " WHERE (id = @@IDENTITY)"
+        InsertCommand2.CommandText = "INSERT INTO " & DATANAME & " (文件标题, 年级, 文件作者, 发布日期, 文件路径, 点击次数, 科目, 文件类型, 内容题要, 文件内容, 文件格式, 文件长度, 文件名称) VALUES (@文件标题, @年级, @文件作者, @发布日期, @文件路径, " & _
+        "@点击次数, @科目, @文件类型, @内容题要, @文件内容, @文件格式, @文件长度, @文件名称); SELECT id, 文件标题, 年级, 文件作者, 发布日期, 文件路径, 点击次数, 科目, 文件类型, 内容题要, 文件内容, 文件格式, 文件长度, 文件名称 FROM " + DATANAME + " WHERE (id = @@IDENTITY)"
         InsertCommand2.Connection = myacconn
-        InsertCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("文件标题", System.Data.OleDb.OleDbType.VarChar, 50, "文件标题"))
-        InsertCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("年级", System.Data.OleDb.OleDbType.VarChar, 50, "年级"))
-        InsertCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("文件作者", System.Data.OleDb.OleDbType.VarChar, 50, "文件作者"))
-        InsertCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("发布日期", System.Data.OleDb.OleDbType.DBTimeStamp, 4, "发布日期"))
-        InsertCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("文件路径", System.Data.OleDb.OleDbType.VarChar, 200, "文件路径"))
-        InsertCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("点击次数", System.Data.OleDb.OleDbType.[Integer], 4, "点击次数"))
-        InsertCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("科目", System.Data.OleDb.OleDbType.VarChar, 50, "科目"))
-        InsertCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("文件类型", System.Data.OleDb.OleDbType.VarChar, 50, "文件类型"))
-        InsertCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("内容题要", System.Data.OleDb.OleDbType.VarWChar, 1073741823, "内容题要"))
-        InsertCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("文件内容", System.Data.OleDb.OleDbType.VarBinary, 2147483647, "文件内容"))
-        InsertCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("文件格式", System.Data.OleDb.OleDbType.VarChar, 50, "文件格式"))
-        InsertCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("文件长度", System.Data.OleDb.OleDbType.[Integer], 4, "文件长度"))
-        InsertCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("文件名称", System.Data.OleDb.OleDbType.VarChar, 50, "文件名称"))
+        InsertCommand2.Parameters.Add(New SqlClient.SqlParameter("文件标题", SqlDbType.VarChar, 50, "文件标题"))
+        InsertCommand2.Parameters.Add(New SqlClient.SqlParameter("年级", SqlDbType.VarChar, 50, "年级"))
+        InsertCommand2.Parameters.Add(New SqlClient.SqlParameter("文件作者", SqlDbType.VarChar, 50, "文件作者"))
+        InsertCommand2.Parameters.Add(New SqlClient.SqlParameter("发布日期", SqlDbType.DateTime, 4, "发布日期"))
+        InsertCommand2.Parameters.Add(New SqlClient.SqlParameter("文件路径", SqlDbType.VarChar, 200, "文件路径"))
+        InsertCommand2.Parameters.Add(New SqlClient.SqlParameter("点击次数", SqlDbType.Int, 4, "点击次数"))
+        InsertCommand2.Parameters.Add(New SqlClient.SqlParameter("科目", SqlDbType.VarChar, 50, "科目"))
+        InsertCommand2.Parameters.Add(New SqlClient.SqlParameter("文件类型", SqlDbType.VarChar, 50, "文件类型"))
+        InsertCommand2.Parameters.Add(New SqlClient.SqlParameter("内容题要", SqlDbType.NVarChar, 1073741823, "内容题要"))
+        InsertCommand2.Parameters.Add(New SqlClient.SqlParameter("文件内容", SqlDbType.VarBinary, 2147483647, "文件内容"))
+        InsertCommand2.Parameters.Add(New SqlClient.SqlParameter("文件格式", SqlDbType.VarChar, 50, "文件格式"))
+        InsertCommand2.Parameters.Add(New SqlClient.SqlParameter("文件长度", SqlDbType.Int, 4, "文件长度"))
+        InsertCommand2.Parameters.Add(New SqlClient.SqlParameter("文件名称", SqlDbType.VarChar, 50, "文件名称"))
         UpdateCommand2.CommandText = "UPDATE " + DATANAME + "  " & _
-        "SET 文件标题 = ?, 年级 = ?, 文件作者 = ?, 发布日期 = ?, 文件路径 = ?, 点击次数 = ?, 科目 = ?, " & _
-        "文件类型 = ?, 内容题要 = ?, 文件内容 = ?, " & _
-        "文件格式 = ?, 文件长度 = ?, 文件名称 = ? WHERE (id = ?) AND (发布日期 = ? OR ? IS NULL AND 发布日期 IS NULL) " & _
-        "AND (年级 = ? OR ? IS NULL AND 年级 IS NULL) AND " & _
-        "(文件作者 = ? OR ? IS NULL AND 文件作者 IS NULL) AND (文件名称 = ? OR ? IS NULL AND 文件名称 IS NULL) AND " & _
-        "(文件标题 = ? OR ? IS NULL AND " & _
-        "文件标题 IS NULL) AND (文件格式 = ? OR ? IS NULL AND 文件格式 IS NULL) AND (文件类型 = ? OR ? IS NULL AND " & _
-        "文件类型 IS NULL) AND (文件路径 = ? OR ? IS NULL AND " & _
-        "文件路径 IS NULL) AND (文件长度 = ? OR ? IS NULL AND 文件长度 IS NULL) AND (点击次数 = ? OR ? IS NULL AND " & _
-        "点击次数 IS NULL) AND (科目 = ? OR ? IS NULL AND 科目 IS " & _
+        "SET 文件标题 = @文件标题, 年级 = @年级, 文件作者 = @文件作者, 发布日期 = @发布日期, 文件路径 = @文件路径, 点击次数 = @点击次数, 科目 = @科目, " & _
+        "文件类型 = @文件类型, 内容题要 = @内容题要, 文件内容 = @文件内容, " & _
+        "文件格式 = @文件格式, 文件长度 = @文件长度, 文件名称 = @文件名称 WHERE (id = @Original_id) AND (发布日期 = @Original_发布日期 OR @Original_发布日期1 IS NULL AND 发布日期 IS NULL) " & _
+        "AND (年级 = @Original_年级 OR @Original_年级1 IS NULL AND 年级 IS NULL) AND " & _
+        "(文件作者 = @Original_文件作者 OR @Original_文件作者1 IS NULL AND 文件作者 IS NULL) AND (文件名称 = @Original_文件名称 OR @Original_文件名称1 IS NULL AND 文件名称 IS NULL) AND " & _
+        "(文件标题 = @Original_文件标题 OR @Original_文件标题1 IS NULL AND " & _
+        "文件标题 IS NULL) AND (文件格式 = @Original_文件格式 OR @Original_文件格式1 IS NULL AND 文件格式 IS NULL) AND (文件类型 = @Original_文件类型 OR @Original_文件类型1 IS NULL AND " & _
+        "文件类型 IS NULL) AND (文件路径 = @Original_文件路径 OR @Original_文件路径1 IS NULL AND " & _
+        "文件路径 IS NULL) AND (文件长度 = @Original_文件长度 OR @Original_文件长度1 IS NULL AND 文件长度 IS NULL) AND (点击次数 = @Original_点击次数 OR @Original_点击次数1 IS NULL AND " & _
+        "点击次数 IS NULL) AND (科目 = @Original_科目 OR @Original_科目1 IS NULL AND 科目 IS " & _
         "NULL); SELECT id, 文件标题, 年级, 文件作者, 发布日期, 文件路径, 点击次数, 科目, 文件类型, 内容题要, 文件内容, " & _
-        "文件格式, 文件长度, 文件名称 FROM " + DATANAME + "  WHERE (id = ?)"
+        "文件格式, 文件长度, 文件名称 FROM " + DATANAME + "  WHERE (id = @Select_id)"
         UpdateCommand2.Connection = myacconn
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("文件标题", System.Data.OleDb.OleDbType.VarChar, 50, "文件标题"))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("年级", System.Data.OleDb.OleDbType.VarChar, 50, "年级"))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("文件作者", System.Data.OleDb.OleDbType.VarChar, 50, "文件作者"))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("发布日期", System.Data.OleDb.OleDbType.DBTimeStamp, 4, "发布日期"))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("文件路径", System.Data.OleDb.OleDbType.VarChar, 200, "文件路径"))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("点击次数", System.Data.OleDb.OleDbType.[Integer], 4, "点击次数"))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("科目", System.Data.OleDb.OleDbType.VarChar, 50, "科目"))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("文件类型", System.Data.OleDb.OleDbType.VarChar, 50, "文件类型"))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("内容题要", System.Data.OleDb.OleDbType.VarWChar, 1073741823, "内容题要"))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("文件内容", System.Data.OleDb.OleDbType.VarBinary, 2147483647, "文件内容"))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("文件格式", System.Data.OleDb.OleDbType.VarChar, 50, "文件格式"))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("文件长度", System.Data.OleDb.OleDbType.[Integer], 4, "文件长度"))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("文件名称", System.Data.OleDb.OleDbType.VarChar, 50, "文件名称"))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_id", System.Data.OleDb.OleDbType.[Integer], 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "id", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_发布日期", System.Data.OleDb.OleDbType.DBTimeStamp, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "发布日期", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_发布日期1", System.Data.OleDb.OleDbType.DBTimeStamp, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "发布日期", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_年级", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "年级", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_年级1", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "年级", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件作者", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件作者", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件作者1", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件作者", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件名称", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件名称", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件名称1", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件名称", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件标题", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件标题", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件标题1", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件标题", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件格式", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件格式", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件格式1", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件格式", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件类型", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件类型", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件类型1", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件类型", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件路径", System.Data.OleDb.OleDbType.VarChar, 200, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件路径", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件路径1", System.Data.OleDb.OleDbType.VarChar, 200, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件路径", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件长度", System.Data.OleDb.OleDbType.[Integer], 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件长度", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件长度1", System.Data.OleDb.OleDbType.[Integer], 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件长度", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_点击次数", System.Data.OleDb.OleDbType.[Integer], 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "点击次数", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_点击次数1", System.Data.OleDb.OleDbType.[Integer], 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "点击次数", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_科目", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "科目", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_科目1", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "科目", System.Data.DataRowVersion.Original, Nothing))
-        UpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Select_id", System.Data.OleDb.OleDbType.[Integer], 4, "id"))
-        DeleteCommand2.CommandText = "DELETE FROM " + DATANAME + "  WHERE (id = ?) AND (发布日期 = ? OR ? IS NULL AND 发布日期 IS NULL) AND (年级 = ? OR ? IS NULL AND 年级 IS NULL) AND " & _
-        "(文件作者 = ? OR ? IS NULL AND 文件作者 IS NULL) AND (文件名称 = ? OR ? IS NULL AND 文件名称 IS NULL) AND (文件标题 = ? OR ? IS NULL AND 文件标题 IS NULL) " & _
-        "AND (文件格式 = ? OR ? IS NULL AND 文件格式 IS NULL) AND (文件类型 = ? OR ? IS NULL AND 文件类型 IS NULL) AND (文件路径 = ? OR ? IS NULL AND 文件路径 " & _
-        "IS NULL) AND (文件长度 = ? OR ? IS NULL AND 文件长度 IS NULL) AND (点击次数 = ? OR ? IS NULL AND 点击次数 IS NULL) AND (科目 = ? OR ? IS " & _
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("文件标题", SqlDbType.VarChar, 50, "文件标题"))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("年级", SqlDbType.VarChar, 50, "年级"))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("文件作者", SqlDbType.VarChar, 50, "文件作者"))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("发布日期", SqlDbType.DateTime, 4, "发布日期"))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("文件路径", SqlDbType.VarChar, 200, "文件路径"))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("点击次数", SqlDbType.Int, 4, "点击次数"))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("科目", SqlDbType.VarChar, 50, "科目"))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("文件类型", SqlDbType.VarChar, 50, "文件类型"))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("内容题要", SqlDbType.NVarChar, 1073741823, "内容题要"))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("文件内容", SqlDbType.VarBinary, 2147483647, "文件内容"))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("文件格式", SqlDbType.VarChar, 50, "文件格式"))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("文件长度", SqlDbType.Int, 4, "文件长度"))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("文件名称", SqlDbType.VarChar, 50, "文件名称"))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_id", SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "id", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_发布日期", SqlDbType.DateTime, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "发布日期", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_发布日期1", SqlDbType.DateTime, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "发布日期", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_年级", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "年级", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_年级1", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "年级", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件作者", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件作者", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件作者1", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件作者", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件名称", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件名称", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件名称1", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件名称", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件标题", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件标题", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件标题1", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件标题", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件格式", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件格式", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件格式1", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件格式", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件类型", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件类型", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件类型1", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件类型", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件路径", SqlDbType.VarChar, 200, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件路径", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件路径1", SqlDbType.VarChar, 200, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件路径", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件长度", SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件长度", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件长度1", SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件长度", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_点击次数", SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "点击次数", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_点击次数1", SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "点击次数", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_科目", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "科目", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_科目1", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "科目", System.Data.DataRowVersion.Original, Nothing))
+        UpdateCommand2.Parameters.Add(New SqlClient.SqlParameter("Select_id", SqlDbType.Int, 4, "id"))
+        DeleteCommand2.CommandText = "DELETE FROM " + DATANAME + "  WHERE (id = @Original_id) AND (发布日期 = @Original_发布日期 OR @Original_发布日期1 IS NULL AND 发布日期 IS NULL) AND (年级 = @Original_年级 OR @Original_年级1 IS NULL AND 年级 IS NULL) AND " & _
+        "(文件作者 = @Original_文件作者 OR @Original_文件作者1 IS NULL AND 文件作者 IS NULL) AND (文件名称 = @Original_文件名称 OR @Original_文件名称1 IS NULL AND 文件名称 IS NULL) AND (文件标题 = @Original_文件标题 OR @Original_文件标题1 IS NULL AND 文件标题 IS NULL) " & _
+        "AND (文件格式 = @Original_文件格式 OR @Original_文件格式1 IS NULL AND 文件格式 IS NULL) AND (文件类型 = @Original_文件类型 OR @Original_文件类型1 IS NULL AND 文件类型 IS NULL) AND (文件路径 = @Original_文件路径 OR @Original_文件路径1 IS NULL AND 文件路径 " & _
+        "IS NULL) AND (文件长度 = @Original_文件长度 OR @Original_文件长度1 IS NULL AND 文件长度 IS NULL) AND (点击次数 = @Original_点击次数 OR @Original_点击次数1 IS NULL AND 点击次数 IS NULL) AND (科目 = @Original_科目 OR @Original_科目1 IS " & _
         "NULL AND 科目 IS NULL)"
         DeleteCommand2.Connection = myacconn
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_id", System.Data.OleDb.OleDbType.[Integer], 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "id", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_发布日期", System.Data.OleDb.OleDbType.DBTimeStamp, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "发布日期", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_发布日期1", System.Data.OleDb.OleDbType.DBTimeStamp, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "发布日期", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_年级", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "年级", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_年级1", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "年级", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件作者", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件作者", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件作者1", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件作者", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件名称", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件名称", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件名称1", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件名称", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件标题", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件标题", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件标题1", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件标题", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件格式", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件格式", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件格式1", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件格式", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件类型", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件类型", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件类型1", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件类型", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件路径", System.Data.OleDb.OleDbType.VarChar, 200, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件路径", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件路径1", System.Data.OleDb.OleDbType.VarChar, 200, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件路径", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件长度", System.Data.OleDb.OleDbType.[Integer], 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件长度", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_文件长度1", System.Data.OleDb.OleDbType.[Integer], 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件长度", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_点击次数", System.Data.OleDb.OleDbType.[Integer], 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "点击次数", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_点击次数1", System.Data.OleDb.OleDbType.[Integer], 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "点击次数", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_科目", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "科目", System.Data.DataRowVersion.Original, Nothing))
-        DeleteCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_科目1", System.Data.OleDb.OleDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "科目", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_id", SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "id", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_发布日期", SqlDbType.DateTime, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "发布日期", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_发布日期1", SqlDbType.DateTime, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "发布日期", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_年级", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "年级", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_年级1", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "年级", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件作者", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件作者", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件作者1", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件作者", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件名称", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件名称", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件名称1", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件名称", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件标题", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件标题", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件标题1", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件标题", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件格式", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件格式", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件格式1", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件格式", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件类型", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件类型", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件类型1", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件类型", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件路径", SqlDbType.VarChar, 200, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件路径", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件路径1", SqlDbType.VarChar, 200, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件路径", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件长度", SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件长度", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_文件长度1", SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "文件长度", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_点击次数", SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "点击次数", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_点击次数1", SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "点击次数", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_科目", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "科目", System.Data.DataRowVersion.Original, Nothing))
+        DeleteCommand2.Parameters.Add(New SqlClient.SqlParameter("Original_科目1", SqlDbType.VarChar, 50, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "科目", System.Data.DataRowVersion.Original, Nothing))
         myacconn.ConnectionString = OBJSQLCONN
         Try
             myacconn.Open()

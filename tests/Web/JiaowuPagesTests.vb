@@ -120,9 +120,9 @@ Partial Public Class JiaowuPagesTests
         Return grade
     End Function
 
-    ' Home page, INDEXWEB login with the captcha shown on its button, MYMAIN. (A fresh site's first home-page
+    ' Home page, INDEXWEB login (the fixture's user, or the one given) with the captcha shown on its button, MYMAIN. (A fresh site's first home-page
     ' load writes the machine code into bin/, which restarts the application and ends the session: open again.)
-    Private Shared Function Login() As Browser
+    Private Shared Function Login(Optional name As String = Nothing, Optional pw As String = "pw7") As Browser
         Dim b As New Browser
         Dim t = DateTime.Now
         Do
@@ -133,7 +133,7 @@ Partial Public Class JiaowuPagesTests
                 Threading.Thread.Sleep(1000)
             End Try
         Loop Until b.Html.Contains("name=""Button6""")
-        b.Post("", F("DropDownList1", User, "TextBox2", "pw7", "TextBox9", Browser.Attr(Browser.Rx(b.Html, "<input[^>]*name=""Button6""[^>]*>")(0).Value, "value"), "Button1", Nothing))
+        b.Post("", F("DropDownList1", If(name, User), "TextBox2", pw, "TextBox9", Browser.Attr(Browser.Rx(b.Html, "<input[^>]*name=""Button6""[^>]*>")(0).Value, "value"), "Button1", Nothing))
         StringAssert.Contains("综合信息平台", b.Html)
         Return b
     End Function

@@ -2,18 +2,6 @@
 ' (WEBKIM, WEBPBJ, JWGLUSERNAME, MYJCBW), each seen by its reader.
 Partial Public Class JiaowuPagesTests
 
-    ' INDEXWEB login as the given 教务 user, as Login() logs in the fixture's user.
-    Private Shared Function LoginAs(name As String, pw As String) As Browser
-        Dim b As New Browser
-        For i = 1 To 3
-            b.Open("INDEX.ASPX")
-            b.Open("aspfile/INDEXWEB.ASPX")
-            If b.Html.Contains("name=""Button6""") Then Exit For
-        Next
-        b.Post("", F("DropDownList1", name, "TextBox2", pw, "TextBox9", Browser.Attr(Browser.Rx(b.Html, "<input[^>]*name=""Button6""[^>]*>")(0).Value, "value"), "Button1", Nothing))
-        Return b
-    End Function
-
     <Test>
     Public Sub SubjectAndClassAddedAreOfferedByScoreStatistics()
         Dim subject = Tag(), cls = Tag().Substring(0, 4)
@@ -45,11 +33,11 @@ Partial Public Class JiaowuPagesTests
     Public Sub PasswordChangedLogsInWithTheNewOne()
         Dim name = Tag()
         Seed("JWGL_LOG", "用户名='" & name & "'", "(用户名,密码,使用权限,年级,班级,科目) VALUES ('" & name & "','old1',1,'','','')")
-        Dim b = LoginAs(name, "old1")
+        Dim b = Login(name, "old1")
         b.Post("Linkbutton22")
         b.Post("", F("TextBox1", "old1", "TextBox2", "new2", "Button1", Nothing))
         StringAssert.Contains("密码修改成功", b.Html)
-        StringAssert.Contains("综合信息平台", LoginAs(name, "new2").Html)
+        StringAssert.Contains("综合信息平台", Login(name, "new2").Html)
     End Sub
 
     <Test>

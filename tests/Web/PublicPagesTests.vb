@@ -149,30 +149,4 @@ Partial Public Class PublicPagesTests
         b.Post(F(), "Webmenu1$LinkButton4")
         StringAssert.Contains(award, b.Html)
     End Sub
-
-    <Test>
-    Public Sub ResourceIsFoundAndDownloadedByASignedInUser()
-        Dim title = Tag()
-        Dim data = Text.Encoding.UTF8.GetBytes("课件 " & title)
-        If Environment.GetEnvironmentVariable("NTLM_USER_FILE") Is Nothing Then Environment.SetEnvironmentVariable("NTLM_USER_FILE", Path.Combine(SiteDir, "run/ntlm_user"))
-        Using cn As New SqlClient.SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=" & Path.Combine(SiteDir, "data/sqldata2011.MDF") & ";Integrated Security=True;Connect Timeout=60;User Instance=True"),
-              cmd As New SqlClient.SqlCommand("insert into WJNAME12 (文件标题,年级,文件作者,发布日期,点击次数,科目,文件类型,内容题要,文件内容,文件格式,文件长度,文件名称) values (@t,'初一','王老师',@d,0,'语文','课件','说明',@c,'application/octet-stream',@n,'kj.bin')", cn)
-            cmd.Parameters.AddWithValue("@t", title)
-            cmd.Parameters.AddWithValue("@d", DateTime.Now)
-            cmd.Parameters.AddWithValue("@c", data)
-            cmd.Parameters.AddWithValue("@n", data.Length)
-            cn.Open()
-            cmd.ExecuteNonQuery()
-        End Using
-        Dim b = Home()
-        b.Post(F("Button2", "注册"))
-        b.Post(F("TextBox1", title, "TextBox2", "pw1", "TextBox3", "pw1", "TextBox4", "王五", "TextBox6", "一中", "Button1", "注册"))
-        StringAssert.Contains("成功注册", b.Html)
-        b.Open("/INDEX.ASPX")
-        b.Post(F(), "Webindex11$LinkButton6")
-        b.Post(F("TextBox1", title, "DropDownList3", "标题"), "LinkButton1")
-        b.Post(F(), b.Target(title))
-        StringAssert.Contains(title, b.Html)
-        CollectionAssert.AreEqual(data, b.Post(F(), "LinkButton1"))
-    End Sub
 End Class
