@@ -4,43 +4,19 @@
 ' each modal form the program opens gets its step from a timer once it shows, and message boxes are answered Yes.
 <TestFixture>
 Public Class PapersTests
-    Private Shared ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "papers-" & Guid.NewGuid().ToString("N"))
-    Private WithEvents Driver As New Windows.Forms.Timer With {.Interval = 100}
+    Inherits LocalBankTests
     Private ReadOnly Steps As New List(Of KeyValuePair(Of String, Action(Of Form)))
 
     <OneTimeSetUp>
-    Public Sub MakeBank()
-        Directory.CreateDirectory(Path.Combine(Dir, "DATA"))
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../001_ixlelix/src/DATA/schema.sql"), Path.Combine(Dir, "DATA/schema.sql"))
+    Public Sub SeedBank()
         LogInLocalMode()
         Sql("INSERT INTO TS (科目,题型) VALUES ('数学科','选择题')")
         Sql("INSERT INTO 考试类型 (考试级别) VALUES ('期中考试')")
     End Sub
 
-    <OneTimeTearDown>
-    Public Sub RemoveBank()
-        Directory.Delete(Dir, True)
-    End Sub
-
-    <SetUp>
-    Public Sub LogInLocalMode()
-        ' As frmLogin.cmdLogin_Click sets them for the bank 数学题库, with Dir as Application.StartupPath.
-        ixlelix.Module1.MY_KIM_CONS_NAME = "数学题库"
-        ixlelix.Module1.MY_KIM_CONS = Mid("数学题库", 1, 2) + "科"
-        ixlelix.Module1.SQLDATACONNSTRING = "Data Source=.\SQLEXPRESS;AttachDbFilename=" & Dir & "\DATA\" & "数学题库" & ".MDF;Integrated Security=True;Connect Timeout=130;User Instance=True"
-        ixlelix.Module1.LINQTOSQLDATACONNSTRING = ixlelix.Module1.SQLDATACONNSTRING
-        ixlelix.Module1.WEBSERVERorSQLSERVER = False
-        ixlelix.Module1.WEBSERVERorSQLSERVER_SCE = True
-        Driver.Start()
-    End Sub
-
     <TearDown>
-    Public Sub CloseForms()
-        Driver.Stop()
+    Public Sub ClearSteps()
         Steps.Clear()
-        For Each form In Application.OpenForms.Cast(Of Form).ToList()
-            form.Dispose()
-        Next
     End Sub
 
     ''' <summary>
@@ -59,14 +35,6 @@ Public Class PapersTests
         Next
     End Sub
 
-    Private Shared Sub Sql(ByVal statement As String)
-        Assert.IsTrue(ixlelix.Module1.INSERTTABLE(statement, ixlelix.Module1.SQLDATACONNSTRING))
-    End Sub
-
-    Private Shared Function Rows(ByVal sql As String) As DataRowCollection
-        Return ixlelix.Module1.READTABLE(sql, ixlelix.Module1.SQLDATACONNSTRING).Rows
-    End Function
-
     ''' <summary>
     ''' A new grade with one chapter and unit, as MY_NEJ, MY_KIM and MY_KIMJX store them, and questions 选择题1..n
     ''' there, as the bank holds them; gives the grade.
@@ -80,14 +48,6 @@ Public Class PapersTests
             Sql("INSERT INTO TQ (科目,年级,章节,单元,题目类型,题目号码,题目难度,题目信度,题目效度,用题次数) VALUES ('数学科','" & grade & "','" & chapter & "','" & unit & "','选择题'," & n & ",'容易题',0.8,0.9,0)")
         Next
         Return grade
-    End Function
-
-    Private Shared Function Open(ByVal name As String) As Form
-        Return Activator.CreateInstance(Type.GetType("ixlelix." & name & ", ixlelix"), True)
-    End Function
-
-    Private Shared Function Find(Of T As Control)(ByVal form As Form, ByVal name As String) As T
-        Return form.Controls.Find(name, True)(0)
     End Function
 
     ''' <summary>

@@ -4,43 +4,15 @@
 ' driven through their controls and handlers as a user drives them; their message boxes are answered Yes.
 <TestFixture>
 Public Class QuestionsDrawingTests
-    Private Shared ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "questions-" & Guid.NewGuid().ToString("N"))
-    Private WithEvents Answerer As New Windows.Forms.Timer With {.Interval = 100}
+    Inherits LocalBankTests
 
     <OneTimeSetUp>
-    Public Sub MakeBank()
-        Directory.CreateDirectory(Path.Combine(Dir, "DATA"))
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../001_ixlelix/src/DATA/schema.sql"), Path.Combine(Dir, "DATA/schema.sql"))
+    Public Sub SeedBank()
         LogInLocalMode()
-        Assert.IsTrue(ixlelix.Module1.INSERTTABLE("INSERT INTO TS (科目,题型) VALUES ('数学科','选择题')", ixlelix.Module1.SQLDATACONNSTRING))
+        Sql("INSERT INTO TS (科目,题型) VALUES ('数学科','选择题')")
     End Sub
 
-    <OneTimeTearDown>
-    Public Sub RemoveBank()
-        Directory.Delete(Dir, True)
-    End Sub
-
-    <SetUp>
-    Public Sub LogInLocalMode()
-        ' As frmLogin.cmdLogin_Click sets them for the bank 数学题库, with Dir as Application.StartupPath.
-        ixlelix.Module1.MY_KIM_CONS_NAME = "数学题库"
-        ixlelix.Module1.MY_KIM_CONS = Mid("数学题库", 1, 2) + "科"
-        ixlelix.Module1.SQLDATACONNSTRING = "Data Source=.\SQLEXPRESS;AttachDbFilename=" & Dir & "\DATA\" & "数学题库" & ".MDF;Integrated Security=True;Connect Timeout=130;User Instance=True"
-        ixlelix.Module1.LINQTOSQLDATACONNSTRING = ixlelix.Module1.SQLDATACONNSTRING
-        ixlelix.Module1.WEBSERVERorSQLSERVER = False
-        ixlelix.Module1.WEBSERVERorSQLSERVER_SCE = True
-        Answerer.Start()
-    End Sub
-
-    <TearDown>
-    Public Sub CloseForms()
-        Answerer.Stop()
-        For Each form In Application.OpenForms.Cast(Of Form).ToList()
-            form.Dispose()
-        Next
-    End Sub
-
-    Private Sub AnswerYes() Handles Answerer.Tick
+    Private Sub AnswerYes() Handles Driver.Tick
         For Each form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
             form.DialogResult = DialogResult.Yes
         Next
@@ -52,28 +24,24 @@ Public Class QuestionsDrawingTests
     Private Shared Function NewGrade() As String
         Dim grade = "年级" & Guid.NewGuid().ToString("N").Substring(0, 6)
         For Each statement In {"INSERT INTO NEJ (科目,年级)VALUES ('数学科','" & grade & "')", "INSERT INTO KM (科目,年级,章节) VALUES ('数学科','" & grade & "','第一章')", "INSERT INTO KIMJX (科目,年级,章节,单元) VALUES ('数学科','" & grade & "','第一章','第一单元')"}
-            Assert.IsTrue(ixlelix.Module1.INSERTTABLE(statement, ixlelix.Module1.SQLDATACONNSTRING))
+            Sql(statement)
         Next
         Return grade
     End Function
 
-    Private Shared Function Open(ByVal name As String) As Form
-        Open = Activator.CreateInstance(Type.GetType("ixlelix." & name & ", ixlelix"), True)
-        Open.Show()
-    End Function
-
-    Private Shared Function Find(Of T As Control)(ByVal form As Form, ByVal name As String) As T
-        Return form.Controls.Find(name, True)(0)
+    Private Shared Function OpenShown(ByVal name As String) As Form
+        OpenShown = Open(name)
+        OpenShown.Show()
     End Function
 
     Private Shared Function Id(ByVal sql As String) As Integer
-        Return ixlelix.Module1.READTABLE(sql, ixlelix.Module1.SQLDATACONNSTRING).Rows(0)("ID")
+        Return Rows(sql)(0)("ID")
     End Function
 
     <Test>
     Public Sub QuestionSavedInMY_TQReadsBackInMY_TQ_JXLXAndMY_TQsha()
         Dim grade = NewGrade()
-        Dim tq = Open("MY_TQ")
+        Dim tq = OpenShown("MY_TQ")
         Find(Of ComboBox)(tq, "CoBKIM").SelectedItem = grade
         Find(Of Button)(tq, "MY_ADD").PerformClick()
         ' Chinese, and × and ² (two-digit escapes) followed by letters that read as hex digits.
@@ -83,14 +51,14 @@ Public Class QuestionsDrawingTests
         Find(Of Button)(tq, "MY_SAVE").PerformClick()
         Dim key = "tree_id" & Str(Id("SELECT ID FROM TQ WHERE 年级='" & grade & "' AND 题目号码=1"))
 
-        Dim demo = Open("MY_TQ_JXLX")
+        Dim demo = OpenShown("MY_TQ_JXLX")
         Find(Of ComboBox)(demo, "CoBKIM").SelectedItem = grade
         Dim tree = Find(Of TreeView)(demo, "TreeView1")
         tree.SelectedNode = tree.Nodes.Find(key, True)(0)
         Assert.AreEqual(question, Find(Of RichTextBox)(demo, "MY_LYSH").Text.TrimEnd())
         Assert.AreEqual("答：2", Find(Of RichTextBox)(demo, "MY_TAOW").Text.TrimEnd())
 
-        Dim papers = Open("MY_TQsha")
+        Dim papers = OpenShown("MY_TQsha")
         Find(Of ComboBox)(papers, "ComboBox1").SelectedItem = grade
         Dim bank = Find(Of TreeView)(papers, "TreeView2")
         bank.SelectedNode = bank.Nodes.Find(key, True)(0)
@@ -102,7 +70,7 @@ Public Class QuestionsDrawingTests
         Dim grade = NewGrade()
         Assert.IsTrue(ixlelix.Module1.INSERTTABLE("INSERT INTO TQ (科目,年级,章节,单元,题目类型,题目号码) VALUES ('数学科','" & grade & "','第一章','第一单元','选择题',1)", ixlelix.Module1.SQLDATACONNSTRING))
         Dim key = "tree_id" & Str(Id("SELECT ID FROM TQ WHERE 年级='" & grade & "'"))
-        Dim plan = Open("MY_JX")
+        Dim plan = OpenShown("MY_JX")
         Find(Of ComboBox)(plan, "CoBKIM").SelectedItem = grade
         Find(Of Button)(plan, "MY_ADD").PerformClick()
         Find(Of TextBox)(plan, "MY_LECH").Text = "有理数的加法"
@@ -111,13 +79,13 @@ Public Class QuestionsDrawingTests
         Dim lesson = Id("SELECT ID FROM JX WHERE 年级='" & grade & "' AND 课题名称='有理数的加法'")
         ' The rebuilt tree reselects the new plan, which makes it the lesson of 习题演示.
         Assert.AreEqual(lesson, ixlelix.Module1.MYLOCAJXTQID)
-        Dim again = Open("MY_JX")
+        Dim again = OpenShown("MY_JX")
         Find(Of ComboBox)(again, "CoBKIM").SelectedItem = grade
         Dim plans = Find(Of TreeView)(again, "TreeView1")
         plans.SelectedNode = plans.Nodes.Find("tree_id" & Str(lesson), True)(0)
         Assert.AreEqual("例：3+(-2)=1，温差5℃", Find(Of RichTextBox)(again, "MY_LYSH").Text.TrimEnd())
 
-        Dim demo = Open("MY_TQ_JXLX")
+        Dim demo = OpenShown("MY_TQ_JXLX")
         Find(Of ComboBox)(demo, "CoBKIM").SelectedItem = grade
         Dim leaf = Find(Of TreeView)(demo, "TreeView1").Nodes.Find(key, True)(0)
         Assert.IsFalse(leaf.Checked)
@@ -125,7 +93,7 @@ Public Class QuestionsDrawingTests
         demo.GetType().GetMethod("TreeView1_AfterCheck", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(demo, {leaf.TreeView, New TreeViewEventArgs(leaf, TreeViewAction.ByMouse)})
         demo.Dispose()
 
-        demo = Open("MY_TQ_JXLX")
+        demo = OpenShown("MY_TQ_JXLX")
         Find(Of ComboBox)(demo, "CoBKIM").SelectedItem = grade
         Assert.IsTrue(Find(Of TreeView)(demo, "TreeView1").Nodes.Find(key, True)(0).Checked)
         Assert.AreEqual("配套习题检索： 已选(1)题", Find(Of Label)(demo, "Label1").Text)

@@ -4,41 +4,9 @@
 ' Message boxes of forms opened here are answered Yes by a timer.
 <TestFixture>
 Public Class StartTests
-    Private Shared ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "start-" & Guid.NewGuid().ToString("N"))
-    Private WithEvents Driver As New Windows.Forms.Timer With {.Interval = 100}
+    Inherits LocalBankTests
     Private ReadOnly Seen As New List(Of String)
     Private OnMain As Action(Of Form)
-
-    <OneTimeSetUp>
-    Public Sub MakeBank()
-        Directory.CreateDirectory(Path.Combine(Dir, "DATA"))
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../001_ixlelix/src/DATA/schema.sql"), Path.Combine(Dir, "DATA/schema.sql"))
-    End Sub
-
-    <OneTimeTearDown>
-    Public Sub RemoveBank()
-        Directory.Delete(Dir, True)
-    End Sub
-
-    <SetUp>
-    Public Sub LogInLocalMode()
-        ' As frmLogin.cmdLogin_Click sets them for 本机SQL2005数据库 and the bank 数学题库, with Dir as Application.StartupPath.
-        ixlelix.Module1.MY_KIM_CONS_NAME = "数学题库"
-        ixlelix.Module1.MY_KIM_CONS = Mid("数学题库", 1, 2) + "科"
-        ixlelix.Module1.SQLDATACONNSTRING = "Data Source=.\SQLEXPRESS;AttachDbFilename=" & Dir & "\DATA\" & "数学题库" & ".MDF;Integrated Security=True;Connect Timeout=130;User Instance=True"
-        ixlelix.Module1.LINQTOSQLDATACONNSTRING = ixlelix.Module1.SQLDATACONNSTRING
-        ixlelix.Module1.WEBSERVERorSQLSERVER = False
-        ixlelix.Module1.WEBSERVERorSQLSERVER_SCE = True
-        Driver.Start()
-    End Sub
-
-    <TearDown>
-    Public Sub CloseForms()
-        Driver.Stop()
-        For Each form In Application.OpenForms.Cast(Of Form).ToList()
-            form.Dispose()
-        Next
-    End Sub
 
     ''' <summary>Notes each form that shows, answers message boxes Yes, closes MY_KIM and hands MY_MAIN to OnMain.</summary>
     Private Sub Drive() Handles Driver.Tick
@@ -56,16 +24,8 @@ Public Class StartTests
         Next
     End Sub
 
-    Private Shared Function Open(ByVal name As String) As Form
-        Return Activator.CreateInstance(Type.GetType("ixlelix." & name & ", ixlelix"), True)
-    End Function
-
     Private Shared Function Member(ByVal form As Form, ByVal name As String) As Object
         Return form.GetType().GetProperty(name).GetValue(form)
-    End Function
-
-    Private Shared Function Rows(ByVal sql As String) As DataRowCollection
-        Return ixlelix.Module1.READTABLE(sql, ixlelix.Module1.SQLDATACONNSTRING).Rows
     End Function
 
     ''' <summary>Starts the copied program as a user would, in its folder, on the tests' display.</summary>
