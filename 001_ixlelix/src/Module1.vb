@@ -148,12 +148,19 @@ Public Module Module1
     End Function
 
     ''' <summary>
-    ''' The box's RTF with each character above U+00FF written as \uN?: Mono's RichTextBox writes it as \' and four
-    ''' hex digits, which RTF readers (Mono's own too) take as one byte and two letters. Only escapes whose
-    ''' character is in the box's text are taken, so a two-digit escape followed by letters stays.
+    ''' The box's RTF with each character above U+00FF written as \uN?: Mono's RichTextBox writes it as \' and its hex
+    ''' code without leading zeros (three digits up to U+0FFF, four above), which RTF readers (Mono's own too) take as
+    ''' one byte and letters. Only escapes whose character is in the box's text are taken, four digits before three, so
+    ''' a two-digit escape followed by letters stays, and so does the letter after a three-digit one (\'3C0a is πa).
     ''' </summary>
     Public Function RtfUnicode(ByVal box As RichTextBox) As String
-        Return System.Text.RegularExpressions.Regex.Replace(box.Rtf, "\\'([0-9A-Fa-f]{4})", Function(m As System.Text.RegularExpressions.Match) If(Convert.ToInt32(m.Groups(1).Value, 16) > 255 AndAlso box.Text.Contains(ChrW(Convert.ToInt32(m.Groups(1).Value, 16))), "\u" & Convert.ToInt32(m.Groups(1).Value, 16) & "?", m.Value))
+        Return System.Text.RegularExpressions.Regex.Replace(box.Rtf, "\\'([0-9A-Fa-f]{3,4})", Function(m As System.Text.RegularExpressions.Match)
+            For n As Integer = m.Groups(1).Length To 3 Step -1
+                Dim c As Integer = Convert.ToInt32(m.Groups(1).Value.Substring(0, n), 16)
+                If c > 255 AndAlso box.Text.Contains(ChrW(c)) Then Return "\u" & c & "?" & m.Groups(1).Value.Substring(n)
+            Next
+            Return m.Value
+        End Function)
     End Function
 
     ''' <summary>

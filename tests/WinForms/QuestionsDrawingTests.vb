@@ -44,19 +44,21 @@ Public Class QuestionsDrawingTests
         Dim tq = OpenShown("MY_TQ")
         Find(Of ComboBox)(tq, "CoBKIM").SelectedItem = grade
         Find(Of Button)(tq, "MY_ADD").PerformClick()
-        ' Chinese, and × and ² (two-digit escapes) followed by letters that read as hex digits.
-        Dim question = "计算：(-3)+5=？ 5×ab，3²cd，25℃"
+        ' Chinese, × and ² (two-digit escapes) followed by letters that read as hex digits, π and α (three-digit escapes).
+        Dim question = "计算：(-3)+5=？ 5×ab，3²cd，25℃，πr²，∠α=30°"
         Find(Of RichTextBox)(tq, "MY_LYSH").Text = question
-        Find(Of RichTextBox)(tq, "MY_TAOW").Text = "答：2"
+        Find(Of RichTextBox)(tq, "MY_TAOW").Text = "答：πr²"
         Find(Of Button)(tq, "MY_SAVE").PerformClick()
         Dim key = "tree_id" & Str(Id("SELECT ID FROM TQ WHERE 年级='" & grade & "' AND 题目号码=1"))
 
-        Dim demo = OpenShown("MY_TQ_JXLX")
-        Find(Of ComboBox)(demo, "CoBKIM").SelectedItem = grade
-        Dim tree = Find(Of TreeView)(demo, "TreeView1")
-        tree.SelectedNode = tree.Nodes.Find(key, True)(0)
-        Assert.AreEqual(question, Find(Of RichTextBox)(demo, "MY_LYSH").Text.TrimEnd())
-        Assert.AreEqual("答：2", Find(Of RichTextBox)(demo, "MY_TAOW").Text.TrimEnd())
+        For Each reader In {"MY_TQ", "MY_TQ_JXLX"}
+            Dim demo = OpenShown(reader)
+            Find(Of ComboBox)(demo, "CoBKIM").SelectedItem = grade
+            Dim tree = Find(Of TreeView)(demo, "TreeView1")
+            tree.SelectedNode = tree.Nodes.Find(key, True)(0)
+            Assert.AreEqual(question, Find(Of RichTextBox)(demo, "MY_LYSH").Text.TrimEnd(), reader)
+            Assert.AreEqual("答：πr²", Find(Of RichTextBox)(demo, "MY_TAOW").Text.TrimEnd(), reader)
+        Next
 
         Dim papers = OpenShown("MY_TQsha")
         Find(Of ComboBox)(papers, "ComboBox1").SelectedItem = grade
@@ -74,7 +76,7 @@ Public Class QuestionsDrawingTests
         Find(Of ComboBox)(plan, "CoBKIM").SelectedItem = grade
         Find(Of Button)(plan, "MY_ADD").PerformClick()
         Find(Of TextBox)(plan, "MY_LECH").Text = "有理数的加法"
-        Find(Of RichTextBox)(plan, "MY_LYSH").Text = "例：3+(-2)=1，温差5℃"
+        Find(Of RichTextBox)(plan, "MY_LYSH").Text = "例：3+(-2)=1，温差5℃，πa"
         Find(Of Button)(plan, "MY_SAVE").PerformClick()
         Dim lesson = Id("SELECT ID FROM JX WHERE 年级='" & grade & "' AND 课题名称='有理数的加法'")
         ' The rebuilt tree reselects the new plan, which makes it the lesson of 习题演示.
@@ -83,7 +85,7 @@ Public Class QuestionsDrawingTests
         Find(Of ComboBox)(again, "CoBKIM").SelectedItem = grade
         Dim plans = Find(Of TreeView)(again, "TreeView1")
         plans.SelectedNode = plans.Nodes.Find("tree_id" & Str(lesson), True)(0)
-        Assert.AreEqual("例：3+(-2)=1，温差5℃", Find(Of RichTextBox)(again, "MY_LYSH").Text.TrimEnd())
+        Assert.AreEqual("例：3+(-2)=1，温差5℃，πa", Find(Of RichTextBox)(again, "MY_LYSH").Text.TrimEnd())
 
         Dim demo = OpenShown("MY_TQ_JXLX")
         Find(Of ComboBox)(demo, "CoBKIM").SelectedItem = grade
