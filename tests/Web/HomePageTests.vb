@@ -27,10 +27,11 @@ Public Class HomePageTests
             Return Html
         End Function
 
-        ' Posts the form as a browser does (multipart, an empty part for each file box).
+        ' Posts the page's first form as a browser does (its own hidden fields and action, multipart, an empty part for each file box).
         Public Function Post(ParamArray fields As String()) As String
             Dim all As New Dictionary(Of String, String)
-            For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(Html, "<input[^>]*type=""hidden""[^>]*>")
+            Dim form = Text.RegularExpressions.Regex.Match(Html, "<form[^>]*>.*?</form>", Text.RegularExpressions.RegexOptions.Singleline).Value
+            For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(form, "<input[^>]*type=""hidden""[^>]*>")
                 all(Attr(m.Value, "name")) = Attr(m.Value, "value")
             Next
             For i = 0 To fields.Length - 1 Step 2 : all(fields(i)) = fields(i + 1) : Next
@@ -38,11 +39,11 @@ Public Class HomePageTests
             For Each f In all
                 body.Append("--b" & vbCrLf & "Content-Disposition: form-data; name=""" & f.Key & """" & vbCrLf & vbCrLf & f.Value & vbCrLf)
             Next
-            For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(Html, "<input[^>]*type=""file""[^>]*>")
+            For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(form, "<input[^>]*type=""file""[^>]*>")
                 body.Append("--b" & vbCrLf & "Content-Disposition: form-data; name=""" & Attr(m.Value, "name") & """; filename=""""" & vbCrLf & "Content-Type: application/octet-stream" & vbCrLf & vbCrLf & vbCrLf)
             Next
             body.Append("--b--" & vbCrLf)
-            Dim action = Attr(Text.RegularExpressions.Regex.Match(Html, "<form[^>]*>").Value, "action")
+            Dim action = Attr(Text.RegularExpressions.Regex.Match(form, "<form[^>]*>").Value, "action")
             Return Open(action, Text.Encoding.UTF8.GetBytes(body.ToString()), "multipart/form-data; boundary=b")
         End Function
 

@@ -28,16 +28,17 @@ Partial Public Class PublicPagesTests
             End Using
         End Function
 
-        ' Posts the page's form: its hidden fields, the given fields, an optional file field (name, file name, type, bytes).
+        ' Posts the page's first form: its hidden fields, the given fields, an optional file field (name, file name, type, bytes).
         Public Function Post(fields As Dictionary(Of String, String), Optional target As String = "", Optional file As Tuple(Of String, String, String, Byte()) = Nothing) As Byte()
             Dim all As New Dictionary(Of String, String)
-            For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(Html, "<input[^>]*type=""hidden""[^>]*>")
+            Dim form = Text.RegularExpressions.Regex.Match(Html, "<form[^>]*>.*?</form>", Text.RegularExpressions.RegexOptions.Singleline).Value
+            For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(form, "<input[^>]*type=""hidden""[^>]*>")
                 all(Attr(m.Value, "name")) = Attr(m.Value, "value")
             Next
             all("__EVENTTARGET") = target
             all("__EVENTARGUMENT") = ""
             For Each kv In fields : all(kv.Key) = kv.Value : Next
-            Dim action = Attr(Text.RegularExpressions.Regex.Match(Html, "<form[^>]*>").Value, "action")
+            Dim action = Attr(Text.RegularExpressions.Regex.Match(form, "<form[^>]*>").Value, "action")
             Dim boundary = "----b" & Guid.NewGuid().ToString("N")
             Dim ms As New MemoryStream
             Dim put = Sub(s As String)
