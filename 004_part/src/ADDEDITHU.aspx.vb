@@ -8,6 +8,7 @@ Public Class ADDEDITHU
     Protected WithEvents HUTEXT1, HUTEXT2, HUTEXT3, HUTEXT4, HUTEXT5, HUTEXT6, HUTEXT7, HUTEXT8, HUTEXT9, HUTEXT10, HUTEXT11 As TextBox
     Protected WithEvents HUTEXT12, HUTEXT13, HUTEXT14, hutext15, HUTEXT16, HUTEXT17, HUTEXT18, HUTEXT19, HUTEXT20, HUTEXT21 As TextBox
     Protected WithEvents hubList1 As RadioButtonList
+    Protected WithEvents File1 As HtmlInputFile
     Protected WithEvents Button1, Button2, Button3 As Button
     Protected WithEvents LinkButton1 As LinkButton
     Protected WithEvents ltlAlert As Literal
@@ -135,6 +136,13 @@ Public Class ADDEDITHU
             r.变动去向 = Trim(HUTEXT13.Text)
             r.变动原因 = HUList5.SelectedValue
             r.备注 = Trim(HUTEXT21.Text)
+            ' The photo changes only when a file is chosen, so an edit without one keeps the stored photo.
+            If File1.PostedFile IsNot Nothing AndAlso File1.PostedFile.ContentLength > 0 Then
+                r.相片 = getbytearrayfromfilefield(File1)
+                r.相片格式 = filefideldtype(File1)
+                r.相片长度 = filefideldlength(File1)
+                r.相片名称 = filefideldfilename(File1)
+            End If
             db.SubmitChanges()
             db.Dispose()
             MYALLMsgBox(IIf(sender Is Button1, "数据新增成功", "数据编辑成功"))

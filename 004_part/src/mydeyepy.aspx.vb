@@ -105,6 +105,7 @@ Public Class mydeyepy
         KEEP_USER_CLASS()
         Session("HU_LOAD_NAME") = ""
         Session("HU_JXTX") = Session("PBX_XRY") + Session("csl") + Session("nejl") + Session("pbjl") + Session("HU_LOAD_NAME") + "学生奖励与处分录入表"
+        On Error GoTo 0
         Server.Transfer("MYDEYEPY2.aspx")
 
     End Sub

@@ -2,13 +2,13 @@
 <html>
 <head><meta http-equiv="Content-Type" content="text/html; charset=utf-8" /><title>学籍录入编辑</title></head>
 <body>
-<form id="Form1" runat="server">
+<form id="Form1" runat="server" enctype="multipart/form-data">
 <h3>学籍录入编辑</h3>
 <p>年级 <asp:DropDownList ID="DropDownList1" runat="server" AutoPostBack="True" />
 班级 <asp:DropDownList ID="DropDownList2" runat="server" AutoPostBack="True" />
 <asp:LinkButton ID="LinkButton1" runat="server" Text="返回主菜单" /></p>
 <table>
-<tr><td rowspan="14" valign="top"><asp:ListBox ID="ListBox1" runat="server" AutoPostBack="True" Rows="24" /></td>
+<tr><td rowspan="15" valign="top"><asp:ListBox ID="ListBox1" runat="server" AutoPostBack="True" Rows="24" /></td>
 <td>学号</td><td><asp:TextBox ID="HUTEXT1" runat="server" /></td>
 <td>密码</td><td><asp:TextBox ID="HUTEXT17" runat="server" /></td></tr>
 <tr><td>姓名</td><td><asp:TextBox ID="HUTEXT3" runat="server" /></td>
@@ -42,6 +42,7 @@
 <td>变动原因</td><td><asp:DropDownList ID="HUList5" runat="server">
   <asp:ListItem></asp:ListItem><asp:ListItem>转学</asp:ListItem><asp:ListItem>病休</asp:ListItem><asp:ListItem>退学</asp:ListItem><asp:ListItem>其他</asp:ListItem></asp:DropDownList></td></tr>
 <tr><td>备注</td><td colspan="3"><asp:TextBox ID="HUTEXT21" runat="server" Columns="60" /></td></tr>
+<tr><td>相片</td><td colspan="3"><input id="File1" type="file" runat="server" /></td></tr>
 </table>
 <p><asp:Button ID="Button1" runat="server" Text="新增" />
 <asp:Button ID="Button2" runat="server" Text="修改" />

@@ -15,14 +15,13 @@ Partial Public Class JiaowuPagesTests
         Public Url As Uri = SiteUrl
         Public Html As String = ""
 
-        Public Sub Open(url As String, Optional body As String = Nothing)
+        Public Sub Open(url As String, Optional body As Byte() = Nothing, Optional type As String = Nothing)
             Dim req = CType(Net.WebRequest.Create(New Uri(Me.Url, url)), Net.HttpWebRequest)
             req.CookieContainer = Jar
             If body IsNot Nothing Then
                 req.Method = "POST"
-                req.ContentType = "application/x-www-form-urlencoded"
-                Dim b = Text.Encoding.UTF8.GetBytes(body)
-                Using s = req.GetRequestStream() : s.Write(b, 0, b.Length) : End Using
+                req.ContentType = type
+                Using s = req.GetRequestStream() : s.Write(body, 0, body.Length) : End Using
             End If
             Try
                 Using resp = req.GetResponse(), r As New StreamReader(resp.GetResponseStream(), Text.Encoding.UTF8)
@@ -37,8 +36,9 @@ Partial Public Class JiaowuPagesTests
         End Sub
 
         ' Posts the (first) form with its fields as shown (text, checked boxes, selected options), the
-        ' given ones changed; a button is given as its name with value Nothing (its caption is sent).
-        Public Sub Post(Optional target As String = "", Optional fields As Dictionary(Of String, String) = Nothing)
+        ' given ones changed; a button is given as its name with value Nothing (its caption is sent). With a file
+        ' (name and bytes) it goes multipart, the file as File1, as a browser posts a form with a file box.
+        Public Sub Post(Optional target As String = "", Optional fields As Dictionary(Of String, String) = Nothing, Optional fileName As String = Nothing, Optional data As Byte() = Nothing)
             Dim all As New Dictionary(Of String, String)
             Dim form = Rx(Html, "<form[^>]*>.*?</form>")(0).Value
             For Each m As Text.RegularExpressions.Match In Rx(form, "<input[^>]*>")
@@ -65,7 +65,20 @@ Partial Public Class JiaowuPagesTests
                 Next
             End If
             Dim action = Attr(Text.RegularExpressions.Regex.Match(form, "<form[^>]*>").Value, "action")
-            Open(action, String.Join("&", all.Select(Function(kv) Uri.EscapeDataString(kv.Key) & "=" & Uri.EscapeDataString(kv.Value))))
+            If fileName Is Nothing Then
+                Open(action, Text.Encoding.UTF8.GetBytes(String.Join("&", all.Select(Function(kv) Uri.EscapeDataString(kv.Key) & "=" & Uri.EscapeDataString(kv.Value)))), "application/x-www-form-urlencoded")
+                Exit Sub
+            End If
+            Dim boundary = "----" & Tag()
+            Dim ms As New MemoryStream
+            Dim put = Sub(x As Byte()) ms.Write(x, 0, x.Length)
+            For Each kv In all
+                put(Text.Encoding.UTF8.GetBytes("--" & boundary & vbCrLf & "Content-Disposition: form-data; name=""" & kv.Key & """" & vbCrLf & vbCrLf & kv.Value & vbCrLf))
+            Next
+            put(Text.Encoding.UTF8.GetBytes("--" & boundary & vbCrLf & "Content-Disposition: form-data; name=""File1""; filename=""" & fileName & """" & vbCrLf & "Content-Type: application/octet-stream" & vbCrLf & vbCrLf))
+            put(data)
+            put(Text.Encoding.UTF8.GetBytes(vbCrLf & "--" & boundary & "--" & vbCrLf))
+            Open(action, ms.ToArray(), "multipart/form-data; boundary=" & boundary)
         End Sub
 
         ' The cells (trimmed text) of each table row of the page.

@@ -16,6 +16,7 @@ Partial Public Class JiaowuPagesTests
         Dim grade = NewClass(s & "1", "己" & s, "女")
         Dim b = Moral(grade, "Button2")
         StringAssert.Contains("学生奖励与处分录入表", b.Html)
+        Assert.AreEqual(1, Browser.Rx(b.Html, "<form").Count, "MYDEYEPY2 answered with more than its own page")
         b.Post("", F("DropDownList1", s & "1", "RadioButtonList1", "1", "TextBox2", "三好学生 " & s, "Button1", Nothing))
         StringAssert.Contains("数据新增成功", b.Html)
         b.Post("LinkButton2")
@@ -43,30 +44,5 @@ Partial Public Class JiaowuPagesTests
         b.Post("", F("Button1", Nothing))
         StringAssert.Contains("myprint()", b.Html)
         StringAssert.Contains("comment " & s, b.Html)
-    End Sub
-
-    <Test>
-    Public Sub ClassPhotoWallShowsTheStudentsPhotos()
-        Dim s = Tag()
-        Dim grade = NewClass(s & "1", "壬" & s, "女")
-        Dim photo = Text.Encoding.ASCII.GetBytes("PNG photo " & s)
-        Using conn As New SqlClient.SqlConnection(Db), cmd As New SqlClient.SqlCommand("UPDATE HU SET 相片=@p,相片长度=@n,相片格式='image/png',相片名称='p.png' WHERE 学号=@no", conn)
-            cmd.Parameters.AddWithValue("@p", photo)
-            cmd.Parameters.AddWithValue("@n", photo.Length)
-            cmd.Parameters.AddWithValue("@no", s & "1")
-            conn.Open()
-            Assert.AreEqual(1, cmd.ExecuteNonQuery())
-        End Using
-        Dim b = Login()
-        b.Post("LinkButton5")
-        b.Post("", F("DropDownList1", grade, "DropDownList2", "(1)", "Button4", Nothing))
-        Dim slot = Browser.Rx(b.Html, "src=""([^""]*IMAGELIST\d+\.ASPX)""(?:(?!src=).)*?壬" & s)
-        Assert.AreEqual(1, slot.Count, "no photo of the student")
-        Dim req = CType(Net.WebRequest.Create(New Uri(b.Url, slot(0).Groups(1).Value)), Net.HttpWebRequest)
-        req.CookieContainer = b.Jar
-        Using resp = req.GetResponse(), m As New MemoryStream
-            resp.GetResponseStream().CopyTo(m)
-            CollectionAssert.AreEqual(photo, m.ToArray())
-        End Using
     End Sub
 End Class

@@ -1,6 +1,6 @@
 ' Student and graduate records (issue 16, items 1 and 3): ADDEDITHU, ADDEDITLJS, MYLJSLIST, JWGLHUSJBY,
-' each entry seen by the reader the issue names (MYHULIST, INDEXWEB's student and graduate logins,
-' listdataLJSNEW3).
+' each entry seen by the reader the issue names (MYHULIST and its photo wall HUIMAGE, INDEXWEB's student and
+' graduate logins, listdataLJSNEW3).
 Partial Public Class JiaowuPagesTests
 
     ' A student's (在校生) or graduate's (毕业生) login on INDEXWEB in class (1) of the grade.
@@ -28,12 +28,12 @@ Partial Public Class JiaowuPagesTests
         b.Post("", F("HUTEXT3", "甲" & s, "Button1", Nothing))
         StringAssert.Contains("请录入学号和姓名", b.Html)
         For Each st In {"1甲", "2乙"}
-            b.Post("", F("HUTEXT1", s & st(0), "HUTEXT3", st(1) & s, "HUTEXT17", "pw" & st(0), "Button1", Nothing))
+            b.Post("", F("HUTEXT1", s & st(0), "HUTEXT3", st(1) & s, "HUTEXT17", "pw" & st(0), "Button1", Nothing), "p.png", Photo)
             StringAssert.Contains("数据新增成功", b.Html)
         Next
         b.Post("ListBox1", F("ListBox1", Listed(b, s & "1")))
         StringAssert.Contains("value=""甲" & s & """", b.Html)
-        b.Post("", F("HUTEXT3", "丙" & s, "Button2", Nothing))
+        b.Post("", F("HUTEXT3", "丙" & s, "Button2", Nothing), "", New Byte() {})
         StringAssert.Contains("数据编辑成功", b.Html)
         b.Post("ListBox1", F("ListBox1", Listed(b, s & "2")))
         b.Post("", F("Button3", Nothing))
@@ -44,6 +44,15 @@ Partial Public Class JiaowuPagesTests
         Dim names = b.Rows().Select(Function(r) String.Join(",", r)).ToList()
         Assert.IsTrue(names.Any(Function(r) r.Contains("丙" & s)), "edited student not listed")
         Assert.IsFalse(names.Any(Function(r) r.Contains("甲" & s) OrElse r.Contains("乙" & s)), "old name or deleted student listed")
+        ' The photo entered with the student, kept by the edit without a file, on the class photo wall (HUIMAGE).
+        b.Open("myhulist.aspx")
+        b.Post("", F("DropDownList1", grade, "DropDownList2", "(1)", "Button4", Nothing))
+        Dim slot = Browser.Rx(b.Html, "src=""([^""]*IMAGELIST\d+\.ASPX)""(?:(?!src=).)*?丙" & s)
+        Assert.AreEqual(1, slot.Count, "no photo of the student")
+        Using c As New Net.WebClient
+            c.Headers(Net.HttpRequestHeader.Cookie) = b.Jar.GetCookieHeader(SiteUrl)
+            CollectionAssert.AreEqual(Photo, c.DownloadData(New Uri(b.Url, slot(0).Groups(1).Value)))
+        End Using
         StringAssert.Contains("丙" & s & "学生学籍表", StudentLogin("在校生", "丙" & s, "pw1", grade).Html)
     End Sub
 

@@ -3,42 +3,12 @@
 Partial Public Class JiaowuPagesTests
     Private Shared ReadOnly Photo As Byte() = Convert.FromBase64String("iVBORw0KGgoAAAANSUhEUgAAAAEAAAABCAYAAAAfFcSJAAAADUlEQVR42mP8z8BQDwAEhQGAhKmMIQAAAABJRU5ErkJggg==")
 
-    ' Posts the page's form as a browser posts a form with a file field (multipart): its hidden fields,
-    ' these fields and the file as File1 (the Browser above posts no files).
-    Private Shared Sub PostFile(b As Browser, target As String, fields As Dictionary(Of String, String), fileName As String, data As Byte())
-        For Each m As Text.RegularExpressions.Match In Browser.Rx(b.Html, "<input[^>]*type=""hidden""[^>]*>")
-            If Not fields.ContainsKey(Browser.Attr(m.Value, "name")) Then fields(Browser.Attr(m.Value, "name")) = Browser.Attr(m.Value, "value")
-        Next
-        fields("__EVENTTARGET") = target
-        Dim boundary = "----" & Tag()
-        Dim ms As New MemoryStream
-        Dim put = Sub(s As String)
-                      Dim x = Text.Encoding.UTF8.GetBytes(s)
-                      ms.Write(x, 0, x.Length)
-                  End Sub
-        For Each kv In fields
-            put("--" & boundary & vbCrLf & "Content-Disposition: form-data; name=""" & kv.Key & """" & vbCrLf & vbCrLf & kv.Value & vbCrLf)
-        Next
-        put("--" & boundary & vbCrLf & "Content-Disposition: form-data; name=""File1""; filename=""" & fileName & """" & vbCrLf & "Content-Type: application/octet-stream" & vbCrLf & vbCrLf)
-        ms.Write(data, 0, data.Length)
-        put(vbCrLf & "--" & boundary & "--" & vbCrLf)
-        Dim req = CType(Net.WebRequest.Create(New Uri(b.Url, Browser.Attr(Browser.Rx(b.Html, "<form[^>]*>")(0).Value, "action"))), Net.HttpWebRequest)
-        req.CookieContainer = b.Jar
-        req.Method = "POST"
-        req.ContentType = "multipart/form-data; boundary=" & boundary
-        Using s = req.GetRequestStream() : ms.WriteTo(s) : End Using
-        Using resp = req.GetResponse(), r As New StreamReader(resp.GetResponseStream())
-            b.Url = resp.ResponseUri
-            b.Html = r.ReadToEnd()
-        End Using
-    End Sub
-
     <Test>
     Public Sub TeacherAddedWithPhotoShowsInTeacherGallery()
         Dim name = Tag()
         Dim b = Login()
         b.Post("Linkbutton17")
-        PostFile(b, "", F("TextBox1", name, "TextBox2", "语文组", "Button1", "新增"), "p.png", Photo)
+        b.Post("", F("TextBox1", name, "TextBox2", "语文组", "Button1", Nothing), "p.png", Photo)
         StringAssert.Contains("数据保存成功", b.Html)
         b.Open("INDEXWEB.ASPX")
         b.Post("Webmenu1$LinkButton3")
@@ -66,7 +36,7 @@ Partial Public Class JiaowuPagesTests
         Dim name = Tag()
         Dim b = Login()
         b.Post("Linkbutton18")
-        PostFile(b, "LinkButton1", F("TextBox1", name, "FreeTextBox1", "<p>计划 " & name & "</p>"), "plan.txt", Text.Encoding.UTF8.GetBytes("附件 " & name))
+        b.Post("LinkButton1", F("TextBox1", name, "FreeTextBox1", "<p>计划 " & name & "</p>"), "plan.txt", Text.Encoding.UTF8.GetBytes("附件 " & name))
         StringAssert.Contains("成功上传", b.Html)
         b.Post("Linkbutton2")
         b.Post("Linkbutton19")
