@@ -151,6 +151,16 @@ Partial Public Class JiaowuPagesTests
         Return b
     End Function
 
+    ' What the page's one picture slot (IMAGELISTn.ASPX) captioned with this text serves.
+    Private Shared Function SlotPicture(b As Browser, caption As String) As Byte()
+        Dim slot = Browser.Rx(b.Html, "src=""(IMAGELIST\d+\.ASPX)""(?:(?!src=).)*?" & caption)
+        Assert.AreEqual(1, slot.Count, "no picture slot for " & caption)
+        Using c As New Net.WebClient
+            c.Headers(Net.HttpRequestHeader.Cookie) = b.Jar.GetCookieHeader(SiteUrl)
+            Return c.DownloadData(New Uri(b.Url, slot(0).Groups(1).Value))
+        End Using
+    End Function
+
     <Test>
     Public Sub ScoreSheetCreatedFilledAndListedWithTotalsAndRanks()
         Dim s = Tag()

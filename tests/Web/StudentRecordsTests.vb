@@ -47,12 +47,7 @@ Partial Public Class JiaowuPagesTests
         ' The photo entered with the student, kept by the edit without a file, on the class photo wall (HUIMAGE).
         b.Open("myhulist.aspx")
         b.Post("", F("DropDownList1", grade, "DropDownList2", "(1)", "Button4", Nothing))
-        Dim slot = Browser.Rx(b.Html, "src=""([^""]*IMAGELIST\d+\.ASPX)""(?:(?!src=).)*?丙" & s)
-        Assert.AreEqual(1, slot.Count, "no photo of the student")
-        Using c As New Net.WebClient
-            c.Headers(Net.HttpRequestHeader.Cookie) = b.Jar.GetCookieHeader(SiteUrl)
-            CollectionAssert.AreEqual(Photo, c.DownloadData(New Uri(b.Url, slot(0).Groups(1).Value)))
-        End Using
+        CollectionAssert.AreEqual(Photo, SlotPicture(b, "丙" & s))
         StringAssert.Contains("丙" & s & "学生学籍表", StudentLogin("在校生", "丙" & s, "pw1", grade).Html)
     End Sub
 

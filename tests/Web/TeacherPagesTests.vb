@@ -13,12 +13,7 @@ Partial Public Class JiaowuPagesTests
         b.Open("INDEXWEB.ASPX")
         b.Post("Webmenu1$LinkButton3")
         b.Post("LinkButton4")
-        Dim slot = Browser.Rx(b.Html, "src=""(IMAGELIST\d+\.ASPX)""(?:(?!src=).)*?" & name & "\s+语文组")
-        Assert.AreEqual(1, slot.Count, "no gallery slot for " & name)
-        Using c As New Net.WebClient
-            c.Headers(Net.HttpRequestHeader.Cookie) = b.Jar.GetCookieHeader(SiteUrl)
-            CollectionAssert.AreEqual(Photo, c.DownloadData(New Uri(b.Url, slot(0).Groups(1).Value)))
-        End Using
+        CollectionAssert.AreEqual(Photo, SlotPicture(b, name & "\s+语文组"))
     End Sub
 
     <Test>
