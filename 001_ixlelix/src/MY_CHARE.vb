@@ -185,6 +185,7 @@ Friend Class MY_CHARE
         ' Calls the tab handler directly so the buttons get the symbols of the tab selected at
         ' start. The designer sets SelectedIndex = 0, so that is TabPage1's set.
         TabControl1_Click(TabControl1, New System.EventArgs())
+        AddHandler TabControl1.SelectedIndexChanged, AddressOf TabControl1_Click
     End Sub
 
     Private Sub TabControl1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.Click
