@@ -307,6 +307,7 @@ Friend Class MY_JX
                 ' is passed over by On Error Resume Next.
                 KEY_FIND_NODES = TreeView1.Nodes.Find(ID_STR_loca, True)
                 KM_KIM_KEY = KEY_FIND_NODES.First
+                id_str_loca_prev = ""
                 id_str_loca_prev = KM_KIM_KEY.PrevNode.Name
                 ID_STR_loca = Trim(id_str_loca_prev)
                 Text1.Text = ""
@@ -472,9 +473,9 @@ Friend Class MY_JX
         ProgressBar1.Value = 20
         adotq = READTABLE(my_sql, SQLDATACONNSTRING)
         If adotq.Rows.Count <> 0 Then
-            ID_STR_loca = "tree_id" & Str(adotq.Rows(0).Item("id"))
             CoBKIM.Text = Trim(adotq.Rows(0).Item("年级"))
             MY_ZHJA.Text = Trim(adotq.Rows(0).Item("章节"))
+            ID_STR_loca = "tree_id" & Str(adotq.Rows(0).Item("id"))
             ' The edit branch of MY_SAVE_Click updates by this ID. MY_EDIT is only enabled after a
             ' row was loaded, so 0 is not used for an update from the button flow.
             MYLOCAJXTQID = adotq.Rows(0).Item("id")
