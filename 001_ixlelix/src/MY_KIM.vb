@@ -229,7 +229,7 @@ Friend Class MY_KIM
 
                 If DELETABLE(my_sql, SQLDATACONNSTRING) Then
 
-                    cancel_ID = TreeView1.Nodes(ID_STR_loca).PrevNode.Name
+                    cancel_ID = TreeView1.Nodes.Find(ID_STR_loca, True)(0).PrevNode.Name
 
                     ID_STR_loca = Trim(cancel_ID)
 
@@ -369,9 +369,10 @@ Friend Class MY_KIM
 
         Dim selecttree As TreeNode = e.Node
 
-        ' On a grade node Parent is Nothing, the error is skipped and mynej keeps its previous
-        ' value, while kim takes the grade text.
+        ' On a grade node Parent is Nothing, the error is skipped and mynej stays empty,
+        ' while kim takes the grade text.
         On Error Resume Next
+        mynej = ""
         mynej = selecttree.Parent.Text
         kim = selecttree.Text
 
