@@ -169,7 +169,7 @@ Friend Class MY_KIMJX
                 my_sql = "DELETE FROM  KIMJX  WHERE ID=" & ID_STR
                 If DELETABLE(my_sql, SQLDATACONNSTRING) Then
                     ' ID_STR_loca decides which node tree11 reselects once the tree is rebuilt.
-                    mynodename = TreeView1.Nodes(ID_STR_loca).PrevNode.Name
+                    mynodename = TreeView1.Nodes.Find(ID_STR_loca, True)(0).PrevNode.Name
                     ID_STR_loca = Trim(mynodename)
                     MsgBox("OK!    成功删除")
                 Else
@@ -197,6 +197,10 @@ Friend Class MY_KIMJX
         ' Text1 holds the chapter and Text2 the grade. Both are needed for either branch.
         If Trim(Text1.Text) = "" Or Trim(Text2.Text) = "" Then
             MsgBox("年级或章节为空,不能存盘")
+            Exit Sub
+        End If
+        If Trim(Text3.Text) = "" Then
+            MsgBox("单元为空,不能存盘")
             Exit Sub
         End If
         Text3.Enabled = False
@@ -234,6 +238,17 @@ Friend Class MY_KIMJX
         Else
             ' Only the unit name changes. Grade, chapter and subject keep their values on row
             ' ID_STR.
+            my_sql = "SELECT * FROM KIMJX WHERE 年级='" & SqlText(Trim(Text2.Text)) & "' AND 章节='" & SqlText(Trim(Text1.Text)) & "'AND 科目='" & SqlText(MY_KIM_CONS) & "' AND ID<>" & ID_STR
+            On Error Resume Next
+            adokm = READTABLE(my_sql, SQLDATACONNSTRING)
+            For myreelset = 0 To adokm.Rows.Count - 1
+                If Trim(adokm.Rows(myreelset).Item("单元")) = Trim(Text3.Text) Then
+                    MsgBox(Trim(Text2.Text) & Trim(Text1.Text) & Trim(Text3.Text) & "单元已经存在了")
+                    adokm.Dispose()
+                    Exit Sub
+                End If
+            Next myreelset
+            adokm.Dispose()
             my_sql = "UPDATE KIMJX " & " SET 单元='" & SqlText(Trim(Text3.Text)) & _
             "'  WHERE ID=" & ID_STR
             If INSERTTABLE(my_sql, SQLDATACONNSTRING) Then
