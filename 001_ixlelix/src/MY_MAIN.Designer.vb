@@ -356,7 +356,7 @@ Partial Class MY_MAIN
         'MY_TQTFMENU
         '
         Me.MY_TQTFMENU.Name = "MY_TQTFMENU"
-        Me.MY_TQTFMENU.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.R), System.Windows.Forms.Keys)
+        Me.MY_TQTFMENU.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.H), System.Windows.Forms.Keys)
         Me.MY_TQTFMENU.Size = New System.Drawing.Size(233, 22)
         Me.MY_TQTFMENU.Text = "习题调换年级章节单元"
         '
