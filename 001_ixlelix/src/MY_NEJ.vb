@@ -113,9 +113,10 @@ Partial Friend Class MY_NEJ
 			
 			my_sql = "DELETE FROM NEJ WHERE 年级='" & Replace(mynej, "'", "''") & "'AND 科目='" & Replace(MY_KIM_CONS, "'", "''") & "'"
 			If DELETABLE(my_sql, SQLDATACONNSTRING) Then
-				' The key of the previous node must be read before tree11 clears the tree, so that
-				' the redraw selects the neighbour of the deleted grade.
-				loc_id = TreeView1.Nodes.Item(ID_STR_loca).PrevNode.Name
+				' The key of the previous node (or the next one for the first grade) must be read
+				' before tree11 clears the tree, so that the redraw selects the neighbour of the deleted grade.
+				Dim delNode As TreeNode = TreeView1.Nodes.Item(ID_STR_loca)
+				If delNode.PrevNode IsNot Nothing Then loc_id = delNode.PrevNode.Name Else loc_id = delNode.NextNode.Name
 				ID_STR_loca = Trim(loc_id)
 				MsgBox("成功删除")
 				
@@ -144,7 +145,6 @@ Partial Friend Class MY_NEJ
 	Private Sub MY_SAVE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MY_SAVE.Click
 		Dim i As Integer
 		
-		Text2.Enabled = False
 		If Trim(Text2.Text) = "" Then
 			MsgBox("没有输入年级")
 			Exit Sub
@@ -161,6 +161,7 @@ Partial Friend Class MY_NEJ
 			End If
 		Next 
 		adonej.Dispose()
+		Text2.Enabled = False
 		
 		If MY_addiw = True Then
 			my_sql = "INSERT INTO NEJ (科目,年级)VALUES ('" & Replace(MY_KIM_CONS, "'", "''") & "','" & Replace(Trim(Text2.Text), "'", "''") & "')"
