@@ -118,9 +118,10 @@ error0:
 
             my_sql = "DELETE FROM  TS" & " WHERE ID=" & ID_STR
             If DELETABLE(my_sql, SQLDATACONNSTRING) = True Then
-                ' Moves the stored location to the previous sibling before tree11 rebuilds the
-                ' tree, so a neighbour is selected after the delete.
-                Dim wyfink = Me.TreeView1.Nodes.Item(ID_STR_loca).PrevNode.Name
+                ' Moves the stored location to the previous sibling, or to the next one for the
+                ' first node, before tree11 rebuilds the tree, so a neighbour is selected after the delete.
+                Dim wyfinkNode As System.Windows.Forms.TreeNode = Me.TreeView1.Nodes.Item(ID_STR_loca)
+                Dim wyfink = If(wyfinkNode.PrevNode IsNot Nothing, wyfinkNode.PrevNode.Name, wyfinkNode.NextNode.Name)
                 ID_STR_loca = Trim(wyfink)
                 MsgBox("成功删除")
             Else
