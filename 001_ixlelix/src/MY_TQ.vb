@@ -207,6 +207,8 @@ Friend Class MY_TQ
     Private Sub MY_CLEA_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MY_CLEA.Click
         Text1.Enabled = False
         '   放弃出题
+        MY_addiw = False
+        MY_SAVE.Enabled = False
         MY_EDIT.Enabled = False
         MY_ADD.Enabled = True
         MY_CLEA.Enabled = False
@@ -322,9 +324,9 @@ Friend Class MY_TQ
         Else
             If MY_addiw = True Then
                 '   用服务器数据库转换的LINQtoSQL重写复制代码
-                my_sql = "SELECT * FROM TQ where 年级='" & Trim(CoBKIM.Text) & "'" & "AND 科目='" & MY_KIM_CONS & "'" & " AND 章节='" & Trim(MY_ZHJA.Text) & "'" & " AND 单元='" & Trim(MY_TAYN.Text) & "'" & " AND 题目类型='" & Trim(MY_LECH.Text) & "'"
+                my_sql = "SELECT * FROM TQ where 年级='" & Trim(CoBKIM.Text) & "'" & "AND 科目='" & MY_KIM_CONS & "'" & " AND 章节='" & Replace(Trim(MY_ZHJA.Text), "'", "''") & "'" & " AND 单元='" & Replace(Trim(MY_TAYN.Text), "'", "''") & "'" & " AND 题目类型='" & Replace(Trim(MY_LECH.Text), "'", "''") & "'"
                 adotq = READTABLE(My_sql, SQLDATACONNSTRING)
-                i = adotq.Rows.Count + 1
+                i = Val(adotq.Compute("MAX([题目号码])", "").ToString()) + 1
                 Text1.Text = Str(i)
                 '           新增概念，编写下面新代码
                 Dim TDR As DataRow = adotq.NewRow
@@ -350,7 +352,7 @@ Friend Class MY_TQ
                 '           更新远程题库
                 If TQDATATABL(adotq, MY_KIM_CONS_NAME, LINQTOSQLDATACONNSTRING, True) Then
                     adotq.Dispose()
-                    my_sql = "SELECT * FROM TQ where 年级='" & Trim(CoBKIM.Text) & "'" & "AND 科目='" & MY_KIM_CONS & "'" & " AND 章节='" & Trim(MY_ZHJA.Text) & "'" & " AND 单元='" & Trim(MY_TAYN.Text) & "'" & " AND 题目类型='" & Trim(MY_LECH.Text) & "'" & " AND 题目号码= " & i
+                    my_sql = "SELECT * FROM TQ where 年级='" & Trim(CoBKIM.Text) & "'" & "AND 科目='" & MY_KIM_CONS & "'" & " AND 章节='" & Replace(Trim(MY_ZHJA.Text), "'", "''") & "'" & " AND 单元='" & Replace(Trim(MY_TAYN.Text), "'", "''") & "'" & " AND 题目类型='" & Replace(Trim(MY_LECH.Text), "'", "''") & "'" & " AND 题目号码= " & i
                     adotq = READTABLE(My_sql, SQLDATACONNSTRING)
                     ID_STR_loca = "tree_id" & Str(adotq.Rows(0).Item("id"))
                     MsgBox("新增数据成功存入远程题库", MsgBoxStyle.OkOnly, "成功存库")
