@@ -2,10 +2,10 @@ Public Class addtable
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         Dim c, R As Integer
-        ' Text that does not convert to a number, including an empty box, throws here before
+        ' Text that does not convert to a number, including an empty box, gives 0 here before
         ' anything is inserted.
-        C = Val(Str(Me.TextBox1.Text))
-        R = Val(Str(Me.TextBox2.Text))
+        C = Val(Me.TextBox1.Text)
+        R = Val(Me.TextBox2.Text)
 
 
         ' Only the editor named by MY_Boolean_NAME receives the table; XGSW, XGFS and unmatched
