@@ -30,6 +30,10 @@ Friend Class my_line1
 		a = Val(Text1.Text)
 		b = Val(Text2.Text)
 		c = Val(Text3.Text)
+		If a = 0 Then
+			Call MsgBox("二次项系数不能为0")
+			Exit Sub
+		End If
 		x1 = -b / (2 * a)
 		y1 = a * x1 * x1 + b * x1 + c
 		bmp = MYLINE_XY(x1, (-gjzbx_long_Y * Y0) / (2 * XY_coun), x1, (gjzbx_long_Y * Y0) / (2 * XY_coun), MYPENSIZE, MYPENSTYLE)
