@@ -7,6 +7,7 @@ Friend Class my_line2
 	''' </summary>
 	Dim h, K, newh, newk, h1, k1 As Single
 	Dim x1, y1, X2, Y2 As Single
+	Dim lastFrame As Image
 	'y=a[x-h]^2+k
 
 	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
@@ -138,7 +139,9 @@ Friend Class my_line2
 			MsgBox("请输入数据")
 			Exit Sub
 		End If
+		Timer1.Enabled = False
 		Timer2.Enabled = True
+		lastFrame = Nothing
 		a = Val(Text1.Text)
 		h = Val(Text2.Text)
 		K = Val(Text3.Text)
@@ -202,13 +205,15 @@ Friend Class my_line2
 				x1 = X2
 			Next X2
 			h1 = newh
-			MY_LINE.PictureBox1.Image = n_image
+			GR.Dispose()
+			N_PEN.Dispose()
+			ShowFrame(n_image)
 		Else
 			' The horizontal target is reached here. Snapping newh to it exactly stops accumulated
 			' steps from overshooting, and it also lets the final test pass.
 			newh = h + Val(Trim(TextBoxxx.Text))
 			If newk < K + Val(Trim(TextBoxyy.Text)) Then
-				newk = k1 + 0.05 * gjzbx_long_Y
+				newk = Math.Min(k1 + 0.05 * gjzbx_long_Y, K + Val(Trim(TextBoxyy.Text)))
 				New_POEN = New Pen(WWCO, MYPENSIZE)
 				New_POEN.DashStyle = MYPENSTYLE
 				New_image = bmp.Clone
@@ -226,11 +231,13 @@ Friend Class my_line2
 					x1 = X2
 				Next X2
 				k1 = newk
-				MY_LINE.PictureBox1.Image = New_image
+				Gr_N.Dispose()
+				New_POEN.Dispose()
+				ShowFrame(New_image)
 			End If
 		End If
 		' The timer stops only when both axes have reached their targets.
-		If (newh >= h + Val(Trim(TextBoxxx.Text))) And (newk >= K + Val(Trim(TextBoxyy.Text))) Then
+		If (newh >= h + Val(Trim(TextBoxxx.Text))) And (newk >= CSng(K + Val(Trim(TextBoxyy.Text)))) Then
 			Timer2.Enabled = False
 			untibmp()
 		End If
@@ -267,11 +274,13 @@ Friend Class my_line2
 				x1 = X2
 			Next X2
 			h1 = newh
-			MY_LINE.PictureBox1.Image = n_image
+			GR.Dispose()
+			N_PEN.Dispose()
+			ShowFrame(n_image)
 		Else
 			newh = h + Val(Trim(TextBoxxx.Text))
 			If newk > K + Val(Trim(TextBoxyy.Text)) Then
-				newk = k1 - 0.05 * gjzbx_long_Y
+				newk = Math.Max(k1 - 0.05 * gjzbx_long_Y, K + Val(Trim(TextBoxyy.Text)))
 				New_POEN = New Pen(WWCO, MYPENSIZE)
 				New_POEN.DashStyle = MYPENSTYLE
 				New_image = bmp.Clone
@@ -289,10 +298,12 @@ Friend Class my_line2
 					x1 = X2
 				Next X2
 				k1 = newk
-				MY_LINE.PictureBox1.Image = New_image
+				Gr_N.Dispose()
+				New_POEN.Dispose()
+				ShowFrame(New_image)
 			End If
 		End If
-		If (newh >= h + Val(Trim(TextBoxxx.Text))) And (newk <= K + Val(Trim(TextBoxyy.Text))) Then
+		If (newh >= h + Val(Trim(TextBoxxx.Text))) And (newk <= CSng(K + Val(Trim(TextBoxyy.Text)))) Then
 			Timer2.Enabled = False
 			untibmp()
 		End If
@@ -329,11 +340,13 @@ Friend Class my_line2
 				x1 = X2
 			Next X2
 			h1 = newh
-			MY_LINE.PictureBox1.Image = n_image
+			GR.Dispose()
+			N_PEN.Dispose()
+			ShowFrame(n_image)
 		Else
 			newh = h + Val(Trim(TextBoxxx.Text))
 			If newk < K + Val(Trim(TextBoxyy.Text)) Then
-				newk = k1 + 0.05 * gjzbx_long_Y
+				newk = Math.Min(k1 + 0.05 * gjzbx_long_Y, K + Val(Trim(TextBoxyy.Text)))
 				New_POEN = New Pen(WWCO, MYPENSIZE)
 				New_POEN.DashStyle = MYPENSTYLE
 				New_image = bmp.Clone
@@ -351,10 +364,12 @@ Friend Class my_line2
 					x1 = X2
 				Next X2
 				k1 = newk
-				MY_LINE.PictureBox1.Image = New_image
+				Gr_N.Dispose()
+				New_POEN.Dispose()
+				ShowFrame(New_image)
 			End If
 		End If
-		If (newh <= h + Val(Trim(TextBoxxx.Text))) And (newk >= K + Val(Trim(TextBoxyy.Text))) Then
+		If (newh <= h + Val(Trim(TextBoxxx.Text))) And (newk >= CSng(K + Val(Trim(TextBoxyy.Text)))) Then
 			Timer2.Enabled = False
 			untibmp()
 		End If
@@ -391,11 +406,13 @@ Friend Class my_line2
 				x1 = X2
 			Next X2
 			h1 = newh
-			MY_LINE.PictureBox1.Image = n_image
+			GR.Dispose()
+			N_PEN.Dispose()
+			ShowFrame(n_image)
 		Else
 			newh = h + Val(Trim(TextBoxxx.Text))
 			If newk > K + Val(Trim(TextBoxyy.Text)) Then
-				newk = k1 - 0.05 * gjzbx_long_Y
+				newk = Math.Max(k1 - 0.05 * gjzbx_long_Y, K + Val(Trim(TextBoxyy.Text)))
 				New_POEN = New Pen(WWCO, MYPENSIZE)
 				New_POEN.DashStyle = MYPENSTYLE
 				New_image = bmp.Clone
@@ -413,13 +430,22 @@ Friend Class my_line2
 					x1 = X2
 				Next X2
 				k1 = newk
-				MY_LINE.PictureBox1.Image = New_image
+				Gr_N.Dispose()
+				New_POEN.Dispose()
+				ShowFrame(New_image)
 			End If
 		End If
-		If (newh <= h + Val(Trim(TextBoxxx.Text))) And (newk <= K + Val(Trim(TextBoxyy.Text))) Then
+		If (newh <= h + Val(Trim(TextBoxxx.Text))) And (newk <= CSng(K + Val(Trim(TextBoxyy.Text)))) Then
 			Timer2.Enabled = False
 			untibmp()
 		End If
+	End Sub
+
+	Private Sub ShowFrame(ByVal frame As Image)
+		Dim old As Image = MY_LINE.PictureBox1.Image
+		MY_LINE.PictureBox1.Image = frame
+		If old IsNot Nothing AndAlso old Is lastFrame AndAlso old IsNot bmp Then old.Dispose()
+		lastFrame = frame
 	End Sub
 
 	Private Sub my_line2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
