@@ -71,6 +71,8 @@ Friend Class my_line51
 		y21_1 = Y11
 		x22_1 = X12
 		y22_1 = Y12
+		x23_1 = X13
+		y23_1 = Y13
 		Timer3.Enabled = True
 	End Sub
 	
