@@ -89,8 +89,8 @@ Friend Class my_line53
 		Y22 = Y002A * Y12
 		
 		'''''''''''''''''''X=X002A*X13''''''''''''''''''
-		Dim X23 As Object = X002A * X13
-		Dim Y23 As Object = Y002A * Y13
+		X23 = X002A * X13
+		Y23 = Y002A * Y13
 		
 		XX003 = X002A * X13
 		YY003 = Y002A * Y13
