@@ -60,7 +60,7 @@ Friend Class my_line61
 		YIWANDY = True
 		
 		' Single division by zero yields Infinity or NaN, not an error, so On Error Resume Next
-		' does not catch it. Only the zero-slope tests below avoid those values.
+		' does not catch it. Only the zero-slope and collinearity tests below avoid those values.
 		On Error Resume Next
 		
 		Dim KA, KB, K2, K3 As Single 
@@ -116,6 +116,10 @@ Friend Class my_line61
 		End If
 		
 		If KA <> 0 And KB <> 0 Then
+			If (X12 - x11) * (Y13 - Y11) = (X13 - x11) * (Y12 - Y11) Then
+				MsgBox("不能画图")
+				Return
+			End If
 			' This solves KA(x - XA) + YA = KB(x - XB) + YB. For A(5,0), B(0,4), C(4,-3): KA =
 			' 1.25, KB = -1/3, X0 = 1.125 / 1.5833 ≈ 0.711, Y0 ≈ -0.237, and R1 ≈ 4.30.
 			X0 = (KA * XA - KB * XB + YB - YA) / (KA - KB)
@@ -483,9 +487,6 @@ Friend Class my_line61
 	End Sub
 	
 	Private Sub Command4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command4.Click
-		Text1.Text = CStr(JABC(X12, Y12, x11, Y11, X13, Y13))
-		Text2.Text = CStr(JABC(x11, Y11, X12, Y12, X13, Y13))
-		Text3.Text = CStr(JABC(X12, Y12, X13, Y13, x11, Y11))
 
 		Timer1.Enabled = False
 
@@ -495,6 +496,10 @@ Friend Class my_line61
 		Y12 = CSng(Val(TY2.Text))
 		X13 = CSng(Val(TX3.Text))
 		Y13 = CSng(Val(TY3.Text))
+
+		Text1.Text = CStr(JABC(X12, Y12, x11, Y11, X13, Y13))
+		Text2.Text = CStr(JABC(x11, Y11, X12, Y12, X13, Y13))
+		Text3.Text = CStr(JABC(X12, Y12, X13, Y13, x11, Y11))
 
 		bmp = MYPSET_XY(x11, Y11, MYPENSIZE + 1, WWCO)
 		My.Forms.MY_LINE.PictureBox1.Image = bmp
@@ -602,6 +607,7 @@ Friend Class my_line61
 		Else
 			NBXS = True
 			X0 = XB
+			K2 = 0
 		End If
 
 		' The incenter is where K1(x - x11) + Y11 = K2(x - X12) + Y12, that is, where the bisector
@@ -818,6 +824,7 @@ Friend Class my_line61
 		Else
 			NBXS = True
 			X0 = XB
+			K2 = 0
 		End If
 
 		If (K1 - K2) <> 0 Then
@@ -1358,6 +1365,8 @@ Friend Class my_line61
 				graphics_.DrawLine(pens_, XB - X0, YB - Y0, XD - X0, YD - Y0)
 
 				My.Forms.MY_LINE.PictureBox1.Image = MYPSET_XY_IMAGE(Bmp_4, x21, y21, MYPENSIZE + 1, WWCO)
+				graphics_.Dispose()
+				pens_.Dispose()
 				
 			Else
 				
@@ -1391,6 +1400,8 @@ Friend Class my_line61
 				graphics_.DrawLine(pens_, XB - X0, YB - Y0, XD - X0, YD - Y0)
 				
 				My.Forms.MY_LINE.PictureBox1.Image = MYPSET_XY_IMAGE(Bmp_4, x21, y21, MYPENSIZE + 1, WWCO)
+				graphics_.Dispose()
+				pens_.Dispose()
 			End If
 
 			JOT11 = CSng(JOT11 - 0.04 * System.Math.Atan(1))
