@@ -30,7 +30,7 @@ Public Class [Global]
     End Sub
 
     Sub Session_Start(ByVal sender As Object, ByVal e As EventArgs)
-        Dim tmp_count As Int16
+        Dim tmp_count As Long
         Dim tmp6 As String
         Dim tmp3 As String
         Dim tmp5 As String
@@ -53,6 +53,7 @@ Public Class [Global]
         Session("USETF") = False
         Session("usenamw_index_true") = False
 
+        Application.Lock()
         Try
             sqlconnid = "Data Source=.\SQLEXPRESS;AttachDbFilename=" & Me.Server.MapPath("data/sqldata2011.MDF") & ";Integrated Security=True;Connect Timeout=60;User Instance=True"
 
@@ -63,8 +64,8 @@ Public Class [Global]
             If tmp1.Rows.Count <> 0 Then
                 tmp6 = Trim(tmp1.Rows(0)("allcoun"))
                 ' Val reads leading digits and gives 0 for text that is not numeric. For example,
-                ' "41" gives 41, and tmp3 becomes "42". Int16 holds at most 32767, and a larger
-                ' total throws into the Catch below.
+                ' "41" gives 41, and tmp3 becomes "42". tmp_count is a Long, so totals past
+                ' 32767 still advance.
                 tmp_count = Val(tmp6)
                 ' Str puts a leading space before positive numbers, and Trim strips it.
                 tmp3 = Trim(Str(tmp_count + 1))
@@ -74,6 +75,8 @@ Public Class [Global]
 
         Catch EX As Exception
             Me.Response.Write("重要提示：如果Webschool目录是NTFS格式,所以在安装完后 必须设置文件夹 Webschool--属性---共享安全---USERS 用户的 '写入' 权限")
+        Finally
+            Application.UnLock()
         End Try
         Session("MY_COUN_ID") = "你是第：" & tmp3 & "  访问者"
     End Sub
