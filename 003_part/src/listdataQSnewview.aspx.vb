@@ -147,6 +147,7 @@ Public Class listdataQSnewview
                         If MYY7 < -4 Then
                             MYY7 = -4
                         End If
+                        If X1 = 0 Then MYY7 = 0
                         ' z is capped to ±4, so scores lie between 100 and 900. Example: mean 70,
                         ' deviation 10, score 85 gives z=1.5, which becomes 650.
                         dt1.Rows(i)(P(Q)) = Math.Round(MYY7 * 100 + 500, 0)   '转化为标准分
@@ -204,6 +205,7 @@ Public Class listdataQSnewview
                         If MYY7 < -4 Then
                             MYY7 = -4
                         End If
+                        If X1 = 0 Then MYY7 = 0
                         dt1.Rows(i)("总分") = Math.Round(MYY7 * 100 + 500, 0)    '转化为标准分
                         ' In standard-score mode 均分 is cleared, and only the standardized total is
                         ' shown and ranked.
@@ -261,8 +263,9 @@ Public Class listdataQSnewview
             Z1 = 1
             XXX3 = 0
             XXX4 = 0
+            PIN4 = Double.NaN
             For i = 0 To dv.Count - 1
-                ' PIN4 still holds the last total from the grade loop.
+                ' PIN4 starts as NaN, so the first row never counts as a tie.
                 If PIN4 = CDbl(dv.Item(i)("总分")) Then
                     Z1 = Z1 + 1
                     XXX4 = XXX4
@@ -416,6 +419,7 @@ Public Class listdataQSnewview
                         If MYY7 < -4 Then
                             MYY7 = -4
                         End If
+                        If X1 = 0 Then MYY7 = 0
                         dt1.Rows(i)(P(Q)) = Math.Round(MYY7 * 100 + 500, 0)   '转化为标准分
                     Next
                 End If
@@ -468,6 +472,7 @@ Public Class listdataQSnewview
                         If MYY7 < -4 Then
                             MYY7 = -4
                         End If
+                        If X1 = 0 Then MYY7 = 0
                         dt1.Rows(i)("总分") = Math.Round(MYY7 * 100 + 500, 0)    '转化为标准分
                         dt1.Rows(i)("均分") = CInt(0)
                     Next
@@ -510,6 +515,7 @@ Public Class listdataQSnewview
         '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         If Session("pbjl") <> "全级" Then
             dv.RowFilter = " 班别= '" & Session("nejl") + Session("pbjl") & "'"
+            PIN4 = Double.NaN
             Z1 = 1
             XXX3 = 0
             XXX4 = 0
