@@ -39,7 +39,7 @@ Partial Class listdataQSnewview2
     End Sub
 
     Private Sub RadioButtonList1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonList1.SelectedIndexChanged
-        Dim myview As DataView, vBool As String = ""
+        Dim myview As DataView, vBool As String = "", vSize As Integer
         ' Re-sorting changes which rows fall on each page, so paging restarts at the first page.
         Me.DataGrid1.CurrentPageIndex = 0
         Select Case Me.RadioButtonList1.SelectedValue
@@ -59,7 +59,7 @@ Partial Class listdataQSnewview2
             .AllowNew = False
             .Sort = vBool
         End With
-        Me.DataGrid1.PageSize = Me.TextBox1.Text
+        If Integer.TryParse(Me.TextBox1.Text, vSize) AndAlso vSize > 0 Then Me.DataGrid1.PageSize = vSize
         Me.DataGrid1.DataSource = myview
         Me.DataGrid1.DataBind()
         Session("PRINTVIEW_DATA") = myview
