@@ -26,15 +26,15 @@ Partial Public Class WebForm11
         Try
 
 
-            ' On postback the handlers reload the form themselves through MYPAGELOAD, so the
-            ' initial load runs only on the first request.
-            If Page.IsPostBack = True Then Exit Sub
             ' A missing session key reads as Nothing, which VB compares equal to an empty string,
             ' so visitors without a login are also stopped here.
             If Session("jwgl_log_user") = "" Then
                 Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
                 Response.End()
             End If
+            ' On postback the handlers reload the form themselves through MYPAGELOAD, so the
+            ' initial load runs only on the first request.
+            If Page.IsPostBack = True Then Exit Sub
 
             Session("my_sql") = "SELECT * FROM SCHOOLNAME "
             Dim myable1 As DataTable
@@ -72,7 +72,7 @@ Partial Public Class WebForm11
         Try
 
 
-            Dim adddb As New linqjwgldatasql(linqsqlconnid)
+            Using adddb As New linqjwgldatasql(linqsqlconnid)
             If adddb.DatabaseExists = True Then
 
                 Dim newSubmit As New schoolname
@@ -115,6 +115,7 @@ Partial Public Class WebForm11
 
 
             End If
+            End Using
 
         Catch ex As Exception
             MYALLMsgBox(ex.Message)
@@ -153,7 +154,7 @@ Partial Public Class WebForm11
         Try
 
 
-            Dim upddateid As New linqjwgldatasql(linqsqlconnid)
+            Using upddateid As New linqjwgldatasql(linqsqlconnid)
             If upddateid.DatabaseExists = True Then
 
                 ' First throws when no row has this id. The Catch below shows that message as an
@@ -199,6 +200,7 @@ Partial Public Class WebForm11
 
 
             End If
+            End Using
 
         Catch ex As Exception
             MYALLMsgBox(ex.Message)
@@ -233,6 +235,7 @@ Partial Public Class WebForm11
             Me.Textbox9.Text = myable1.Rows(0)("文件部门")
             Me.Textbox10.Text = myable1.Rows(0)("文件作者")
             Button1.Enabled = False
+            Button2.Enabled = True
             Session("MYFILEDATA") = myable1.Rows(0)("文件内容")
             Session("MYFILETYPE") = myable1.Rows(0)("文件格式")
             Session("MYFILELEN") = myable1.Rows(0)("文件长度")
@@ -269,6 +272,7 @@ Partial Public Class WebForm11
     Private Sub MYALLMsgBox(ByVal message As String)
         ' This escapes the text for a single-quoted script literal. For example, it's plus CR LF
         ' plus ok becomes it\'s\nok.
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
         message = message.Replace(Convert.ToChar(10), "\n")
         message = message.Replace(Convert.ToChar(13), "")
