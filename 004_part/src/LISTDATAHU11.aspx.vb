@@ -158,10 +158,12 @@ Public Class listdatahu11
             If Me.ListBox1.Items.Count >= 1 Then
                 ' Preselects the last student in the list.
                 Me.ListBox1.Items(Me.ListBox1.Items.Count - 1).Selected = True
+                ' load_hu_namedata finds the student from the session keys MY_PISF_no and
+                ' HU_LOAD_NAME, so they are set from the preselected item first.
+                Call ListBox1_SelectedIndexChanged(Me.ListBox1, System.EventArgs.Empty)
+            Else
+                Call load_hu_namedata()
             End If
-            ' load_hu_namedata finds the student from the session keys MY_PISF_no and
-            ' HU_LOAD_NAME, not from the list selection.
-            Call load_hu_namedata()
         Else
             Dim DB_BJ As String
             DB_BJ = Session.Item("nejl") & Session.Item("pbjl")
@@ -182,8 +184,10 @@ Public Class listdatahu11
             Next
             If Me.ListBox1.Items.Count >= 1 Then
                 Me.ListBox1.Items(Me.ListBox1.Items.Count - 1).Selected = True
+                Call ListBox1_SelectedIndexChanged(Me.ListBox1, System.EventArgs.Empty)
+            Else
+                Call load_hu_namedata()
             End If
-            Call load_hu_namedata()
         End If
     End Sub
     Private Sub Page_Unload(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Unload
@@ -248,7 +252,7 @@ Public Class listdatahu11
         Dim myhu As DataTable
         ' Student number, class, status and name must all match. The record fills the fields only
         ' when exactly one row comes back.
-        Session.Item("my_sql") = "SELECT * FROM HU where 学号='" & SqlText(Session.Item("MY_PISF_no")) & "' AND 班别='" & SqlText(Session.Item("nejl") + Session.Item("pbjl")) & "' AND (学籍变动= '' OR 学籍变动='入' OR 学籍变动='复') AND 姓名='" & SqlText(Trim(Session.Item("HU_LOAD_NAME"))) & "'"
+        Session.Item("my_sql") = "SELECT * FROM HU where 学号='" & SqlText(Session.Item("MY_PISF_no")) & "' AND 班别='" & SqlText(IIf(Session.Item("pbjl") = "全级", Session.Item("nejl"), Session.Item("nejl") + Session.Item("pbjl"))) & "' AND (学籍变动= '' OR 学籍变动='入' OR 学籍变动='复') AND 姓名='" & SqlText(Trim(Session.Item("HU_LOAD_NAME"))) & "'"
 
 
         myhu = READ_table(Session.Item("my_sql"), sqlconnid)
