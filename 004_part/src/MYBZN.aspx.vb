@@ -201,7 +201,7 @@ Partial Public Class MYBZN
 
 
             Try
-                Dim db As New linqjwgldatasql(linqsqlconnid)
+                Using db As New linqjwgldatasql(linqsqlconnid)
                 If db.DatabaseExists Then
                     Dim last_edition = New bzn With _
                     {.班别 = Trim(DropDownList1.SelectedValue) & Trim(DropDownList2.SelectedValue), _
@@ -219,6 +219,7 @@ Partial Public Class MYBZN
                 Else
                     Call MYALLMsgBox("不能打开数据库")
                 End If
+                End Using
             Catch ex As Exception
                 Call MYALLMsgBox(ex.Message)
             End Try
@@ -234,7 +235,7 @@ Partial Public Class MYBZN
 
             '定义一个更改的数据库映射 
             Try
-                Dim db As New linqjwgldatasql(linqsqlconnid)
+                Using db As New linqjwgldatasql(linqsqlconnid)
                 If db.DatabaseExists Then
                     ' First() throws if the ID is no longer present; the Catch below shows that
                     ' message.
@@ -253,6 +254,7 @@ Partial Public Class MYBZN
                 Else
                     Call MYALLMsgBox("不能打开数据库")
                 End If
+                End Using
             Catch ex As Exception
                 Call MYALLMsgBox(ex.Message)
             End Try
@@ -354,7 +356,7 @@ Partial Public Class MYBZN
     Protected Sub Button5_PreRender(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button5.PreRender
         ' Rebuilt on each render so the prompt names the current selection. When confirm returns
         ' false, the delete postback is cancelled.
-        Button5.Attributes("onclick") = "return confirm('" & "是否删除选定" & Session("CSD_LOAD_NAME") & Session("CSD_LOAD_NAME_KIM") & "的记录 ?' ); "
+        Button5.Attributes("onclick") = "return confirm('" & "是否删除选定" & HttpUtility.JavaScriptStringEncode(Session("CSD_LOAD_NAME") & Session("CSD_LOAD_NAME_KIM")) & "的记录 ?' ); "
     End Sub
 
     Protected Sub Button6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button6.Click
