@@ -334,9 +334,9 @@ Public Class mydeyepy1
     End Sub
 
     Private Sub MYALLMsgBox(ByVal message As String)
-        ' The message goes inside a single-quoted JavaScript alert, so apostrophes are replaced
+        ' The message goes inside a single-quoted JavaScript alert, so apostrophes are escaped
         ' with a backslash. A line feed becomes the \n escape, and carriage returns are dropped.
-        message = message.Replace("'", "\")
+        message = message.Replace("'", "\'")
         message = message.Replace(Convert.ToChar(10), "\n")
         message = message.Replace(Convert.ToChar(13), "")
 
@@ -353,7 +353,7 @@ Public Class mydeyepy1
     Public Sub linqsave()
         If Session("HU_ADDEDIT") = True Then
             Try
-                Dim db As New linqjwgldatasql(linqsqlconnid)
+                Using db As New linqjwgldatasql(linqsqlconnid)
                 If db.DatabaseExists = True Then
                     Dim ins2 As New hu_pi
                     With ins2
@@ -380,6 +380,7 @@ Public Class mydeyepy1
                 Else
                     MYALLMsgBox("不能打开数据库")
                 End If
+                End Using
             Catch exp As Exception
                 MYALLMsgBox(exp.Message)
             End Try
@@ -387,11 +388,11 @@ Public Class mydeyepy1
             Dim x9 As Integer
             Session("my_sql") = "SELECT * FROM hu_pi WHERE 学年度='" & SqlText(Session("PBX_XRY")) & "'AND 班别='" & SqlText(Session("nejl")) & SqlText(Session("pbjl")) & "' AND 学期='" & SqlText(Session("csl")) & "' and 姓名='" & SqlText(Session("HU_LOAD_NAME")) & "' and 学号='" & SqlText(Session("MY_PISF_no")) & "'"
             Dim mytable As DataTable = READ_table(Session("my_sql"), sqlconnid)
-            ' The update targets the first matching row's ID. It assumes the record shown by
-            ' LOAD_HU_PI still exists.
-            x9 = mytable.Rows(0).Item("ID")
+            ' The update targets the first matching row's ID. If the record shown by
+            ' LOAD_HU_PI no longer exists, the Catch below turns that into an alert.
             Try
-                Dim db As New linqjwgldatasql(linqsqlconnid)
+                x9 = mytable.Rows(0).Item("ID")
+                Using db As New linqjwgldatasql(linqsqlconnid)
                 If db.DatabaseExists = True Then
                     ' First throws when no row has this ID. The Catch below turns that into an
                     ' alert.
@@ -417,6 +418,7 @@ Public Class mydeyepy1
                 Else
                     MYALLMsgBox("不能打开数据库")
                 End If
+                End Using
             Catch exp As Exception
                 MYALLMsgBox(exp.Message)
             End Try
