@@ -18,12 +18,13 @@ Partial Public Class MYPISF
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        If Session("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
+
         If Not Page.IsPostBack Then
             'Put user code to initialize the page here
-            If Session("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
 
             Session("PISF_IT") = 0
             Session("PISF_类型") = Trim(RadioButtonList1.SelectedValue)
@@ -123,6 +124,10 @@ Partial Public Class MYPISF
         SAVE_PISF.Enabled = False
         CLEA_PISF.Enabled = False
         DELE_PISF.Enabled = True
+        If DataGrid1.SelectedItem IsNot Nothing Then
+            pisf_id = Trim(DataGrid1.SelectedItem.Cells(1).Text.ToString())
+            pisf_string = Trim(DataGrid1.SelectedItem.Cells(2).Text.ToString())
+        End If
         loca()
         Session("HU_ADDEDIT") = False
     End Sub
@@ -169,7 +174,7 @@ Partial Public Class MYPISF
         '可新增的语句写在这一段里
         If Session("HU_ADDEDIT") = True Then
             Try
-                Dim db As New linqjwgldatasql(linqsqlconnid)
+                Using db As New linqjwgldatasql(linqsqlconnid)
                 If db.DatabaseExists = True Then
                     Dim new_PISF As New pisf
                     With new_PISF
@@ -184,6 +189,7 @@ Partial Public Class MYPISF
                 Else
                     MYALLMsgBox("不能打开数据库")
                 End If
+                End Using
 
             Catch ex As Exception
                 MYALLMsgBox(ex.Message)
@@ -196,7 +202,7 @@ Partial Public Class MYPISF
                 '以下写修改的语句
                 Dim pisfid As Integer = ds_PISF.Rows(0).Item("ID")
                 Try
-                    Dim db As New linqjwgldatasql(linqsqlconnid)
+                    Using db As New linqjwgldatasql(linqsqlconnid)
                     If db.DatabaseExists = True Then
                         Dim edit_PISF = (
                             From PISF In db.pisf
@@ -214,6 +220,7 @@ Partial Public Class MYPISF
                     Else
                         MYALLMsgBox("不能打开数据库")
                     End If
+                    End Using
 
                 Catch ex As Exception
                     MYALLMsgBox(ex.Message)
