@@ -72,7 +72,7 @@ Public Class myqs
 
     Private Sub BUTTON1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BUTTON1.Click
         'On Error Resume Next
-        If Trim(DropDownList6.SelectedValue) = "" Then
+        If Trim(DropDownList6.SelectedValue) = "" Or Trim(DropDownList6.SelectedValue) = "全选" Then
             MYALLMsgBox("未选科目,请选择科目")
             Exit Sub
         End If
@@ -293,7 +293,7 @@ Public Class myqs
     End Sub
     '提示框
     Private Sub MYALLMsgBox(ByVal message As String)
-        message = message.Replace("'", "\")
+        message = message.Replace("'", "\'")
         message = message.Replace(CType(Microsoft.VisualBasic.ControlChars.Lf, Char), "\n")
         message = message.Replace(CType(Microsoft.VisualBasic.ControlChars.Cr, Char), "")
         Me.ltlAlert.Text = "alert('" & message & "')"
@@ -354,6 +354,7 @@ Public Class myqs
         Dim MY_label1 As Label
         Dim MY_label2 As Label
         Dim OBJ_TEXTBOX1 As TextBox
+        Dim my_allok As Boolean = True
         Dim my_TYPED As String
         Try
             my_nejpbj = Trim(DropDownList1.SelectedValue) & Trim(DropDownList2.SelectedValue)
@@ -374,10 +375,16 @@ Public Class myqs
                     End If
                     '保存
                     MY_sql = "update qs set " & Trim(DropDownList6.SelectedValue) & "=" & my_objdouble & "  WHERE 学号='" & Trim(MY_label1.Text) & "'AND 姓名='" & my_objstr & "' AND 学年度='" & Trim(DropDownList3.SelectedValue) & "'AND 班别='" & my_nejpbj & "' AND 学期='" & Trim(DropDownList4.SelectedValue) & "' AND 考试类型='" & Trim(DropDownList5.SelectedValue) & "'AND 科别='" & my_TYPED & "' "
-                    INasDEL(MY_sql, sqlconnid)
+                    If Not INasDEL(MY_sql, sqlconnid) Then
+                        my_allok = False
+                    End If
                 End If
             Next
-            MYALLMsgBox("数据保存成功,谢谢!")
+            If my_allok Then
+                MYALLMsgBox("数据保存成功,谢谢!")
+            Else
+                MYALLMsgBox("部分数据保存不成功!")
+            End If
             BUTTON1.Enabled = True
         Catch ex As Exception
             MYALLMsgBox(ex.Message())
@@ -396,6 +403,7 @@ Public Class myqs
         Dim MY_label2 As Label
         Dim OBJKFMLabel As Label
         Dim OBJ_TEXTBOX1 As TextBox
+        Dim my_allok As Boolean = True
         Dim my_TYPED As String
         Try
             my_nejpbj = Trim(DropDownList1.SelectedValue) & Trim(DropDownList2.SelectedValue)
@@ -422,10 +430,16 @@ Public Class myqs
                         MY_sql = "update qs set " & Trim(DropDownList6.SelectedValue) & "=" & my_objdouble & "  WHERE 学号='" & Trim(MY_label1.Text) & "'AND 姓名='" & my_objstr & "' AND 学年度='" & Trim(DropDownList3.SelectedValue) & "'AND 考号=" & Val(Trim(OBJKFMLabel.Text)) & "  AND 学期='" & Trim(DropDownList4.SelectedValue) & "' AND 考试类型='" & Trim(DropDownList5.SelectedValue) & "' AND 科别='" & my_TYPED & "' "
 
                     End If
-                    INasDEL(MY_sql, sqlconnid)
+                    If Not INasDEL(MY_sql, sqlconnid) Then
+                        my_allok = False
+                    End If
                 End If
             Next
-            MYALLMsgBox("数据保存成功,谢谢!")
+            If my_allok Then
+                MYALLMsgBox("数据保存成功,谢谢!")
+            Else
+                MYALLMsgBox("部分数据保存不成功!")
+            End If
             BUTTON1.Enabled = True
         Catch ex As Exception
             MYALLMsgBox(ex.Message())
