@@ -351,7 +351,11 @@ Public Class myqsCREAT
                     fangcha = Math.Sqrt(fangcha / MYmytable1.Rows.Count)
 
                     For i = 0 To MYmytable1.Rows.Count - 1
-                        biaozhunfen = (CType(MYmytable1.Rows(i).Item(MY_strleffun(MY_to_s_sql)), Double) - biaozhuncha) / fangcha
+                        If fangcha <> 0 Then
+                            biaozhunfen = (CType(MYmytable1.Rows(i).Item(MY_strleffun(MY_to_s_sql)), Double) - biaozhuncha) / fangcha
+                        Else
+                            biaozhunfen = 0
+                        End If
                         If biaozhunfen > 4 Then
                             biaozhunfen = 4
                         End If
@@ -543,6 +547,7 @@ Public Class myqsCREAT
         'create table   ###########create table   #######
         '###############################################
         On Error Resume Next
+        MYEND = True
         For i = 0 To MyDataTable01.Rows.Count - 1
 
             Session("my_sql") = "SELECT * FROM BZN WHERE 学年度='" & Session("PBX_XRY") & "'AND 班别='" & MyDataTable01.Rows(i).Item("班别") & "'"
@@ -573,17 +578,20 @@ Public Class myqsCREAT
             End If
 
 
-            Session("my_sql") = "INSERT INTO qs ( 学号,姓名,学年度,学期,考试类型,性别,考号,科别,班主任,班别 )  values ('" & XH & "','" & MyDataTable01.Rows(i).Item("姓名") & "','" & Session("PBX_XRY") & "','" & Session("csl") & "','" & Session("kgw") & "','" & XB & "'," & KH & ",'" & CX_class & "','" & Session("BZN_NAME_TEACHER") & "','" & MyDataTable01.Rows(i).Item("班别") & "'  )"
+            Session("my_sql") = "INSERT INTO qs ( 学号,姓名,学年度,学期,考试类型,性别,考号,科别,班主任,班别 )  values ('" & XH & "','" & Replace(MyDataTable01.Rows(i).Item("姓名") & "", "'", "''") & "','" & Session("PBX_XRY") & "','" & Session("csl") & "','" & Session("kgw") & "','" & XB & "'," & KH & ",'" & CX_class & "','" & Session("BZN_NAME_TEACHER") & "','" & MyDataTable01.Rows(i).Item("班别") & "'  )"
 
-            MYEND = False
-            If INasDEL(Session("my_sql"), sqlconnid) Then
-                MYEND = True
+            If Not INasDEL(Session("my_sql"), sqlconnid) Then
+                MYEND = False
             End If
 
 
         Next i
 
-        Call MYAllMsgBox(Session("PBX_XRY") & "学年度" & Session("csl") & Session("nejl") & Session("pbjl") & Session("kgw") & CX_class & "成绩数据成功创建")
+        If MYEND Then
+            Call MYAllMsgBox(Session("PBX_XRY") & "学年度" & Session("csl") & Session("nejl") & Session("pbjl") & Session("kgw") & CX_class & "成绩数据成功创建")
+        Else
+            Call MYAllMsgBox(Session("PBX_XRY") & "学年度" & Session("csl") & Session("nejl") & Session("pbjl") & Session("kgw") & CX_class & "成绩数据未能全部创建")
+        End If
     End Sub
     Public Sub CREALTABLE2()
         On Error Resume Next
@@ -653,6 +661,7 @@ Public Class myqsCREAT
         XH = ""
         XB = ""
 
+        MYEND = True
         For i = 0 To MYdataview01.Count - 1
 
 
@@ -677,17 +686,20 @@ Public Class myqsCREAT
             End If
 
 
-            Session("my_sql") = "INSERT INTO qs ( 学号,姓名,学年度,学期,考试类型,性别,考号,科别,班主任,班别 )  values ('" & XH & "','" & MYdataview01.Item(i).Item("姓名") & "','" & Session("PBX_XRY") & "','" & Session("csl") & "','" & Session("kgw") & "','" & XB & "'," & i + 1 & ",'" & MY_CX_class & "','" & Session("BZN_NAME_TEACHER") & "','" & MYdataview01.Item(i).Item("班别") & "'  )"
+            Session("my_sql") = "INSERT INTO qs ( 学号,姓名,学年度,学期,考试类型,性别,考号,科别,班主任,班别 )  values ('" & XH & "','" & Replace(MYdataview01.Item(i).Item("姓名") & "", "'", "''") & "','" & Session("PBX_XRY") & "','" & Session("csl") & "','" & Session("kgw") & "','" & XB & "'," & i + 1 & ",'" & MY_CX_class & "','" & Session("BZN_NAME_TEACHER") & "','" & MYdataview01.Item(i).Item("班别") & "'  )"
 
-            MYEND = False
-            If INasDEL(Session("my_sql"), sqlconnid) Then
-                MYEND = True
+            If Not INasDEL(Session("my_sql"), sqlconnid) Then
+                MYEND = False
             End If
 
         Next i
 
         MYdataview01.Dispose()
-        Call MYAllMsgBox(Session("PBX_XRY") & "学年度" & Session("csl") & Session("nejl") & Session("pbjl") & Session("kgw") & MY_CX_class & "成绩数据成功创建")
+        If MYEND Then
+            Call MYAllMsgBox(Session("PBX_XRY") & "学年度" & Session("csl") & Session("nejl") & Session("pbjl") & Session("kgw") & MY_CX_class & "成绩数据成功创建")
+        Else
+            Call MYAllMsgBox(Session("PBX_XRY") & "学年度" & Session("csl") & Session("nejl") & Session("pbjl") & Session("kgw") & MY_CX_class & "成绩数据未能全部创建")
+        End If
     End Sub
 
 
@@ -763,6 +775,7 @@ Public Class myqsCREAT
         Dim MyDataTable01 As DataTable
         Dim MX_sortRND As Integer
         Dim MYdataview01 As DataView
+        Dim MYhu As DataTable
 
         Session("BZN_NAME_TEACHER") = ""
         Session("my_sql") = "SELECT * FROM BZN WHERE 学年度='" & Session("PBX_XRY") & "'AND 班别='" & Session("nejl") & Session("pbjl") & "'"
@@ -811,6 +824,7 @@ Public Class myqsCREAT
         End If
 
         MyDataTable01.Columns.Add("MYDATARND", System.Type.GetType("System.Double"))
+        Randomize()
         Rnd()
 
         MX_sortRND = 0
@@ -832,7 +846,17 @@ Public Class myqsCREAT
         'create table   ###########create table   #######
         '###############################################
 
+        MYEND = True
         For i = 0 To MYdataview01.Count - 1
+
+            Session("my_sql") = "SELECT * FROM BZN WHERE 学年度='" & Session("PBX_XRY") & "'AND 班别='" & MYdataview01.Item(i).Item("班别") & "'"
+            MYhu = READ_table(Session("my_sql"), sqlconnid)
+            If MYhu.Rows.Count = 1 Then
+                Session("BZN_NAME_TEACHER") = Trim(MYhu.Rows(0).Item("班主任"))
+            Else
+                Session("BZN_NAME_TEACHER") = ""
+            End If
+            MYhu.Dispose()
 
             If MYdataview01.Item(i).Item("学号") Is DBNull.Value Then
                 XH = "空"
@@ -846,14 +870,17 @@ Public Class myqsCREAT
                 XB = MYdataview01.Item(i).Item("性别")
             End If
 
-            Session("my_sql") = "INSERT INTO qs ( 学号,姓名,学年度,学期,考试类型,性别,考号,科别,班主任,班别 )  values ('" & XH & "','" & MYdataview01.Item(i).Item("姓名") & "','" & Session("PBX_XRY") & "','" & Session("csl") & "','" & Session("kgw") & "','" & XB & "'," & Str(i + 1) & ",'" & MYSQLSTR2 & "','" & Session("BZN_NAME_TEACHER") & "','" & MYdataview01.Item(i).Item("班别") & "'  )"
-            MYEND = False
-            If INasDEL(Session("my_sql"), sqlconnid) Then
-                MYEND = True
+            Session("my_sql") = "INSERT INTO qs ( 学号,姓名,学年度,学期,考试类型,性别,考号,科别,班主任,班别 )  values ('" & XH & "','" & Replace(MYdataview01.Item(i).Item("姓名") & "", "'", "''") & "','" & Session("PBX_XRY") & "','" & Session("csl") & "','" & Session("kgw") & "','" & XB & "'," & Str(i + 1) & ",'" & MYSQLSTR2 & "','" & Session("BZN_NAME_TEACHER") & "','" & MYdataview01.Item(i).Item("班别") & "'  )"
+            If Not INasDEL(Session("my_sql"), sqlconnid) Then
+                MYEND = False
             End If
         Next i
 
-        Call MYAllMsgBox(Session("PBX_XRY") & "学年度" & Session("csl") & Session("nejl") & Session("kgw") & "成绩数据成功创建")
+        If MYEND Then
+            Call MYAllMsgBox(Session("PBX_XRY") & "学年度" & Session("csl") & Session("nejl") & Session("kgw") & "成绩数据成功创建")
+        Else
+            Call MYAllMsgBox(Session("PBX_XRY") & "学年度" & Session("csl") & Session("nejl") & Session("kgw") & "成绩数据未能全部创建")
+        End If
     End Sub
 
 End Class
