@@ -72,6 +72,7 @@ Partial Public Class WEBNEJ
                 ' Trimmed values are compared; on a match the item is left selected so the
                 ' existing grade is shown.
                 If Trim(ListBox1.Items(i).Value) = Trim(TextBox1.Text) Then
+                    Session("HU_LOAD_NAME") = ListBox1.Items(i).Value
                     Label4.Text = Trim(TextBox1.Text) & "年级" & "已经存在"
                     Exit Sub
                 End If
