@@ -196,7 +196,7 @@ Partial Public Class listdataQSnew2
             MY_KIM2(1, 0) = "人  数"
             MY_KIM2(1, NB) = Str(MY_CJTS.Rows.Count)
             MY_KIM2(2, 0) = "总  分"
-            Dim MYZF As Integer = 0
+            Dim MYZF As Double = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
                 For Myzcj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     MYZF = MYZF + (Val(MY_CJTS.Rows(Myzcj).Item(M_KMNAME(KIMCOUN)).ToString))
@@ -216,11 +216,13 @@ Partial Public Class listdataQSnew2
             Dim SQLDAT As Single
             Dim M_zcj As Single
             Dim fs As Integer
-            For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                SQLDAT = 0
-                For Zfkim As Integer = 0 To MY_CJTS.Rows.Count - 1
-                    SQLDAT = SQLDAT + Math.Pow(Val(MY_CJTS.Rows(Zfkim).Item(M_KMNAME(KIMCOUN)).ToString) - MYZF / MY_CJTS.Rows.Count, 2)
+            SQLDAT = 0
+            For Zfkim As Integer = 0 To MY_CJTS.Rows.Count - 1
+                M_zcj = 0
+                For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
+                    M_zcj = M_zcj + Val(MY_CJTS.Rows(Zfkim).Item(M_KMNAME(KIMCOUN)).ToString)
                 Next
+                SQLDAT = SQLDAT + Math.Pow(M_zcj - MYZF / MY_CJTS.Rows.Count, 2)
                 If MY_CJTS.Rows.Count <> 0 Then
                 End If
             Next
@@ -517,13 +519,15 @@ Partial Public Class listdataQSnew2
             Dim JS_NO As Integer
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
                 ' Stops at the first teacher row whose 科目 equals the subject name. If none
-                ' matches, JS_NO ends at Rows.Count. The read below then fails, is skipped, and
-                ' the cell stays empty.
+                ' matches, no name is added for that subject.
                 For JS_NO = 0 To MY_CJ1.Rows.Count - 1
-                    If MY_CJ1.Rows.Count <> 0 And Trim(MY_CJ1.Rows(JS_NO).Item("科目").ToString) = M_KMNAME(KIMCOUN) Then Exit For
+                    If MY_CJ1.Rows.Count <> 0 And Trim(MY_CJ1.Rows(JS_NO).Item("科目").ToString) = M_KMNAME(KIMCOUN) Then
+                        MY_KIM2(28, NB) = MY_KIM2(28, NB) & Trim(MY_CJ1.Rows(JS_NO).Item("姓名").ToString) & " "
+                        Exit For
+                    End If
                 Next
             Next
-            MY_KIM2(28, NB) = Trim(MY_CJ1.Rows(JS_NO).Item("姓名").ToString)
+            MY_KIM2(28, NB) = Trim(MY_KIM2(28, NB))
         Next
         '*****************************************************
         Dim MYNEW_QS As DataTable = New DataTable("MYNEW_QS")
