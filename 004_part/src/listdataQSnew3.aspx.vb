@@ -206,7 +206,7 @@ Partial Public Class listdataQSnew3
                     my_data4 = READ_table(Session("my_sql"), sqlconnid)
 
                     If my_data4.Rows.Count = 0 Then
-                        Exit For
+                        Continue For
                     End If
 
                     sumscore = 0
@@ -214,9 +214,9 @@ Partial Public Class listdataQSnew3
                         sumscore = sumscore + Val(my_data4.Rows(ROW_ALLCOUN)(MKKKKK).ToString)
                     Next
                     MY_PJF = Round(sumscore / my_data4.Rows.Count, 2)
-                    ' A class whose average is 0 ends the class loop for this subject, so later
-                    ' classes of that subject get no row.
-                    If MY_PJF = 0 Then Exit For
+                    ' A class whose average is 0 gets no row; later classes of that subject are
+                    ' still processed.
+                    If MY_PJF = 0 Then Continue For
 
 
                     NEWROW = QS_NEWTABLE.NewRow '生成行
