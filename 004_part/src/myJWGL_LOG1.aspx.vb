@@ -122,7 +122,7 @@ Partial Class myJWGL_LOG1
         DATATB = READ_table(Session("my_sql"), sqlconnid)
         Me.DataGrid1.DataSource = DATATB
 
-        If Session("recno") > Me.DataGrid1.Items.Count Then
+        If Session("recno") >= DATATB.Rows.Count Then
             Session("recno") = 0
         End If
         Me.DataGrid1.SelectedIndex = Session("recno")
@@ -214,7 +214,7 @@ Partial Class myJWGL_LOG1
 
         Dim DATATB As DataTable
 
-        Dim Linqdatas As linqjwgldatasql
+        Dim Linqdatas As linqjwgldatasql = Nothing
         Dim Linqjwgl_log As jwgl_log
         If Session("HU_ADDEDIT") = True Then     '用户信息新增
             Session("my_sql") = "SELECT * FROM JWGL_LOG WHERE 用户名='" + Trim(Me.TextBox1.Text).Replace("'", "''") + "'"
@@ -253,6 +253,8 @@ Partial Class myJWGL_LOG1
 
                 Catch myerr As Exception
                     MYALLMsgBox(myerr.Message)
+                Finally
+                    If Linqdatas IsNot Nothing Then Linqdatas.Dispose()
                 End Try
             End If
 
@@ -261,6 +263,10 @@ Partial Class myJWGL_LOG1
 
             Session("my_sql") = "SELECT * FROM JWGL_LOG WHERE 用户名='" & Replace(CStr(Session("HU_LOAD_NAME1")), "'", "''") & "'"
             DATATB = READ_table(Session("my_sql"), sqlconnid)
+            If DATATB.Rows.Count = 0 Then
+                MYALLMsgBox("请先选择要编辑的用户")
+                Exit Sub
+            End If
             Dim mynew_id As Integer = DATATB.Rows(0)("ID")
 
             Try
@@ -293,6 +299,8 @@ Partial Class myJWGL_LOG1
 
             Catch myerr As Exception
                 MYALLMsgBox(myerr.Message)
+            Finally
+                If Linqdatas IsNot Nothing Then Linqdatas.Dispose()
             End Try
 
 
