@@ -21,11 +21,11 @@ Public Class myhulist
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        If Session("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Not Page.IsPostBack Then
-            If Session("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             Call my_load()
         End If
     End Sub
@@ -114,6 +114,7 @@ Public Class myhulist
         N1 = Session("nejl") & Session("pbjl")
         MY_EDITYEAR = Val(Mid(Trim(DropDownList3.SelectedValue), 1, 4))
         P = 1
+        Session("MY_hu_sql") = ""
         For X = 0 To CheckBoxList1.Items.Count - 1
             If CheckBoxList1.Items(X).Selected Then
                 If P = 1 Then Session("MY_hu_sql") = CheckBoxList1.Items(X).Value Else Session("MY_hu_sql") = Session("MY_hu_sql") + "," + CheckBoxList1.Items(X).Value
