@@ -40,8 +40,8 @@ Public Class myqslistcheck
     End Sub
 
     Private Sub DataGrid1_UpdateCommand(ByVal source As Object, ByVal e As System.Web.UI.WebControls.DataGridCommandEventArgs) Handles DataGrid1.UpdateCommand
-        ' Under On Error Resume Next, a text that cannot be parsed leaves that threshold at its
-        ' previous value (0 at start), and the following steps still run.
+        ' Under On Error Resume Next, a failed step does not stop the handler; a threshold text
+        ' that is not numeric ends the update without writing the row.
         On Error Resume Next
         Dim objkim1, objkim2, objkim3, objkim4 As Double
         Dim objkim As String
@@ -50,12 +50,16 @@ Public Class myqslistcheck
         Dim objedit As TextBox
         objedit = CType(e.Item.Cells(3).FindControl("TextBox2"), TextBox)
         objkim1 = CType(objedit.Text, Double)
+        If Not IsNumeric(objedit.Text) Then Call MYALLMsgBox("数据编辑失败，重试") : Exit Sub
         objedit = CType(e.Item.Cells(4).FindControl("TextBox3"), TextBox)
         objkim2 = CType(objedit.Text, Double)
+        If Not IsNumeric(objedit.Text) Then Call MYALLMsgBox("数据编辑失败，重试") : Exit Sub
         objedit = CType(e.Item.Cells(5).FindControl("TextBox4"), TextBox)
         objkim3 = CType(objedit.Text, Double)
+        If Not IsNumeric(objedit.Text) Then Call MYALLMsgBox("数据编辑失败，重试") : Exit Sub
         objedit = CType(e.Item.Cells(6).FindControl("TextBox5"), TextBox)
         objkim4 = CType(objedit.Text, Double)
+        If Not IsNumeric(objedit.Text) Then Call MYALLMsgBox("数据编辑失败，重试") : Exit Sub
         obj = CType(e.Item.Cells(2).FindControl("objkimname"), Label)
         objkim = Trim(obj.Text)
         ' Each threshold is parsed as Double and then rounded to Integer by CType, which rounds
