@@ -79,7 +79,7 @@ Partial Public Class addbwwj
     End Function
 
     Private Sub MYALLMsgBox(ByVal message As String)
-        message = message.Replace("'", "\")
+        message = message.Replace("'", "\'")
         message = message.Replace(Convert.ToChar(10), "\n")
         message = message.Replace(Convert.ToChar(13), "")
         ltlAlert.Text = "alert('" + message + "')"
@@ -271,7 +271,7 @@ Partial Public Class addbwwj
                 Dim myt1 As DataTable
                 myt1 = READ_table(Session("LOCAPAGE"), sqlconnid)
                 Dim toid As Integer = myt1.Rows(0).Item("ID")
-                Dim my1 As New linqjwgldatasql(linqsqlconnid)
+                Using my1 As New linqjwgldatasql(linqsqlconnid)
                 If my1.DatabaseExists Then
                     Dim myab As DTGWJ = (From DTGWJ In my1.DTGWJ Where DTGWJ.id = toid).First()
                     With myab
@@ -296,6 +296,7 @@ Partial Public Class addbwwj
                 Else
                     Call MYALLMsgBox("不能打开数据库")
                 End If
+                End Using
             Catch ex As Exception
                 Call MYALLMsgBox(ex.Message)
             End Try
@@ -306,7 +307,7 @@ Partial Public Class addbwwj
         maxid = 0
         mydatatime = Nothing
         Try
-            Dim my1 As New linqjwgldatasql(linqsqlconnid)
+            Using my1 As New linqjwgldatasql(linqsqlconnid)
             If my1.DatabaseExists Then
                 Dim ab = New DTGWJ()
                 With ab
@@ -332,6 +333,7 @@ Partial Public Class addbwwj
             Else
                 Call MYALLMsgBox("不能打开数据库")
             End If
+            End Using
         Catch ex As Exception
             Call MYALLMsgBox(ex.Message)
         End Try
@@ -344,7 +346,7 @@ Partial Public Class addbwwj
                 Dim myt1 As DataTable
                 myt1 = READ_table(Session("LOCAPAGE"), sqlconnid)
                 Dim toid As Integer = myt1.Rows(0).Item("ID")
-                Dim my1 As New linqjwgldatasql(linqsqlconnid)
+                Using my1 As New linqjwgldatasql(linqsqlconnid)
                 If my1.DatabaseExists Then
                     Dim myab As JUWJ = (From JUWJ In my1.JUWJ Where JUWJ.id = toid).First()
                     With myab
@@ -369,6 +371,7 @@ Partial Public Class addbwwj
                 Else
                     Call MYALLMsgBox("不能打开数据库")
                 End If
+                End Using
             Catch ex As Exception
                 Call MYALLMsgBox(ex.Message)
             End Try
@@ -379,7 +382,7 @@ Partial Public Class addbwwj
         maxid = 0
         mydatatime = Nothing
         Try
-            Dim my1 As New linqjwgldatasql(linqsqlconnid)
+            Using my1 As New linqjwgldatasql(linqsqlconnid)
             If my1.DatabaseExists Then
                 Dim ab = New JUWJ()
                 With ab
@@ -405,6 +408,7 @@ Partial Public Class addbwwj
             Else
                 Call MYALLMsgBox("不能打开数据库")
             End If
+            End Using
         Catch ex As Exception
             Call MYALLMsgBox(ex.Message)
         End Try
@@ -417,7 +421,7 @@ Partial Public Class addbwwj
                 Dim myt1 As DataTable
                 myt1 = READ_table(Session("LOCAPAGE"), sqlconnid)
                 Dim toid As Integer = myt1.Rows(0).Item("ID")
-                Dim my1 As New linqjwgldatasql(linqsqlconnid)
+                Using my1 As New linqjwgldatasql(linqsqlconnid)
                 If my1.DatabaseExists Then
                     Dim myab As jwwj = (From JWwj In my1.jwwj Where JWwj.id = toid).First()
                     With myab
@@ -442,6 +446,7 @@ Partial Public Class addbwwj
                 Else
                     Call MYALLMsgBox("不能打开数据库")
                 End If
+                End Using
             Catch ex As Exception
                 Call MYALLMsgBox(ex.Message)
             End Try
@@ -452,7 +457,7 @@ Partial Public Class addbwwj
         maxid = 0
         mydatatime = Nothing
         Try
-            Dim my1 As New linqjwgldatasql(linqsqlconnid)
+            Using my1 As New linqjwgldatasql(linqsqlconnid)
             If my1.DatabaseExists Then
                 Dim ab = New jwwj()
                 With ab
@@ -478,6 +483,7 @@ Partial Public Class addbwwj
             Else
                 Call MYALLMsgBox("不能打开数据库")
             End If
+            End Using
         Catch ex As Exception
             Call MYALLMsgBox(ex.Message)
         End Try
@@ -489,7 +495,7 @@ Partial Public Class addbwwj
                 Dim myt1 As DataTable
                 myt1 = READ_table(Session("LOCAPAGE"), sqlconnid)
                 Dim toid As Integer = myt1.Rows(0).Item("ID")
-                Dim my1 As New linqjwgldatasql(linqsqlconnid)
+                Using my1 As New linqjwgldatasql(linqsqlconnid)
                 If my1.DatabaseExists Then
                     Dim myab As dywj = (From DYwj In my1.dywj Where DYwj.id = toid).First()
                     With myab
@@ -514,6 +520,7 @@ Partial Public Class addbwwj
                 Else
                     Call MYALLMsgBox("不能打开数据库")
                 End If
+                End Using
             Catch ex As Exception
                 Call MYALLMsgBox(ex.Message)
             End Try
@@ -524,7 +531,7 @@ Partial Public Class addbwwj
         maxid = 0
         mydatatime = Nothing
         Try
-            Dim my1 As New linqjwgldatasql(linqsqlconnid)
+            Using my1 As New linqjwgldatasql(linqsqlconnid)
             If my1.DatabaseExists Then
                 Dim ab = New dywj()
                 With ab
@@ -550,6 +557,7 @@ Partial Public Class addbwwj
             Else
                 Call MYALLMsgBox("不能打开数据库")
             End If
+            End Using
         Catch ex As Exception
             Call MYALLMsgBox(ex.Message)
         End Try
@@ -561,7 +569,7 @@ Partial Public Class addbwwj
                 Dim myt1 As DataTable
                 myt1 = READ_table(Session("LOCAPAGE"), sqlconnid)
                 Dim toid As Integer = myt1.Rows(0).Item("ID")
-                Dim my1 As New linqjwgldatasql(linqsqlconnid)
+                Using my1 As New linqjwgldatasql(linqsqlconnid)
                 If my1.DatabaseExists Then
                     Dim myab As GZJTwj = (From GZJTwj In my1.GZJTwj Where GZJTwj.id = toid).First()
                     With myab
@@ -586,6 +594,7 @@ Partial Public Class addbwwj
                 Else
                     Call MYALLMsgBox("不能打开数据库")
                 End If
+                End Using
             Catch ex As Exception
                 Call MYALLMsgBox(ex.Message)
             End Try
@@ -596,7 +605,7 @@ Partial Public Class addbwwj
         maxid = 0
         mydatatime = Nothing
         Try
-            Dim my1 As New linqjwgldatasql(linqsqlconnid)
+            Using my1 As New linqjwgldatasql(linqsqlconnid)
             If my1.DatabaseExists Then
                 Dim ab = New GZJTwj()
                 With ab
@@ -622,6 +631,7 @@ Partial Public Class addbwwj
             Else
                 Call MYALLMsgBox("不能打开数据库")
             End If
+            End Using
         Catch ex As Exception
             Call MYALLMsgBox(ex.Message)
         End Try
@@ -633,7 +643,7 @@ Partial Public Class addbwwj
                 Dim myt1 As DataTable
                 myt1 = READ_table(Session("LOCAPAGE"), sqlconnid)
                 Dim toid As Integer = myt1.Rows(0).Item("ID")
-                Dim my1 As New linqjwgldatasql(linqsqlconnid)
+                Using my1 As New linqjwgldatasql(linqsqlconnid)
                 If my1.DatabaseExists Then
                     Dim myab As wjbm = (From wjbm In my1.wjbm Where wjbm.id = toid).First()
                     With myab
@@ -658,6 +668,7 @@ Partial Public Class addbwwj
                 Else
                     Call MYALLMsgBox("不能打开数据库")
                 End If
+                End Using
             Catch ex As Exception
                 Call MYALLMsgBox(ex.Message)
             End Try
@@ -668,7 +679,7 @@ Partial Public Class addbwwj
         maxid = 0
         mydatatime = Nothing
         Try
-            Dim my1 As New linqjwgldatasql(linqsqlconnid)
+            Using my1 As New linqjwgldatasql(linqsqlconnid)
             If my1.DatabaseExists Then
                 Dim ab = New wjbm()
                 With ab
@@ -694,6 +705,7 @@ Partial Public Class addbwwj
             Else
                 Call MYALLMsgBox("不能打开数据库")
             End If
+            End Using
         Catch ex As Exception
             Call MYALLMsgBox(ex.Message)
         End Try
@@ -705,7 +717,7 @@ Partial Public Class addbwwj
                 Dim myt1 As DataTable
                 myt1 = READ_table(Session("LOCAPAGE"), sqlconnid)
                 Dim toid As Integer = myt1.Rows(0).Item("ID")
-                Dim my1 As New linqjwgldatasql(linqsqlconnid)
+                Using my1 As New linqjwgldatasql(linqsqlconnid)
                 If my1.DatabaseExists Then
                     Dim myab As imgwj = (From imgwj In my1.imgwj Where imgwj.id = toid).First()
                     With myab
@@ -730,6 +742,7 @@ Partial Public Class addbwwj
                 Else
                     Call MYALLMsgBox("不能打开数据库")
                 End If
+                End Using
             Catch ex As Exception
                 Call MYALLMsgBox(ex.Message)
             End Try
@@ -740,7 +753,7 @@ Partial Public Class addbwwj
         maxid = 0
         mydatatime = Nothing
         Try
-            Dim my1 As New linqjwgldatasql(linqsqlconnid)
+            Using my1 As New linqjwgldatasql(linqsqlconnid)
             If my1.DatabaseExists Then
                 Dim ab = New imgwj()
                 With ab
@@ -766,6 +779,7 @@ Partial Public Class addbwwj
             Else
                 Call MYALLMsgBox("不能打开数据库")
             End If
+            End Using
         Catch ex As Exception
             Call MYALLMsgBox(ex.Message)
         End Try
