@@ -19,13 +19,13 @@ Partial Class ADDCSDJFZJ
 #End Region
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The session check and list filling run only on the first request, so postbacks keep the
+        ' The session check runs on every request; the list filling runs only on the first request, so postbacks keep the
         ' user's selections.
+        If Session("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Page.IsPostBack = False Then
-            If Session("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             Call MY_LOAD()
         End If
     End Sub
@@ -70,7 +70,7 @@ Partial Class ADDCSDJFZJ
     Private Sub MYALLMsgBox(ByVal message As String)
         ' Line feeds become the \n escape and carriage returns are dropped, so a CRLF pair gives a
         ' single break and the alert literal stays on one line.
-        message = message.Replace("'", "\")
+        message = message.Replace("'", "\'")
         message = message.Replace(Convert.ToChar(10), "\n")
         message = message.Replace(Convert.ToChar(13), "")
         ltlAlert.Text = String.Format("alert('{0}')", message)
@@ -151,7 +151,7 @@ Partial Class ADDCSDJFZJ
 
     Sub linqsqlsave()
         Try
-            Dim da As New linqjwgldatasql(linqsqlconnid)
+            Using da As New linqjwgldatasql(linqsqlconnid)
             If da.DatabaseExists Then
                 Dim newone As New CSDJFZJ
                 With newone
@@ -180,6 +180,7 @@ Partial Class ADDCSDJFZJ
             Else
                 Call MYALLMsgBox("上传不成功,请重新上传")
             End If
+            End Using
 
 
         Catch ex As Exception
