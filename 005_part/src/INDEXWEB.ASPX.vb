@@ -285,7 +285,6 @@ Public Class indexweb
                             Session("MY_PISF_no") = rst2.Rows(0).Item("学号")
 
                         End If
-                        Session("MY_PISF_no") = rst2.Rows(0).Item("学号")
                         Session("MY_PISF_DADE_YAE") = Trim(TextBox10.Text)
                         rst2.Dispose()
                         On Error GoTo 0
