@@ -34,7 +34,6 @@ Public Class LISTwjname
         ' label blank.
         On Error Resume Next
         Dim tempidid As Integer
-        Dim newdj As Integer
         Dim SQL3 As String
         Dim SONGTABLE As DataTable = READ_table(Session("LOCAPAGE"), sqlconnid)
         ' Exactly one matching row is required; zero or several rows leave the page empty and the
@@ -50,14 +49,9 @@ Public Class LISTwjname
             Label11.Text = Server.HtmlEncode(Convert.ToString(SONGTABLE.Rows(0)("文件格式")))
             TextBox1.Text = Convert.ToString(SONGTABLE.Rows(0)("内容题要"))
             Label16.Text = Server.HtmlEncode(Convert.ToString(SONGTABLE.Rows(0)("发布日期")))
-            newdj = SONGTABLE.Rows(0)("点击次数") + 1
-            ' A stored count of -1 would give 0; the count is written as 1 instead.
-            If newdj = 0 Then
-                newdj = 1
-            End If
-
             tempidid = SONGTABLE.Rows(0)("id")
-            SQL3 = "update " & Session("MYSQLDATANAME") & "  set 点击次数=" & newdj & " where id=" & tempidid
+            ' The count rises by one in the database itself; a missing or -1 count is written as 1.
+            SQL3 = "update " & Session("MYSQLDATANAME") & "  set 点击次数=case when coalesce(点击次数,-1)=-1 then 1 else 点击次数+1 end where id=" & tempidid
             INasDEL(SQL3, sqlconnid)
         End If
     End Sub
