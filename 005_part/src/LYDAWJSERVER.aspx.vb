@@ -16,11 +16,11 @@ Public Class LYDAWJSERVER
 
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Session("usenamw_index_true") = False Then
+            Me.Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
+            Me.Response.End()
+        End If
         If Page.IsPostBack = False Then
-            If Session("usenamw_index_true") = False Then
-                Me.Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
-                Me.Response.End()
-            End If
             connecttodata()
         End If
     End Sub
@@ -102,7 +102,7 @@ Public Class LYDAWJSERVER
         ltlAlert.Text = "alert('" & message & "')"
     End Sub
     Private Sub delesFILE()
-        On Error Resume Next
+        On Error GoTo DeleErr
         my_dataset = CType(Session("mydataset"), DataTable)
         For Each itemDataGrid As DataGridItem In DataGrid1.Items
             If Not itemDataGrid.ItemType = ListItemType.Header And
@@ -119,10 +119,14 @@ Public Class LYDAWJSERVER
                 End If
             End If
         Next
+        my_dataset.AcceptChanges()
         If my_dataset.Rows.Count <> 0 Then
             DataGrid1.DataSource = my_dataset
             DataGrid1.DataBind()
         End If
+        Exit Sub
+DeleErr:
+        MYALLMsgBox("删除记录时出错：" & Err.Description)
     End Sub
 
     Private Sub uploadfile()
@@ -131,7 +135,7 @@ Public Class LYDAWJSERVER
             Server.Transfer("USERLOG.ASPX")
         End If
 
-        On Error Resume Next
+        On Error GoTo DownErr
         my_dataset = CType(Session("mydataset"), DataTable)
         For Each itemDataGrid As DataGridItem In DataGrid1.Items
             If Not itemDataGrid.ItemType = ListItemType.Header And
@@ -139,9 +143,8 @@ Public Class LYDAWJSERVER
              Not itemDataGrid.ItemType = ListItemType.Pager Then
                 Dim ifCheck As Boolean = DirectCast(itemDataGrid.Cells(0).FindControl("CHKSELECT"), CheckBox).Checked
                 If ifCheck Then
-                    my_dataset.Rows(itemDataGrid.DataSetIndex).Delete()
                     Dim sqlstr As String
-                    sqlstr = " select * from  " & Session("MYSQLDATANAME") & "  where id=" & Convert.ToInt64(Trim(Me.DataGrid1.Items(itemDataGrid.DataSetIndex).Cells(6).Text))
+                    sqlstr = " select * from  " & Session("MYSQLDATANAME") & "  where id=" & Convert.ToInt64(Trim(itemDataGrid.Cells(6).Text))
                     Dim my_ev_dataset As DataTable = READ_table(sqlstr, sqlconnid)
                     If my_ev_dataset.Rows.Count = 1 Then
                         Dim filelen, filename, fielexp
@@ -158,7 +161,9 @@ Public Class LYDAWJSERVER
                 End If
             End If
         Next
-
+        Exit Sub
+DownErr:
+        MYALLMsgBox("下载文件时出错：" & Err.Description)
     End Sub
 
     Private Sub Linkbutton2_Click(ByVal sender As Object, ByVal e As EventArgs)
