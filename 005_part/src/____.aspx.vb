@@ -140,11 +140,12 @@ Partial Public Class addblyda
         Dim MYTABLE As DataTable
         If Session("CheckEditORaddi") = True Then
             Dim objectID As Integer
-            MYTABLE = READ_table(Session("LOCAPAGE"), sqlconnid)
-            ' The first row's ID picks the record to update.
-            objectID = MYTABLE.Rows.Item(0)("ID")
+            Dim dataObj As linqjwgldatasql = Nothing
             Try
-                Dim dataObj As New linqjwgldatasql(linqsqlconnid)
+                MYTABLE = READ_table(Session("LOCAPAGE"), sqlconnid)
+                ' The first row's ID picks the record to update.
+                objectID = MYTABLE.Rows.Item(0)("ID")
+                dataObj = New linqjwgldatasql(linqsqlconnid)
                 If dataObj.DatabaseExists Then
                     ' First throws when no row matches; the Catch below shows that message as an
                     ' alert.
@@ -180,6 +181,8 @@ Partial Public Class addblyda
 
             Catch ex As Exception
                 MYALLMsgBox(ex.Message)
+            Finally
+                If dataObj IsNot Nothing Then dataObj.Dispose()
             End Try
 
         Else
@@ -187,7 +190,7 @@ Partial Public Class addblyda
             Dim objectID As Integer
             objectID = 0
             Try
-                Dim dataObj As New linqjwgldatasql(linqsqlconnid)
+                Using dataObj As New linqjwgldatasql(linqsqlconnid)
                 If dataObj.DatabaseExists Then
                     Dim wus As New LYDAWJ
                     With wus
@@ -216,6 +219,7 @@ Partial Public Class addblyda
                 Else
                     MYALLMsgBox("不能打开数据库")
                 End If
+                End Using
             Catch ex As Exception
                 MYALLMsgBox(ex.Message)
             End Try
