@@ -95,7 +95,7 @@ Public Class IMGWJSERVER
 
     Private Sub MYALLMsgBox(ByVal message As String)
 
-        message = message.Replace("'", "\")
+        message = message.Replace("'", "\'")
         'replace NewLine with \n
         message = message.Replace(Convert.ToChar(10), "\n")
         ''replace Carriage Return with nothing
@@ -103,7 +103,7 @@ Public Class IMGWJSERVER
         ltlAlert.Text = "alert('" & message & "')"
     End Sub
     Private Sub delesFILE()
-        On Error Resume Next
+        On Error GoTo delerr
         my_dataset = Session("mydataset")
         Dim mydateitem As DataGridItem
         Dim deleURL As Boolean
@@ -114,9 +114,8 @@ Public Class IMGWJSERVER
                 deleURL = CType(mydateitem.Cells(0).FindControl("CHKSELECT"), CheckBox).Checked
                 If deleURL = True Then
                     delete_id = CInt(my_dataset.Rows(mydateitem.DataSetIndex).Item("ID"))
-                    my_dataset.Rows(mydateitem.DataSetIndex).Delete()
                     mysqlcom = "DELETE from IMGWJ where id=" & CStr(delete_id)
-                    INasDEL(mysqlcom, sqlconnid)
+                    If INasDEL(mysqlcom, sqlconnid) Then my_dataset.Rows(mydateitem.DataSetIndex).Delete()
                 End If
             End If
         Next
@@ -124,7 +123,9 @@ Public Class IMGWJSERVER
             DataGrid1.DataSource = my_dataset
             DataGrid1.DataBind()
         End If
-
+        Exit Sub
+delerr:
+        MYALLMsgBox(Err.Description)
     End Sub
     Private Sub uploadfile()
         If Session("USERNAME") = "" Then
@@ -145,7 +146,6 @@ Public Class IMGWJSERVER
             If (mydateitem.ItemType <> ListItemType.Header) And (mydateitem.ItemType <> ListItemType.Footer) And (mydateitem.ItemType <> ListItemType.Pager) Then
                 deleURL = CType(mydateitem.Cells(0).FindControl("CHKSELECT"), CheckBox).Checked
                 If deleURL = True Then
-                    my_dataset.Rows(mydateitem.DataSetIndex).Delete()
                     mysqlcom = "select * from IMGWJ where id=" & Convert.ToInt64(Trim(mydateitem.Cells(6).Text))
                     FILEDATA = READ_table(mysqlcom, sqlconnid)
                     myfilread = 0
