@@ -243,7 +243,7 @@ Public Class myJWGL_LOG
             Else
                 OBJFILEPOST.PostedFile.SaveAs(MY_FILEPATH + "\IMGE\AJWFLASH.swf")
                 MYALLMsgBox("成功上传,请重新启动IE访问本站")
-                Response.Redirect("../index.aspx")
+                ltlAlert.Text = ltlAlert.Text + ";window.location.href='../index.aspx';"
             End If
         End If
 
