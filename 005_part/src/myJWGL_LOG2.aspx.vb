@@ -1,6 +1,7 @@
 Partial Public Class myJWGL_LOG2
     Inherits System.Web.UI.Page
     Dim MY_PISF_MEM As String
+    Dim MY_SAVE_OK As Boolean
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
 
@@ -49,6 +50,7 @@ Partial Public Class myJWGL_LOG2
 
     Private Sub SAVE_PI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SAVE_PI.Click
         LINQSAVE()
+        If MY_SAVE_OK = False Then Exit Sub
         ADD_PI.Enabled = 1
         EDIT_PI.Enabled = 1
         SAVE_PI.Enabled = 0
@@ -59,7 +61,7 @@ Partial Public Class myJWGL_LOG2
     End Sub
 
     Private Sub DEL_PI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DEL_PI.Click
-        On Error Resume Next
+        Try
         Session("my_sql") = "DELETE  FROM  HTTPUSE WHERE ID=" & Session("HU_LOAD_NAME1") & ""
         If INasDEL(Session("my_sql"), sqlconnid) = True Then
             MYALLMsgBox("数据删除成功")
@@ -74,6 +76,9 @@ Partial Public Class myJWGL_LOG2
         DEL_PI.Enabled = 1
         Session("HU_ADDEDIT") = False
         MY_GRIDLOCA()
+        Catch ex As Exception
+            MYALLMsgBox(ex.Message)
+        End Try
     End Sub
 
     Private Sub CLEA_PI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CLEA_PI.Click
@@ -129,18 +134,19 @@ Partial Public Class myJWGL_LOG2
     End Sub
     Public Sub LINQSAVE()
         '保存数据
+        MY_SAVE_OK = False
 
         If Session("HU_ADDEDIT") = True Then
             Session("my_sql") = "SELECT * FROM HTTPUSE  WHERE 友情单位='" & Replace(Trim(TextBox1.Text), "'", "''") & "'"
             Dim dt As DataTable
             dt = READ_table(Session("my_sql"), sqlconnid)
-            If dt.Rows.Count = 1 Then
+            If dt.Rows.Count >= 1 Then
                 MYALLMsgBox(Trim(TextBox1.Text) & "单位已经存在")
                 Exit Sub
             End If
             Try
 
-                Dim db As New linqjwgldatasql(linqsqlconnid)
+                Using db As New linqjwgldatasql(linqsqlconnid)
                 If db.DatabaseExists = True Then
 
 
@@ -156,10 +162,12 @@ Partial Public Class myJWGL_LOG2
                     db.Dispose()
 
 
+                    MY_SAVE_OK = True
                     MYALLMsgBox("数据新增成功")
                 Else
                     MYALLMsgBox("不能打开数据库")
                 End If
+                End Using
 
             Catch ex As Exception
                 MYALLMsgBox(ex.Message)
@@ -170,13 +178,13 @@ Partial Public Class myJWGL_LOG2
             '   原文件开始
             '=============================================================
             Dim ID As Integer
+            Try
             Session("my_sql") = "SELECT * FROM HTTPUSE WHERE ID= " & Session("HU_LOAD_NAME1")
             Dim dt As DataTable
             dt = READ_table(Session("my_sql"), sqlconnid)
             ID = CInt(dt.Rows(0)("ID"))
-            Try
 
-                Dim db As New linqjwgldatasql(linqsqlconnid)
+                Using db As New linqjwgldatasql(linqsqlconnid)
                 If db.DatabaseExists = True Then
 
                     With db.HTTPUSE.Where(Function(HTTPUSE) HTTPUSE.id = ID).First
@@ -189,10 +197,12 @@ Partial Public Class myJWGL_LOG2
 
                     db.Dispose()
 
+                    MY_SAVE_OK = True
                     MYALLMsgBox("数据编辑成功")
                 Else
                     MYALLMsgBox("不能打开数据库")
                 End If
+                End Using
 
             Catch ex As Exception
                 MYALLMsgBox(ex.Message)
