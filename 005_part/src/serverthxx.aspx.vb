@@ -136,7 +136,12 @@ Partial Class serverthxx
             my_blnChecked = CType(my_items.Cells(0).FindControl("CHKSELECT"), CheckBox).Checked
             If my_blnChecked Then
                 '同时删除两个表的同一条记录
+                Err.Clear()
                 myDelItem = my_dataset.Rows(my_items.DataSetIndex).Item("ID")
+                If Err.Number <> 0 Then
+                    MYALLMsgBox(Err.Description)
+                    Exit For
+                End If
                 my_dataset.Rows(my_items.DataSetIndex).Delete()
                 DELSQL = "DELETE FROM THXXJL where id=" & (myDelItem)
                 Call INasDEL(DELSQL, sqlconnid)
@@ -144,6 +149,7 @@ Partial Class serverthxx
 
 100:    Next
         If my_dataset.Rows.Count = 0 Then Exit Sub
+        my_dataset.AcceptChanges()
         DataGrid1.DataSource = my_dataset
         DataGrid1.DataBind()
     End Sub
@@ -154,28 +160,28 @@ Partial Class serverthxx
     Private Sub Linkbutton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Linkbutton2.Click
 
         Dim my_dataset As DataTable
-        ' This replaces the query that paging reuses.
-        Session("my_sql") = " select 学年度,学期,姓名,获奖名称,奖级,奖项,颁奖单位,颁奖时间,类别 from THXXJL  WHERE 学年度='" + SqlText(Dropdownlist4.SelectedValue) + "'  AND 学期='" + SqlText(DropDownList3.SelectedValue) + "' AND 类别='" + SqlText(DropDownList1.SelectedValue) + "'"
+        ' The export query is kept apart from the one paging reuses.
+        Dim my_sql As String = " select 学年度,学期,姓名,获奖名称,奖级,奖项,颁奖单位,颁奖时间,类别 from THXXJL  WHERE 学年度='" + SqlText(Dropdownlist4.SelectedValue) + "'  AND 学期='" + SqlText(DropDownList3.SelectedValue) + "' AND 类别='" + SqlText(DropDownList1.SelectedValue) + "'"
 
-        my_dataset = READ_table(Session("my_sql"), sqlconnid)
+        my_dataset = READ_table(my_sql, sqlconnid)
         objdataexcel(Me.Page, my_dataset)
     End Sub
 
     Private Sub Linkbutton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Linkbutton3.Click
         DataGrid1.CurrentPageIndex = 0
-        Session("my_sql") = " select 学年度,学期,姓名,获奖名称,奖级,奖项,颁奖单位,颁奖时间,类别 from THXXJL  WHERE 学年度='" + SqlText(Dropdownlist4.SelectedValue) + "'  AND 学期='" + SqlText(DropDownList3.SelectedValue) + "' AND 类别='" + SqlText(DropDownList1.SelectedValue) + "'"
+        Dim my_sql As String = " select 学年度,学期,姓名,获奖名称,奖级,奖项,颁奖单位,颁奖时间,类别 from THXXJL  WHERE 学年度='" + SqlText(Dropdownlist4.SelectedValue) + "'  AND 学期='" + SqlText(DropDownList3.SelectedValue) + "' AND 类别='" + SqlText(DropDownList1.SelectedValue) + "'"
         ' For example "2023--2024学年度" followed by the term and category, then "统计表".
         Session("HU_JXTX") = Trim(Dropdownlist4.SelectedValue) + "学年度" + (Trim(DropDownList3.SelectedValue)) + (Trim(DropDownList1.SelectedValue)) + "统计表"
         Try
             Dim my_dataset As DataTable
 
-            my_dataset = READ_table(Session("my_sql"), sqlconnid)
+            my_dataset = READ_table(my_sql, sqlconnid)
             Dim mydataview As New DataView
             mydataview.Table = my_dataset
 
             TABDATAPRINT(Me.Page, mydataview, Session("HU_JXTX"), 35, "")
         Catch ex As Exception
-
+            MYALLMsgBox(ex.Message)
         End Try
     End Sub
 End Class
