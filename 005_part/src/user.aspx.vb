@@ -55,8 +55,8 @@ Partial Class user
             MYALLMsgBox("用户登陆帐户不规范，请重新输入用户姓名")
             Exit Sub
         End If
-        If ValidateInput(my_select, TextBox2.Text) = True Then
-            my_userpass = Trim(TextBox2.Text)
+        If ValidateInput(my_select, TextBox3.Text) = True AndAlso Trim(TextBox2.Text) = Trim(TextBox3.Text) Then
+            my_userpass = Trim(TextBox3.Text)
         Else
             MYALLMsgBox("用户登陆密码不规范，请重新输入用户密码")
             Exit Sub
