@@ -212,10 +212,6 @@ Partial Public Class wjnameserver
                 mybook = CType(myitems.Cells(0).FindControl("CHKSELECT"), CheckBox).Checked
                 If mybook = True Then
 
-                    '这是添加行到表后自动删除行必须的，不然会出现排列顺序出错现象。
-
-                    my_dataset.Rows(myitems.DataSetIndex).Delete()
-
                     mysqlstr = " select * from  " & Session("MYSQLDATANAME") & "   where id=" & CLng(Trim(myitems.Cells(7).Text))
 
                     oConn = New SqlClient.SqlConnection(sqlconnid)
