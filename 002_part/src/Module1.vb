@@ -1718,6 +1718,7 @@ Public Module Module1
     Public Sub MYALLMsgBox(ByVal message As String, ByVal MYAGE As Page)
         If MYAGE.IsPostBack = False Then
 
+            message = message.Replace("\", "\\")
             message = message.Replace("'", "\'")
             message = message.Replace(Convert.ToChar(10), "\n")
             message = message.Replace(Convert.ToChar(13), "")

@@ -24,6 +24,7 @@ Public Class Webindex2
         '在此处放置用户代码以初始化页面
     End Sub
     Private Sub MYALLMsgBox(ByVal message As String)
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
         ' Line feeds become the \n escape and carriage returns are dropped, so "a" CRLF "b"
         ' becomes a\nb in one script string.

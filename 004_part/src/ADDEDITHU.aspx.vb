@@ -171,6 +171,7 @@ Public Class ADDEDITHU
     End Function
 
     Private Sub MYALLMsgBox(ByVal message As String)
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
         message = message.Replace(Convert.ToChar(10), "\n")
         message = message.Replace(Convert.ToChar(13), "")

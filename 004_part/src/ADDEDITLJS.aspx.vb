@@ -148,6 +148,7 @@ Public Class ADDEDITLJS
     End Function
 
     Private Sub MYALLMsgBox(ByVal message As String)
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
         message = message.Replace(Convert.ToChar(10), "\n")
         message = message.Replace(Convert.ToChar(13), "")

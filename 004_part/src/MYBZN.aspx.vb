@@ -268,6 +268,7 @@ Partial Public Class MYBZN
     Private Sub MYALLMsgBox(ByVal message As String)
         ' The message is placed inside a single-quoted JavaScript string. Quotes are escaped, line
         ' feeds become \n, and carriage returns are dropped.
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
         message = message.Replace(Convert.ToChar(10), "\n")
         message = message.Replace(Convert.ToChar(13), "")

@@ -336,6 +336,7 @@ Public Class mydeyepy1
     Private Sub MYALLMsgBox(ByVal message As String)
         ' The message goes inside a single-quoted JavaScript alert, so apostrophes are escaped
         ' with a backslash. A line feed becomes the \n escape, and carriage returns are dropped.
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
         message = message.Replace(Convert.ToChar(10), "\n")
         message = message.Replace(Convert.ToChar(13), "")

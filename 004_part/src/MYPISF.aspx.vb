@@ -236,6 +236,7 @@ Partial Public Class MYPISF
         Return Convert.ToString(value).Replace("'", "''")
     End Function
     Private Sub MYALLMsgBox(ByVal [message] As String)
+        [message] = [message].Replace("\", "\\")
         [message] = [message].Replace("'", "\'")
         [message] = [message].Replace(Convert.ToChar(10), "\n")
         [message] = [message].Replace(Convert.ToChar(13), "")

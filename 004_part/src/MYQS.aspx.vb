@@ -293,6 +293,7 @@ Public Class myqs
     End Sub
     '提示框
     Private Sub MYALLMsgBox(ByVal message As String)
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
         message = message.Replace(CType(Microsoft.VisualBasic.ControlChars.Lf, Char), "\n")
         message = message.Replace(CType(Microsoft.VisualBasic.ControlChars.Cr, Char), "")

@@ -159,6 +159,7 @@ Public Class myqslistcheck
 
     Private Sub MYALLMsgBox(ByVal message As String)
         '把各种影响的字符处理
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
         message = message.Replace(Convert.ToChar(10), "\n")
         message = message.Replace(Convert.ToChar(13), "")

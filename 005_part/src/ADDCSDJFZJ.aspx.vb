@@ -70,6 +70,7 @@ Partial Class ADDCSDJFZJ
     Private Sub MYALLMsgBox(ByVal message As String)
         ' Line feeds become the \n escape and carriage returns are dropped, so a CRLF pair gives a
         ' single break and the alert literal stays on one line.
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
         message = message.Replace(Convert.ToChar(10), "\n")
         message = message.Replace(Convert.ToChar(13), "")

@@ -58,6 +58,7 @@ Partial Public Class ADDTHXXJL
     End Sub
 
     Private Sub MYALLMsgBox(ByVal message As String) '自己定义的ALERTMESSAGEBOX函数
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
         message = message.Replace(Convert.ToChar(10), "\n")
         message = message.Replace(Convert.ToChar(13), "")

@@ -118,6 +118,7 @@ Public Class LISTuser
     Private Sub MYALLMsgBox(ByVal message As String)
 
         '单引号替换问题
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
 
         '换行符替换问题

@@ -96,6 +96,7 @@ Public Class LYDAWJSERVER
     End Sub
 
     Private Sub MYALLMsgBox(ByVal message As String)
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
         message = message.Replace(Convert.ToChar(10), "\n")
         message = message.Replace(Convert.ToChar(13), "")

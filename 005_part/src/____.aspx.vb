@@ -80,6 +80,7 @@ Partial Public Class addblyda
     Private Sub MYALLMsgBox(ByVal message As String)
         ' Quotes are escaped and line breaks turned into \n so the message stays inside the
         ' single-quoted alert string.
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
         message = message.Replace(Convert.ToChar(10), "\n")
         message = message.Replace(Convert.ToChar(13), "")

@@ -95,6 +95,7 @@ Public Class IMGWJSERVER
 
     Private Sub MYALLMsgBox(ByVal message As String)
 
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
         'replace NewLine with \n
         message = message.Replace(Convert.ToChar(10), "\n")

@@ -101,6 +101,7 @@ Partial Class serverthxx
     End Sub
     Private Sub MYALLMsgBox(ByVal message As String)
         '弹出提示对话框
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
         message = message.Replace(Convert.ToChar(10), "\n")
         message = message.Replace(Convert.ToChar(13), "")

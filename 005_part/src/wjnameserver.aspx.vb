@@ -128,6 +128,7 @@ Partial Public Class wjnameserver
     '显示提示信息
     Private Sub MYALLMsgBox(ByVal message As String)
         '将特殊符号
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
         message = message.Replace(Convert.ToChar(10), "\n")
         message = message.Replace(Convert.ToChar(13), "")

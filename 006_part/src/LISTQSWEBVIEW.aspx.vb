@@ -430,6 +430,7 @@ Public Class LISTQSWEBVIEW
     Private Sub MYALLMsgBox(ByVal message As String)
         '   将字符串中所有特殊符号进行转义
 
+        message = message.Replace("\", "\\")
         message = message.Replace("'", "\'")
         message = message.Replace(Convert.ToChar(10), "\n")
         message = message.Replace(Convert.ToChar(13), "")
