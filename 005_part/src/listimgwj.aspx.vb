@@ -120,6 +120,7 @@ Public Class IMGWJSERVER
                 End If
             End If
         Next
+        my_dataset.AcceptChanges()
         If my_dataset.Rows.Count <> 0 Then
             DataGrid1.DataSource = my_dataset
             DataGrid1.DataBind()

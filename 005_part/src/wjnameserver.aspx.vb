@@ -172,6 +172,7 @@ Partial Public Class wjnameserver
             End If
         Next
 
+        my_dataset.AcceptChanges()
         If Not my_dataset.Rows.Count = 0 Then
             DataGrid1.DataSource = my_dataset
             DataGrid1.DataBind()
