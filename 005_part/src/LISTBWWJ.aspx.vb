@@ -70,20 +70,16 @@ Partial Public Class LISTBWWJ
             Me.Label3.Text = Server.HtmlEncode(temptitle)
            
             tempcon = "     " & tempcon & "  发文时间:  " & Convert.ToString(myt.Rows(0).Item("发布日期"))
-            Dim allocatnum As Integer
             Dim myid As Integer
-            ' The stored count plus one, e.g. 41 stored gives 42 written.
-            allocatnum = myt.Rows(0).Item("点击次数") + 1
             myid = myt.Rows(0).Item("id")
-            ' A stored value of -1 would give 0, so it is raised to 1.
-            If allocatnum = 0 Then allocatnum = 1
             ' Every value the update needs is already copied into locals.
             myt.Dispose()
 
             '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             '点击次数修改 
+            ' The count rises by one in the database itself; a missing or -1 count is written as 1.
             '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-            mysql = "update " & Session("MYSQLDATANAME") & "  set 点击次数=" & allocatnum & " where id=" & myid
+            mysql = "update " & Session("MYSQLDATANAME") & "  set 点击次数=case when coalesce(点击次数,-1)=-1 then 1 else 点击次数+1 end where id=" & myid
 
 
             INasDEL(mysql, sqlconnid)
