@@ -19,12 +19,11 @@ Public Class listdataQSnewview1
 #End Region
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Session("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Me.Page.IsPostBack = False Then
-            ' The login check runs only on the first request; postbacks are not checked again.
-            If Session("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             Call my_conndata_qs()
             Label1.Text = Session("HU_JXTX")
 

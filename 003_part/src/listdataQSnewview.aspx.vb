@@ -16,12 +16,12 @@ Public Class listdataQSnewview
 #End Region
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Response.End stops the request here, so nothing below runs for a missing login.
+        If Session("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Not Page.IsPostBack Then
-            ' Response.End stops the request here, so nothing below runs for a missing login.
-            If Session("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
 
             ''按表人数决定每页要显示的行数
             Label1.Text = Session("HU_JXTX")

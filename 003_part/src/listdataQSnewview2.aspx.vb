@@ -22,12 +22,12 @@ Partial Class listdataQSnewview2
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load, Me.Load
         '在此处放置初始化页的用户代码
+        ' Stops the page before any data is read when no login user is in session.
+        If Session.Item("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Page.IsPostBack = False Then
-            ' Stops the page before any data is read when no login user is in session.
-            If Session.Item("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             Me.TextBox1.Text = Session("PAGECOUN")
             Call my_conndata_qs()
             Me.Label1.Text = Session("HU_JXTX")

@@ -15,11 +15,11 @@ Public Class JWGLHUSJBY
     Private Const GRADE As String = "班别 LIKE @grade AND (学籍变动='' OR 学籍变动='入' OR 学籍变动='复')"
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Session("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Not Page.IsPostBack Then
-            If Session("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             TextBox1.Text = Now.Year
             For Each r As DataRow In READ_table("SELECT * FROM NEJ", sqlconnid).Rows
                 DropDownList1.Items.Add(Trim(r("年级")))

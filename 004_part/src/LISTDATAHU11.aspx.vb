@@ -86,15 +86,15 @@ Public Class listdatahu11
 #End Region
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' An empty login key in session means the user did not come through the login page.
+        ' Response.End stops the page before any data is read.
+        If Session.Item("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         ' Runs only on the first request. On postbacks the lists and fields keep their state, and
         ' the event handlers reload what changes.
         If Page.IsPostBack = False Then
-            ' An empty login key in session means the user did not come through the login page.
-            ' Response.End stops the page before any data is read.
-            If Session.Item("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
 
             Call my_load()
         End If

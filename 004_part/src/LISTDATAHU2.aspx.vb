@@ -9,11 +9,11 @@ Public Class LISTDATAHU2
     Protected WithEvents LinkButton1, LinkButton2, LinkButton3, LinkButton4, LinkButton5 As LinkButton
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Session("HU_LOAD_NAME") = "" Or Session("MY_PISF_no") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Not Page.IsPostBack Then
-            If Session("HU_LOAD_NAME") = "" Or Session("MY_PISF_no") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             LinkButton1_Click(LinkButton1, EventArgs.Empty)
         End If
     End Sub

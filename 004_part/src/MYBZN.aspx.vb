@@ -21,15 +21,15 @@ Partial Public Class MYBZN
 #End Region
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load, Me.Load
+        ' A missing session value compares equal to "" here, so both an absent login and an
+        ' empty login stop the page.
+        If Session("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Page.IsPostBack = False Then
 
 
-            ' A missing session value compares equal to "" here, so both an absent login and an
-            ' empty login stop the page.
-            If Session("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             ' Starts in add mode, so the first list fill selects the last row.
             Session("HU_ADDEDIT") = True
 

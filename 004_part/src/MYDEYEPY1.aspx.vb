@@ -16,13 +16,13 @@ Public Class mydeyepy1
 #End Region
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Without a logged-in user the page writes a notice, and Response.End stops the
+        ' request.
+        If Session("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Page.IsPostBack = False Then
-            ' Without a logged-in user the page writes a notice, and Response.End stops the
-            ' request.
-            If Session("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             my_load()
             ' The default category matches LinkButton2 being highlighted below.
             Session("MY_PISF_MEM") = "学习"

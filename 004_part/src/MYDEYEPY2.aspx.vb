@@ -14,11 +14,11 @@ Public Class MYDEYEPY2
     Protected WithEvents ltlAlert As Literal
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Session("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Not Page.IsPostBack Then
-            If Session("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             Label3.Text = Session("HU_JXTX")
             TextBox1.Text = Format(Now, "yyyy-MM-dd")
             ' The students listed are those MYDEYEPY1 lists: the class's, with 学籍变动 blank, 入 or 复.

@@ -21,11 +21,11 @@ Public Class myqsCREAT
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '在此处放置用户代码以初始化页面
+        If Session("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Not Page.IsPostBack Then
-            If Session("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             Panel1.Visible = False
             If setsqlorvfpboot = True Or Session("jwgl_log_tf") = False Then
                 Button2.Enabled = False

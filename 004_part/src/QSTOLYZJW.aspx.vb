@@ -11,11 +11,11 @@ Public Class QSTOLYZJW
     Protected WithEvents LinkButton1 As LinkButton
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Session("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Not Page.IsPostBack Then
-            If Session("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             Dim i As Integer = Now.Year
             If Now.Month > 2 And Now.Month < 8 Then i = Now.Year - 1
             For i = i To 1960 Step -1

@@ -17,13 +17,13 @@ Partial Public Class WEBNEJ
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '在此处放置用户代码以初始化页面
 
+        ' A missing session value compares equal to an empty string, so both cases end the
+        ' response here and MY_LOCAHU never runs.
+        If Session("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Page.IsPostBack = False Then
-            ' A missing session value compares equal to an empty string, so both cases end the
-            ' response here and MY_LOCAHU never runs.
-            If Session("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             MY_LOCAHU()
         End If
 

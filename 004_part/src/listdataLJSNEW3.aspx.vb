@@ -23,12 +23,12 @@ Partial Class listdataLJSNEW3
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load, Me.Load
         '在此处放置初始化页的用户代码
 
+        '判断是否非法用户
+        If Session("HU_LOAD_NAME") = "" Or Session("MY_PISF_no") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Me.Page.IsPostBack = False Then
-            '判断是否非法用户
-            If Session("HU_LOAD_NAME") = "" Or Session("MY_PISF_no") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             load_hu_namedata()
         End If
     End Sub

@@ -15,12 +15,12 @@ Partial Class myJWGL_LOG1
     End Sub
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If Page.IsPostBack = False Then
-            If Session("jwgl_log_user") = "" Then '用户未登录
+        If Session("jwgl_log_user") = "" Then '用户未登录
 
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
+        If Page.IsPostBack = False Then
             '用GRIDVIEW 显示记录
             MY_GRIDLOCA()
             MY_LOAD()

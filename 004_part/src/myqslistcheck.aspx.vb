@@ -21,13 +21,13 @@ Public Class myqslistcheck
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load, Me.Load
         '在此处放置用户代码以初始化页面
+        ' A missing session value also compares equal to "" here, so a visitor who is not
+        ' signed in is stopped as well.
+        If Session("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Page.IsPostBack = False Then
-            ' A missing session value also compares equal to "" here, so a visitor who is not
-            ' signed in is stopped as well.
-            If Session("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             ' A value of -1 means no row is in edit mode.
             Session("qseditid") = -1
             Call connecttodata()

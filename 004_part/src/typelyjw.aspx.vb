@@ -20,14 +20,14 @@ Public Class typelyjw
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
+        ' Response.End stops the page here, so the lists are never filled without a logged-in
+        ' user.
+        If Session("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Not IsPostBack Then
 
-            ' Response.End stops the page here, so the lists are never filled without a logged-in
-            ' user.
-            If Session("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             Call my_load()
             ' Draws the chart once for the default selections on first load.
             LinkButton1_Click("LinkButton1", System.EventArgs.Empty)

@@ -27,13 +27,6 @@ Public Class IMGWJserverimage
 #End Region
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Postbacks leave here because the link and list event handlers run after Load and do
-        ' their own loading.
-        If Not Page.IsPostBack Then
-        Else
-            Exit Sub
-        End If
-        pagesize = 10
         ' In late binding, a missing session value compares equal to False, so an absent login
         ' flag also gets this message. Response.End stops the request, so the first page is not
         ' loaded.
@@ -41,6 +34,13 @@ Public Class IMGWJserverimage
             Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
             Response.End()
         End If
+        ' Postbacks leave here because the link and list event handlers run after Load and do
+        ' their own loading.
+        If Not Page.IsPostBack Then
+        Else
+            Exit Sub
+        End If
+        pagesize = 10
 
         ' The first request shows page 1.
         LinkButton1_Click("LinkButton1", EventArgs.Empty)

@@ -18,15 +18,15 @@ Partial Public Class LISTBWWJ
 #End Region
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' A missing session value compares as False, so the page stops here unless sign-in set
+        ' it; Response.End skips the rest of the request.
+        If Session("usenamw_index_true") = False Then
+            Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         ' Only the first load counts a view; the download click is a postback and leaves the count
         ' alone.
         If Page.IsPostBack = False Then
-            ' A missing session value compares as False, so the page stops here unless sign-in set
-            ' it; Response.End skips the rest of the request.
-            If Session("usenamw_index_true") = False Then
-                Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             Call LOCA()
         End If
 

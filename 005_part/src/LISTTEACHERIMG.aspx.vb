@@ -21,14 +21,14 @@ Public Class LISTTEACHERIMG
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '在此处放置用户代码以初始化页面
+        ' A missing session value compares equal to False, so visitors who never logged in are
+        ' stopped, and Response.End ends the request before LOCA runs.
+        If Session("usenamw_index_true") = False Then
+            Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Me.Page.IsPostBack = False Then
 
-            ' A missing session value compares equal to False, so visitors who never logged in are
-            ' stopped, and Response.End ends the request before LOCA runs.
-            If Session("usenamw_index_true") = False Then
-                Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             Call LOCA()
         End If
     End Sub

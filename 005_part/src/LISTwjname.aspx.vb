@@ -17,13 +17,13 @@ Public Class LISTwjname
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '在此处放置初始化页的用户代码
+        ' A missing session value also counts as False, so pages opened without signing in
+        ' through INDEX.ASPX stop here.
+        If Session("usenamw_index_true") = False Then
+            Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Page.IsPostBack = False Then
-            ' A missing session value also counts as False, so pages opened without signing in
-            ' through INDEX.ASPX stop here.
-            If Session("usenamw_index_true") = False Then
-                Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             ' This runs only on the first load, so a download postback does not add another view.
             Call LOCA()
         End If

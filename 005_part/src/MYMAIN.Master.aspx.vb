@@ -22,15 +22,15 @@ Partial Public Class MYMAIN
 
     End Sub
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load, Me.Load
+        ' Every request is checked, postbacks included. A missing session
+        ' value compares equal to an empty string, so a visitor with no login session is also
+        ' refused. Response.End stops the page here, so the rights checks below never run for
+        ' such a visitor.
+        If Session("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本主页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Not Page.IsPostBack Then
-            ' Only the first request is checked; postbacks skip this block. A missing session
-            ' value compares equal to an empty string, so a visitor with no login session is also
-            ' refused. Response.End stops the page here, so the rights checks below never run for
-            ' such a visitor.
-            If Session("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本主页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
 
             ' A missing flag also counts as False here, so a session without it gets the
             ' restricted menu.

@@ -7,11 +7,11 @@ Public Class SERVERCSDJFZJ
     Protected WithEvents LinkButton1 As LinkButton
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Session("jwgl_log_user") = "" Then
+            Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Not Page.IsPostBack Then
-            If Session("jwgl_log_user") = "" Then
-                Response.Write("对不起,你可能是非法用户,不能直接运行本页。或者你已关闭主页窗口,请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             DataGrid1.DataSource = READ_table("SELECT 姓名,学年度,学期,类型,科目,发布日期,ID FROM CSDJFZJ ORDER BY ID DESC", sqlconnid)
             DataGrid1.DataBind()
         End If

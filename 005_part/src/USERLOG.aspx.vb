@@ -7,11 +7,11 @@ Public Class USERLOG
     Protected WithEvents ltlAlert As Literal
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Session("usenamw_index_true") = False Then
+            Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Not Page.IsPostBack Then
-            If Session("usenamw_index_true") = False Then
-                Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             Session("MYCHECKNUBR_INT") = mynumbr()
             Button3.Text = Session("MYCHECKNUBR_INT")
         End If

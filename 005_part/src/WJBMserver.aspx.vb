@@ -10,11 +10,11 @@ Public Class WJBMserver
     Protected WithEvents DataGrid1 As System.Web.UI.WebControls.DataGrid
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Session("usenamw_index_true") = False Then
+            Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Page.IsPostBack = False Then
-            If Session("usenamw_index_true") = False Then
-                Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             Label1.Text = Session("HU_JXTX")
             CheckBox1.Visible = (Session("SYSTEMADMIN") = True)
             DataGrid1.DataSource = READ_table(Session("my_sql"), sqlconnid)

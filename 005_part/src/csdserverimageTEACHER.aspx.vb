@@ -29,15 +29,15 @@ Partial Public Class csdserverimageTEACHER
     Dim pagesize As Integer
     Dim pagecount As Integer, maxrec As Integer
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' A missing session value compares equal to False, so a visitor without the login flag
+        ' also stops here; Response.End ends the request before any data is read.
+        If Session("usenamw_index_true") = False Then
+            Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Me.Page.IsPostBack = False Then
 
             pagesize = 10
-            ' A missing session value compares equal to False, so a visitor without the login flag
-            ' also stops here; Response.End ends the request before any data is read.
-            If Session("usenamw_index_true") = False Then
-                Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             ' The first page is shown through the same handler as the first-page link, which
             ' resets the position in Session.
             Call Me.LinkButton1_Click("LinkButton1", System.EventArgs.Empty)

@@ -15,13 +15,13 @@ Partial Class serverthxx
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        ' An unset session value compares equal to False here, so a session that never passed
+        ' the login page is stopped too.
+        If Session("usenamw_index_true") = False Then
+            Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
+            Response.End()
+        End If
         If Page.IsPostBack = False Then
-            ' An unset session value compares equal to False here, so a session that never passed
-            ' the login page is stopped too.
-            If Session("usenamw_index_true") = False Then
-                Response.Write("对不起,你不能直接运行本页。请重新运行 INDEX.ASPX 登陆主页")
-                Response.End()
-            End If
             ''--------------------------------所有用户均可运行此页--------------------------------------------
             MY_LOAD()
         End If
