@@ -49,11 +49,12 @@ Public Class ADDEDITHU
         Session("pbjl") = DropDownList2.SelectedValue
         hutext15.Text = Session("nejl") & Session("pbjl")
         ListBox1.Items.Clear()
-        Dim db As New linqjwgldatasql(linqsqlconnid)
+        Using db As New linqjwgldatasql(linqsqlconnid)
         For Each r In From h In db.hu Where h.班别 = hutext15.Text Order By h.学号
             ListBox1.Items.Add(New ListItem(Trim(r.学号) & "  " & Trim(r.姓名) & "  " & r.学籍变动, r.id))
         Next
         db.Dispose()
+        End Using
     End Sub
 
     Private Sub DropDownList1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DropDownList1.SelectedIndexChanged, DropDownList2.SelectedIndexChanged
@@ -101,7 +102,7 @@ Public Class ADDEDITHU
             Exit Sub
         End If
         Try
-            Dim db As New linqjwgldatasql(linqsqlconnid)
+            Using db As New linqjwgldatasql(linqsqlconnid)
             Dim r As StudentRecord
             If sender Is Button1 Then
                 r = New StudentRecord
@@ -145,6 +146,7 @@ Public Class ADDEDITHU
             End If
             db.SubmitChanges()
             db.Dispose()
+            End Using
             MYALLMsgBox(IIf(sender Is Button1, "数据新增成功", "数据编辑成功"))
         Catch ex As Exception
             MYALLMsgBox(ex.Message)
@@ -154,10 +156,11 @@ Public Class ADDEDITHU
 
     Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
         Try
-            Dim db As New linqjwgldatasql(linqsqlconnid)
+            Using db As New linqjwgldatasql(linqsqlconnid)
             db.hu.DeleteOnSubmit(LISTROW(db))
             db.SubmitChanges()
             db.Dispose()
+            End Using
             MYALLMsgBox("数据删除成功")
         Catch ex As Exception
             MYALLMsgBox(ex.Message)

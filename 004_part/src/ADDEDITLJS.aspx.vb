@@ -41,11 +41,12 @@ Public Class ADDEDITLJS
         hutext15.Text = DropDownList1.SelectedValue & DropDownList2.SelectedValue
         Textbox2.Text = TextBox3.Text
         ListBox1.Items.Clear()
-        Dim db As New linqjwgldatasql(linqsqlconnid)
+        Using db As New linqjwgldatasql(linqsqlconnid)
         For Each r In From h In db.ljs Where h.班别 = hutext15.Text AndAlso h.届别 = CDec(Val(TextBox3.Text)) Order By h.学号
             ListBox1.Items.Add(New ListItem(Trim(r.学号) & "  " & Trim(r.姓名), r.ID))
         Next
         db.Dispose()
+        End Using
     End Sub
 
     Private Sub DropDownList1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DropDownList1.SelectedIndexChanged, DropDownList2.SelectedIndexChanged, TextBox3.TextChanged
@@ -89,7 +90,7 @@ Public Class ADDEDITLJS
             Exit Sub
         End If
         Try
-            Dim db As New linqjwgldatasql(linqsqlconnid)
+            Using db As New linqjwgldatasql(linqsqlconnid)
             Dim r As StudentRecord2
             If sender Is Button1 Then
                 r = New StudentRecord2
@@ -122,6 +123,7 @@ Public Class ADDEDITLJS
             r.去向地方 = Trim(HUTEXT13.Text)
             db.SubmitChanges()
             db.Dispose()
+            End Using
             MYALLMsgBox(IIf(sender Is Button1, "数据新增成功", "数据编辑成功"))
         Catch ex As Exception
             MYALLMsgBox(ex.Message)
@@ -131,10 +133,11 @@ Public Class ADDEDITLJS
 
     Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
         Try
-            Dim db As New linqjwgldatasql(linqsqlconnid)
+            Using db As New linqjwgldatasql(linqsqlconnid)
             db.ljs.DeleteOnSubmit(LISTROW(db))
             db.SubmitChanges()
             db.Dispose()
+            End Using
             MYALLMsgBox("数据删除成功")
         Catch ex As Exception
             MYALLMsgBox(ex.Message)

@@ -52,7 +52,7 @@ Public Class MYDEYEPY2
             Exit Sub
         End If
         Try
-            Dim db As New linqjwgldatasql(linqsqlconnid)
+            Using db As New linqjwgldatasql(linqsqlconnid)
             Dim ins As New RewardPunishmentRecord
             With ins
                 .学号 = DropDownList1.SelectedValue
@@ -68,6 +68,7 @@ Public Class MYDEYEPY2
             db.jlsf.InsertOnSubmit(ins)
             db.SubmitChanges()
             db.Dispose()
+            End Using
             TextBox2.Text = ""
             ltlAlert.Text = "alert('数据新增成功')"
         Catch exp As Exception

@@ -58,10 +58,11 @@ Public Class MYJCBW
             Exit Sub
         End If
         Try
-            Dim db As New linqjwgldatasql(linqsqlconnid)
+            Using db As New linqjwgldatasql(linqsqlconnid)
             db.jcbw2.InsertOnSubmit(New PeriodScheduleRecord With {.学年度 = DropDownList3.SelectedValue, .班别 = DropDownList1.SelectedValue & DropDownList2.SelectedValue, .科目 = DropDownList4.SelectedValue, .姓名 = Trim(TextBox1.Text)})
             db.SubmitChanges()
             db.Dispose()
+            End Using
             Label4.Text = "数据新增成功"
         Catch ex As Exception
             Label4.Text = ex.Message

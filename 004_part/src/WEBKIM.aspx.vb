@@ -52,10 +52,11 @@ Public Class WEBKIM
             Exit Sub
         End If
         Try
-            Dim db As New linqjwgldatasql(linqsqlconnid)
+            Using db As New linqjwgldatasql(linqsqlconnid)
             db.kim.InsertOnSubmit(New SubjectScore With {.科目 = Trim(TextBox1.Text), .优分 = CInt(Val(TextBox2.Text)), .良分 = CInt(Val(TextBox3.Text)), .合分 = CInt(Val(TextBox4.Text)), .差分 = CInt(Val(TextBox5.Text))})
             db.SubmitChanges()
             db.Dispose()
+            End Using
             MY_LOCAKIM()
         Catch ex As Exception
             Label4.Text = ex.Message
@@ -65,10 +66,11 @@ Public Class WEBKIM
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         '删除
         Dim name As String = ListBox1.SelectedValue
-        Dim db As New linqjwgldatasql(linqsqlconnid)
+        Using db As New linqjwgldatasql(linqsqlconnid)
         db.kim.DeleteAllOnSubmit(db.kim.Where(Function(r) r.科目 = name))
         db.SubmitChanges()
         db.Dispose()
+        End Using
         MY_LOCAKIM()
     End Sub
 

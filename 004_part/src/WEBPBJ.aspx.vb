@@ -46,10 +46,11 @@ Public Class WEBPBJ
             Exit Sub
         End If
         Try
-            Dim db As New linqjwgldatasql(linqsqlconnid)
+            Using db As New linqjwgldatasql(linqsqlconnid)
             db.pbj.InsertOnSubmit(New ClassRecord With {.班级 = Trim(TextBox1.Text)})
             db.SubmitChanges()
             db.Dispose()
+            End Using
             MY_LOCAPBJ()
         Catch ex As Exception
             Label4.Text = ex.Message
@@ -59,10 +60,11 @@ Public Class WEBPBJ
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         '删除
         Dim name As String = ListBox1.SelectedValue
-        Dim db As New linqjwgldatasql(linqsqlconnid)
+        Using db As New linqjwgldatasql(linqsqlconnid)
         db.pbj.DeleteAllOnSubmit(db.pbj.Where(Function(r) r.班级 = name))
         db.SubmitChanges()
         db.Dispose()
+        End Using
         MY_LOCAPBJ()
     End Sub
 

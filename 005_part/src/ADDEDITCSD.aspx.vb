@@ -30,13 +30,14 @@ Public Class ADDEDITCSD
     End Sub
 
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
-        Dim da As New linqjwgldatasql(linqsqlconnid)
+        Using da As New linqjwgldatasql(linqsqlconnid)
         Dim one = (From c In da.csd Where c.id = CInt(ListBox1.SelectedValue)).First
         TextBox1.Text = Trim(one.姓名)
         TextBox2.Text = Trim(one.科组)
         TextBox3.Text = one.备注
         DropDownList1.SelectedIndex = DropDownList1.Items.IndexOf(DropDownList1.Items.FindByValue(Trim(one.变动情况)))
         da.Dispose()
+        End Using
     End Sub
 
     ' Button1 adds a teacher, Button2 saves the one chosen in the list.
@@ -47,7 +48,7 @@ Public Class ADDEDITCSD
         End If
         If sender Is Button2 AndAlso ListBox1.SelectedIndex < 0 Then Exit Sub
         Try
-            Dim da As New linqjwgldatasql(linqsqlconnid)
+            Using da As New linqjwgldatasql(linqsqlconnid)
             Dim one As csd
             If sender Is Button2 Then
                 one = (From c In da.csd Where c.id = CInt(ListBox1.SelectedValue)).First
@@ -68,6 +69,7 @@ Public Class ADDEDITCSD
             End If
             da.SubmitChanges()
             da.Dispose()
+            End Using
             ltlAlert.Text = "alert('数据保存成功')"
         Catch ex As Exception
             ltlAlert.Text = "alert('" & HttpUtility.JavaScriptStringEncode(ex.Message) & "')"
