@@ -302,13 +302,12 @@ Friend Class MY_JX
                 End If
                 Dim KEY_FIND_NODES() As TreeNode
                 Dim KM_KIM_KEY As TreeNode
-                ' After deleting, the previous sibling topic becomes the saved location, so the
-                ' rebuild below selects it. For the first topic PrevNode is Nothing, and the error
-                ' is passed over by On Error Resume Next.
+                ' After deleting, the previous sibling topic (the next one for the first topic) becomes
+                ' the saved location, so the rebuild below selects it.
                 KEY_FIND_NODES = TreeView1.Nodes.Find(ID_STR_loca, True)
                 KM_KIM_KEY = KEY_FIND_NODES.First
                 id_str_loca_prev = ""
-                id_str_loca_prev = KM_KIM_KEY.PrevNode.Name
+                If KM_KIM_KEY.PrevNode IsNot Nothing Then id_str_loca_prev = KM_KIM_KEY.PrevNode.Name Else id_str_loca_prev = KM_KIM_KEY.NextNode.Name
                 ID_STR_loca = Trim(id_str_loca_prev)
                 Text1.Text = ""
                 Text2.Text = ""

@@ -229,7 +229,8 @@ Friend Class MY_KIM
 
                 If DELETABLE(my_sql, SQLDATACONNSTRING) Then
 
-                    cancel_ID = TreeView1.Nodes.Find(ID_STR_loca, True)(0).PrevNode.Name
+                    Dim delNode As TreeNode = TreeView1.Nodes.Find(ID_STR_loca, True)(0)
+                    If delNode.PrevNode IsNot Nothing Then cancel_ID = delNode.PrevNode.Name Else cancel_ID = delNode.NextNode.Name
 
                     ID_STR_loca = Trim(cancel_ID)
 

@@ -169,7 +169,8 @@ Friend Class MY_KIMJX
                 my_sql = "DELETE FROM  KIMJX  WHERE ID=" & ID_STR
                 If DELETABLE(my_sql, SQLDATACONNSTRING) Then
                     ' ID_STR_loca decides which node tree11 reselects once the tree is rebuilt.
-                    mynodename = TreeView1.Nodes.Find(ID_STR_loca, True)(0).PrevNode.Name
+                    Dim delNode As TreeNode = TreeView1.Nodes.Find(ID_STR_loca, True)(0)
+                    If delNode.PrevNode IsNot Nothing Then mynodename = delNode.PrevNode.Name Else mynodename = delNode.NextNode.Name
                     ID_STR_loca = Trim(mynodename)
                     MsgBox("OK!    成功删除")
                 Else

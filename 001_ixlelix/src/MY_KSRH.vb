@@ -118,9 +118,10 @@ Friend Class MY_KSRH
             my_sql = "DELETE FROM  考试类型 WHERE ID=" & ID_STR
             If DELETABLE(my_sql, SQLDATACONNSTRING) = True Then
                 Dim NAMEX As String
-                ' Keeps the previous sibling selected after the rebuild; if the first node was
-                ' deleted, PrevNode is Nothing and ID_STR_loca keeps its old value.
-                NAMEX = TreeView1.Nodes.Item(ID_STR_loca).PrevNode.Name
+                ' Keeps the previous sibling selected after the rebuild, or the next one if the first
+                ' node was deleted.
+                Dim delNode As TreeNode = TreeView1.Nodes.Item(ID_STR_loca)
+                If delNode.PrevNode IsNot Nothing Then NAMEX = delNode.PrevNode.Name Else NAMEX = delNode.NextNode.Name
                 ID_STR_loca = Trim(NAMEX)
                 MsgBox("成功删除")
             Else

@@ -254,7 +254,8 @@ Friend Class MY_TQ
                 Else
                     MsgBox("不能删除")
                 End If
-                ida = TreeView1.Nodes.Find(ID_STR_loca, True)(0).PrevNode.Name
+                Dim delNode As TreeNode = TreeView1.Nodes.Find(ID_STR_loca, True)(0)
+                If delNode.PrevNode IsNot Nothing Then ida = delNode.PrevNode.Name Else ida = delNode.NextNode.Name
                 ID_STR_loca = Trim(ida)
             End If
         End If

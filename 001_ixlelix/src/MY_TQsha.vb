@@ -658,12 +658,12 @@ Friend Class MY_TQsha
 
             my_sql = "DELETE FROM 大题描述 WHERE ID=" & CStr(MY_DATA1_ID)
             INSERTTABLE(my_sql, sqlDATACONNSTRING)
-            ' Moves the remembered position to the sibling before the last selected question, so
-            ' tree11 reselects that node rather than the deleted key.
+            ' Moves the remembered position to the sibling before the last selected question (the
+            ' one after it for the first), so tree11 reselects that node rather than the deleted key.
             Dim treecouou() As TreeNode = Me.TreeView1.Nodes.Find(ID_STR_loca, True)
             Dim rr As New TreeNode
             rr = treecouou.First
-            Dim treekey1 As String = rr.PrevNode.Name
+            Dim treekey1 As String = If(rr.PrevNode IsNot Nothing, rr.PrevNode.Name, rr.NextNode.Name)
             ID_STR_loca = Trim(treekey1)
             tree11()
 
@@ -690,7 +690,7 @@ Friend Class MY_TQsha
                 Dim treecouou() As TreeNode = Me.TreeView1.Nodes.Find(ID_STR_loca, True)
                 Dim rr As New TreeNode
                 rr = treecouou.First
-                Dim treekey1 As String = rr.PrevNode.Name
+                Dim treekey1 As String = If(rr.PrevNode IsNot Nothing, rr.PrevNode.Name, rr.NextNode.Name)
                 ID_STR_loca = Trim(treekey1)
                 tree11()
             End If

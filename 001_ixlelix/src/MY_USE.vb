@@ -106,7 +106,8 @@ Partial Friend Class MY_USE
         If MsgBox("是否删除" & mynej & "本记录", MsgBoxStyle.YesNo, "删除") = MsgBoxResult.Yes Then
             my_sql = "DELETE FROM USEM WHERE ID=" & ID_STR & ""
             If DELETABLE(my_sql, SQLDATACONNSTRING) = True Then
-                Dim neid = TreeView1.Nodes.Item(ID_STR_loca).PrevNode.Name
+                Dim delNode As TreeNode = TreeView1.Nodes.Item(ID_STR_loca)
+                Dim neid = If(delNode.PrevNode IsNot Nothing, delNode.PrevNode.Name, delNode.NextNode.Name)
                 ID_STR_loca = Trim(neid)
                 MsgBox("成功删除")
             Else
