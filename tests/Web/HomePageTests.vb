@@ -57,7 +57,7 @@ Public Class HomePageTests
         End Function
     End Class
 
-    Private Shared Function Sql(text As String, ParamArray values As Object()) As Object
+    Friend Shared Function Sql(text As String, ParamArray values As Object()) As Object
         If Environment.GetEnvironmentVariable("NTLM_USER_FILE") Is Nothing Then Environment.SetEnvironmentVariable("NTLM_USER_FILE", Path.Combine(SiteDir, "run/ntlm_user"))
         Using cn As New SqlClient.SqlConnection("Data Source=.\SQLEXPRESS;AttachDbFilename=" & Path.Combine(SiteDir, "data/sqldata2011.MDF") & ";Integrated Security=True;Connect Timeout=60;User Instance=True"),
               cmd As New SqlClient.SqlCommand(text, cn)

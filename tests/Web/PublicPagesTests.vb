@@ -150,4 +150,29 @@ Partial Public Class PublicPagesTests
         b.Post(F(), "Webmenu1$LinkButton4")
         StringAssert.Contains(award, b.Html)
     End Sub
+
+    <Test>
+    Public Sub AwardsTickedInTheListAreDeletedOneAfterAnother()
+        ' An administrator: a registered account with 系统管理 set, signed in on USERLOG.
+        Dim account = Tag()
+        Dim b = Register(account)
+        HomePageTests.Sql("UPDATE WJUSER SET 系统管理=1 WHERE 用户呢称=@p0", account)
+        b.Open("/aspfile/USERLOG.ASPX")
+        b.Post(F("TextBox1", account, "TextBox2", "pw1", "TextBox3", Text.RegularExpressions.Regex.Match(b.Html, "name=""Button3"" value=""(\d+)""").Groups(1).Value, "Button1", "登陆"))
+        Dim awards = {Tag(), Tag(), Tag()}
+        For Each award In awards
+            b.Open("/INDEX.ASPX")
+            b.Open(b.Href("录入获奖"))
+            b.Post(F("TextBox1", award, "Textbox4", "李老师", "Textbox3", "市教育局", "Textbox2", "2024.06"), "LinkButton1")
+        Next
+        b.Post(F(), "Webmenu1$LinkButton4")
+        Dim tick = Function(award As String) Text.RegularExpressions.Regex.Match(b.Html, "name=""([^""]*CHKSELECT)""(?:(?!</tr>).)*?" & award, Text.RegularExpressions.RegexOptions.Singleline).Groups(1).Value
+        ' The second delete picks its row from the list as the first delete left it.
+        b.Post(F(tick(awards(0)), "on"), "DELEDATA")
+        b.Post(F(tick(awards(2)), "on"), "DELEDATA")
+        b.Post(F(), "Webmenu1$LinkButton4")
+        StringAssert.Contains(awards(1), b.Html)
+        StringAssert.DoesNotContain(awards(0), b.Html)
+        StringAssert.DoesNotContain(awards(2), b.Html)
+    End Sub
 End Class

@@ -17,6 +17,14 @@ Partial Public Class PublicPagesTests
     End Function
 
     <Test>
+    Public Sub RegistrationRefusesAConfirmationThatDiffers()
+        Dim b = Home()
+        b.Post(F("Button2", "注册"))
+        b.Post(F("TextBox1", Tag(), "TextBox2", "pw1", "TextBox3", "pw2", "TextBox4", "王五", "TextBox6", "一中", "Button1", "注册"))
+        StringAssert.DoesNotContain("成功注册", b.Html)
+    End Sub
+
+    <Test>
     Public Sub ResourceAddedIsFoundAndDownloaded()
         Dim title = Tag()
         Dim data = Text.Encoding.UTF8.GetBytes("课件 " & title)

@@ -68,6 +68,39 @@ Public Class QuestionsDrawingTests
     End Sub
 
     <Test>
+    Public Sub ChapterAddedInMY_KIMOnAGradeWithoutChaptersIsFiledUnderThatGrade()
+        Dim withChapter = NewGrade()
+        Dim bare = "年级" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Sql("INSERT INTO NEJ (科目,年级)VALUES ('数学科','" & bare & "')")
+        Dim chapters = OpenShown("MY_KIM")
+        Dim grades = Find(Of TreeView)(chapters, "TreeView1").Nodes.Cast(Of TreeNode)()
+        Find(Of TreeView)(chapters, "TreeView1").SelectedNode = grades.First(Function(n) n.Text = withChapter).Nodes(0)
+        Find(Of TreeView)(chapters, "TreeView1").SelectedNode = grades.First(Function(n) n.Text = bare)
+        Find(Of Button)(chapters, "MY_ADD").PerformClick()
+        Find(Of TextBox)(chapters, "Text1").Text = "第二章"
+        Find(Of Button)(chapters, "MY_SAVE").PerformClick()
+        Assert.AreEqual(1, Rows("SELECT * FROM KM WHERE 年级='" & bare & "' AND 章节='第二章'").Count)
+    End Sub
+
+    <Test>
+    Public Sub QuestionAddedInMY_TQAfterADeleteTakesANewNumber()
+        Dim grade = NewGrade()
+        For n = 1 To 3
+            Sql("INSERT INTO TQ (科目,年级,章节,单元,题目类型,题目号码) VALUES ('数学科','" & grade & "','第一章','第一单元','选择题'," & n & ")")
+        Next
+        Dim tq = OpenShown("MY_TQ")
+        Find(Of ComboBox)(tq, "CoBKIM").SelectedItem = grade
+        Dim tree = Find(Of TreeView)(tq, "TreeView1")
+        tree.SelectedNode = tree.Nodes.Find("tree_id" & Str(Id("SELECT ID FROM TQ WHERE 年级='" & grade & "' AND 题目号码=2")), True)(0)
+        Find(Of Button)(tq, "MY_DELE").PerformClick()
+        Find(Of Button)(tq, "MY_ADD").PerformClick()
+        Find(Of RichTextBox)(tq, "MY_LYSH").Text = "1+1=？"
+        Find(Of RichTextBox)(tq, "MY_TAOW").Text = "2"
+        Find(Of Button)(tq, "MY_SAVE").PerformClick()
+        CollectionAssert.AreEqual({1, 3, 4}, Rows("SELECT 题目号码 FROM TQ WHERE 年级='" & grade & "' ORDER BY 题目号码").Cast(Of DataRow).Select(Function(r) CInt(r(0))))
+    End Sub
+
+    <Test>
     Public Sub LessonPlanSavedInMY_JXFindsTheQuestionTickedInMY_TQ_JXLX()
         Dim grade = NewGrade()
         Assert.IsTrue(ixlelix.Module1.INSERTTABLE("INSERT INTO TQ (科目,年级,章节,单元,题目类型,题目号码) VALUES ('数学科','" & grade & "','第一章','第一单元','选择题',1)", ixlelix.Module1.SQLDATACONNSTRING))
