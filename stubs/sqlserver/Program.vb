@@ -1,4 +1,4 @@
-' SQL Server Express stand-in for this project (issue 3). No SQL Server can be had on Linux, so this small server answers
+' SQL Server Express stand-in for this project. No SQL Server can be had on Linux, so this small server answers
 ' what System.Data.SqlClient and LINQ to SQL send for ".\SQLEXPRESS" with "User Instance=True" and hands the SQL to SQLite:
 ' the SQL Browser on UDP 127.0.0.1:1434 (instance SQLEXPRESS -> TCP port), TDS 7.4 on TCP 127.0.0.1:PORT without encryption,
 ' the user-instance redirect to the Unix socket RUN_DIR/sqlexpress.sock (lower-case path), and there the login whose AttachDbFilename names

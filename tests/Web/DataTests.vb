@@ -1,5 +1,5 @@
 ' 002's data access (Module1.READ_table / INasDEL, the LINQ to SQL DataContext linqjwgldatasql) through the SQL Server
-' stand-in (issue 3), on a fresh database made from the shipped site/data/schema.sql, with 002's connection string.
+' stand-in, on a fresh database made from the shipped site/data/schema.sql, with 002's connection string.
 <TestFixture>
 Public Class DataTests
     Private Shared ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "datatests-" & Guid.NewGuid().ToString("N"))

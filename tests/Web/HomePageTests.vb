@@ -1,4 +1,4 @@
-' Jobs of the home page, its licence check, the portal users and the 教务管理 login (issue 5), through the running
+' Jobs of the home page, its licence check, the portal users and the 教务管理 login, through the running
 ' site (site/start.sh, http://127.0.0.1:8080/). Runs first: on a fresh database it fills the school profile the
 ' first run asks for.
 <TestFixture, Order(1)>

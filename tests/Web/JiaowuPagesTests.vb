@@ -1,4 +1,4 @@
-' Jobs of the 教务管理 pages (issue 7) through the running site (site/start.sh, http://127.0.0.1:8080/),
+' Jobs of the 教务管理 pages through the running site (site/start.sh, http://127.0.0.1:8080/),
 ' logged in through INDEXWEB as a 教务管理 user. No page creates the first such user without being
 ' logged in, so the fixture seeds it (and the school, classes, subjects, students and a teacher the
 ' jobs need, which no page of the project enters) through 002's READ_table/INasDEL.

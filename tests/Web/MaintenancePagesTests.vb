@@ -1,4 +1,4 @@
-' The 教务管理 pages of issue 16 that keep subjects, classes, the own password and the teaching assignments
+' The 教务管理 pages that keep subjects, classes, the own password and the teaching assignments
 ' (WEBKIM, WEBPBJ, JWGLUSERNAME, MYJCBW), each seen by its reader.
 Partial Public Class JiaowuPagesTests
 

@@ -1,4 +1,4 @@
-' The moral-education and class-photo pages of issue 16 (MYDEYEPY2, PISFLIST, HUIMAGE), through the
+' The moral-education and class-photo pages (MYDEYEPY2, PISFLIST, HUIMAGE), through the
 ' running site as JiaowuPagesTests' other jobs are.
 Partial Public Class JiaowuPagesTests
 

@@ -1,4 +1,4 @@
-' Jobs of the public aspfile pages (issue 6) through the running site (site/start.sh, http://127.0.0.1:8080/).
+' Jobs of the public aspfile pages through the running site (site/start.sh, http://127.0.0.1:8080/).
 <TestFixture>
 Partial Public Class PublicPagesTests
     Private Shared ReadOnly SiteUrl As New Uri("http://127.0.0.1:8080/")

@@ -1,4 +1,4 @@
-' Teaching resources (issue 16): addwjname enters them, USERLOG signs a visitor in, the headers embed the banner.
+' Teaching resources: addwjname enters them, USERLOG signs a visitor in, the headers embed the banner.
 Partial Public Class PublicPagesTests
     ' Opens 课件 (WJNAME12) from the header link given and enters a resource with its file through addwjname.
     Private Shared Sub AddResource(b As Browser, menuLink As String, title As String, data As Byte())

@@ -1,5 +1,5 @@
-' Student and graduate records (issue 16, items 1 and 3): ADDEDITHU, ADDEDITLJS, MYLJSLIST, JWGLHUSJBY,
-' each entry seen by the reader the issue names (MYHULIST and its photo wall HUIMAGE, INDEXWEB's student and
+' Student and graduate records: ADDEDITHU, ADDEDITLJS, MYLJSLIST, JWGLHUSJBY,
+' each entry seen by the page that reads it (MYHULIST and its photo wall HUIMAGE, INDEXWEB's student and
 ' graduate logins, listdataLJSNEW3).
 Partial Public Class JiaowuPagesTests
 

@@ -1,4 +1,4 @@
-' Teacher records, plans and summaries, yearly score figures (issue 16, items 4-6) through the running
+' Teacher records, plans and summaries, yearly score figures through the running
 ' site, logged in as the 教务管理 user of JiaowuPagesTests.
 Partial Public Class JiaowuPagesTests
     Private Shared ReadOnly Photo As Byte() = Convert.FromBase64String("iVBORw0KGgoAAAANSUhEUgAAAAEAAAABCAYAAAAfFcSJAAAADUlEQVR42mP8z8BQDwAEhQGAhKmMIQAAAABJRU5ErkJggg==")

@@ -1,4 +1,4 @@
-' Test papers and moving questions of the Windows Forms program (issue 11), in local mode against the SQL Server
+' Test papers and moving questions of the Windows Forms program, in local mode against the SQL Server
 ' stand-in: the module's globals set as frmLogin sets them for 本机SQL2005数据库, on a fresh bank (a temp
 ' DATA/数学题库.MDF made from the shipped DATA/schema.sql). The forms are driven through their controls and handlers;
 ' each modal form the program opens gets its step from a timer once it shows, and message boxes are answered Yes.

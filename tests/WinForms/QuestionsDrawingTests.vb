@@ -1,5 +1,5 @@
 ' Questions, lesson plans, the exercise demo, the rich-text table and the drawing primitives of the Windows Forms
-' program (issue 10), in local mode against the SQL Server stand-in: the module's globals set as frmLogin sets them for
+' program, in local mode against the SQL Server stand-in: the module's globals set as frmLogin sets them for
 ' 本机SQL2005数据库, on a fresh bank (a temp DATA/数学题库.MDF made from the shipped DATA/schema.sql). The forms are
 ' driven through their controls and handlers as a user drives them; their message boxes are answered Yes.
 <TestFixture>

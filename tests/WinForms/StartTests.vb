@@ -1,4 +1,4 @@
-' The Windows Forms program's start (issue 9): frmLogin's trial check with the program copied to a temp folder and started
+' The Windows Forms program's start: frmLogin's trial check with the program copied to a temp folder and started
 ' there (xdotool answers its message and the registration dialog), and the master data and the USECHECK gate in local mode
 ' against the SQL Server stand-in, on a fresh bank (a temp DATA/数学题库.MDF made from the shipped DATA/schema.sql).
 ' Message boxes of forms opened here are answered Yes by a timer.

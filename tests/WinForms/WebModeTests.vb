@@ -1,4 +1,4 @@
-' Web-service mode of the Windows Forms program (issue 12): its data layer (ixlelix.Module1) with
+' Web-service mode of the Windows Forms program: its data layer (ixlelix.Module1) with
 ' WEBSERVERorSQLSERVER set, against the stand-in web service (stubs/sqltqService/start.sh, 127.0.0.1:8090)
 ' on the bank 数学题库.
 <TestFixture>
