@@ -79,7 +79,7 @@ Public Class WEBQS1
         For i As Integer = 2 To 7
             If e.Item.Cells(i).Controls.Count > 0 Then e.Item.Cells(i).Text = CType(e.Item.Cells(i).Controls(0), TextBox).Text
         Next
-        tb = CType(CType(e.Item.Cells(1).Controls(0), TextBox), TextBox)
+        tb = CType(e.Item.Cells(1).Controls(0), TextBox)
         If Not Double.TryParse(tb.Text, fzcj) Then Exit Sub
         qsumname = Trim(e.Item.Cells(2).Text)
         xuehao = Trim(e.Item.Cells(3).Text)
