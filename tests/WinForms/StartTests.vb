@@ -67,6 +67,7 @@ Public Class StartTests
                     Assert.IsFalse(program.WaitForExit(3000), "the login form stays after the trial message")
                 Finally
                     program.Kill()
+                    program.WaitForExit()
                 End Try
             End Using
         Next
