@@ -366,8 +366,8 @@ sxh2:
 
         On Error Resume Next
         If tn.Checked = True And tn.GetNodeCount(False) = 0 Then
-            ID_STR_NAME = tn.Name
-            TreeView1_AfterSelect(TreeView1, New TreeViewEventArgs(TreeView1.Nodes.Find(ID_STR_NAME, True)(0), TreeViewAction.Unknown))
+            ID_STR_NAME = tn.StateImageKey
+            TreeView1_AfterSelect(TreeView1, New TreeViewEventArgs(tn, TreeViewAction.Unknown))
         End If
 
         ' Checking any node checks every ancestor. For shallower nodes the missing Parent steps
