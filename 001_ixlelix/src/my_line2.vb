@@ -444,7 +444,7 @@ Friend Class my_line2
 	Private Sub ShowFrame(ByVal frame As Image)
 		Dim old As Image = MY_LINE.PictureBox1.Image
 		MY_LINE.PictureBox1.Image = frame
-		If old IsNot Nothing AndAlso old Is lastFrame AndAlso old IsNot bmp Then old.Dispose()
+		If old IsNot Nothing AndAlso old Is lastFrame Then old.Dispose()
 		lastFrame = frame
 	End Sub
 
