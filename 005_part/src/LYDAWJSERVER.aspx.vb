@@ -113,10 +113,9 @@ Public Class LYDAWJSERVER
                 Dim ifCheck As Boolean = DirectCast(itemDataGrid.Cells(0).FindControl("CHKSELECT"), CheckBox).Checked
                 If ifCheck Then
                     Dim itemID As Integer = CType(my_dataset.Rows(itemDataGrid.DataSetIndex)("ID"), Integer)
-                    my_dataset.Rows(itemDataGrid.DataSetIndex).Delete()
                     Dim sqlstr As String
                     sqlstr = "DELETE FROM " & Session("MYSQLDATANAME") & " where id=" & itemID
-                    INasDEL(sqlstr, sqlconnid)
+                    If INasDEL(sqlstr, sqlconnid) Then my_dataset.Rows(itemDataGrid.DataSetIndex).Delete()
                 End If
             End If
         Next

@@ -143,9 +143,8 @@ Partial Class serverthxx
                     MYALLMsgBox(Err.Description)
                     Exit For
                 End If
-                my_dataset.Rows(my_items.DataSetIndex).Delete()
                 DELSQL = "DELETE FROM THXXJL where id=" & (myDelItem)
-                Call INasDEL(DELSQL, sqlconnid)
+                If INasDEL(DELSQL, sqlconnid) Then my_dataset.Rows(my_items.DataSetIndex).Delete()
             End If
 
 100:    Next

@@ -162,11 +162,9 @@ Partial Public Class wjnameserver
                 mybook = CType(myitems.Cells(0).FindControl("CHKSELECT"), CheckBox).Checked
                 If mybook = True Then
                     my_id = my_dataset.Rows(myitems.DataSetIndex)("ID")
-                    '这是添加行到表后自动删除行必须的，不然会出现排列顺序出错现象。
-                    my_dataset.Rows(myitems.DataSetIndex).Delete()
-
                     mysqlstr = "DELETE FROM " & Session("MYSQLDATANAME") & " where id=" & my_id
-                    INasDEL(mysqlstr, sqlconnid)
+                    '这是添加行到表后自动删除行必须的，不然会出现排列顺序出错现象。
+                    If INasDEL(mysqlstr, sqlconnid) Then my_dataset.Rows(myitems.DataSetIndex).Delete()
 
                 End If
             End If
