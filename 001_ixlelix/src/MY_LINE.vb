@@ -700,8 +700,9 @@ Friend Class MY_LINE
 
     ''' <summary>
     ''' This fires whenever the box size changes, including from Load, the size boxes and Open.
-    ''' Unless a loaded file is being shown, it replaces bmp with a blank bitmap of the new size,
-    ''' discarding the drawing; otherwise it only recentres. The check boxes follow the box edge 70
+    ''' Unless a loaded file is being shown or the box has no area (a size box holding 0 or text),
+    ''' it replaces bmp with a blank bitmap of the new size, discarding the drawing; otherwise it
+    ''' only recentres. The check boxes follow the box edge 70
     ''' px to the right, in rows 52 to 172, 30 px apart.
     ''' </summary>
     Private Sub PictureBox1_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Resize
@@ -711,7 +712,7 @@ Friend Class MY_LINE
         Dim dy1 As Point
         Dim dy2 As Point
 
-        If LOCO_TO_IMAGE_LINE = False Then
+        If LOCO_TO_IMAGE_LINE = False And PictureBox1.Size.Width > 0 And PictureBox1.Size.Height > 0 Then
             bmp = New Bitmap(PictureBox1.Size.Width, PictureBox1.Size.Height)
             X0 = bmp.Width / 2
             Y0 = bmp.Height / 2
@@ -839,8 +840,10 @@ Friend Class MY_LINE
             ' The flag is set before resizing the box so that the Resize handler keeps the opened
             ' image instead of replacing it with a blank one.
             LOCO_TO_IMAGE_LINE = True
-            ' Image.FromFile keeps the file locked for as long as the image is alive.
-            bmp = Image.FromFile(CommonDialog1Open.FileName, False)
+            ' The image is copied and the file's own image disposed, so the file is not kept locked.
+            Using opened As Image = Image.FromFile(CommonDialog1Open.FileName, False)
+                bmp = New Bitmap(opened)
+            End Using
             PictureBox1.Height = bmp.Height
             PictureBox1.Width = bmp.Width
             PictureBox1.Image = bmp
@@ -889,9 +892,9 @@ Friend Class MY_LINE
         Dim PPP1 As New RectangleF
 
         ' The region is rebuilt in pixels by adding X0 and Y0 to the centre-relative selection.
-        ' Its origin is the press corner.
-        PPP1.X = SCLECTmypoints(0).X + X0
-        PPP1.Y = SCLECTmypoints(0).Y + Y0
+        ' Its origin is the selection's upper-left corner, whichever way it was dragged.
+        PPP1.X = Math.Min(SCLECTmypoints(0).X, SCLECTmypoints(3).X) + X0
+        PPP1.Y = Math.Min(SCLECTmypoints(0).Y, SCLECTmypoints(1).Y) + Y0
 
         PPP1.Width = Math.Abs(SCLECTmypoints(3).X - SCLECTmypoints(0).X)
         PPP1.Height = Math.Abs(SCLECTmypoints(1).Y - SCLECTmypoints(0).Y)
@@ -921,8 +924,8 @@ Friend Class MY_LINE
         Dim gh As Graphics
         Dim x11 As New RectangleF
 
-        x11.X = SCLECTmypoints(0).X + X0
-        x11.Y = SCLECTmypoints(0).Y + Y0
+        x11.X = Math.Min(SCLECTmypoints(0).X, SCLECTmypoints(3).X) + X0
+        x11.Y = Math.Min(SCLECTmypoints(0).Y, SCLECTmypoints(1).Y) + Y0
 
         x11.Width = Math.Abs(SCLECTmypoints(3).X - SCLECTmypoints(0).X)
         x11.Height = Math.Abs(SCLECTmypoints(1).Y - SCLECTmypoints(0).Y)
