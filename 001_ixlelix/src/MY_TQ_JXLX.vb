@@ -113,7 +113,7 @@ Friend Class MY_TQ_JXLX
 		If eventNode.Checked And eventNode.GetNodeCount(CType(False, Boolean)) = 0 Then
 			ID_STR_NAME = eventNode.StateImageKey
 			' The call passes Action Unknown, the same value as code-raised events.
-			TreeView1_AfterSelect(TreeView1, New System.Windows.Forms.TreeViewEventArgs(TreeView1.Nodes(ID_STR_NAME), System.Windows.Forms.TreeViewAction.Unknown))
+			TreeView1_AfterSelect(TreeView1, New System.Windows.Forms.TreeViewEventArgs(eventNode, System.Windows.Forms.TreeViewAction.Unknown))
 		End If
 		If eventNode.Checked = True Then
 			eventNode.Parent.Checked = True
