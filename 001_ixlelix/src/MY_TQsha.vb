@@ -9,10 +9,7 @@ Friend Class MY_TQsha
 	Inherits System.Windows.Forms.Form
 	Dim YAAJGH As String
     Dim YAAJGH_ONDE As String
-	''' <summary>
-	''' Short holds values up to 32767.
-	''' </summary>
-	Dim IT_LEN3 As Short
+	Dim IT_LEN3 As Integer
     Dim node_text_str As String
     ''' <summary>
     ''' Doubles single quotes so the value can sit inside a quoted SQL literal, e.g. it's becomes
@@ -797,7 +794,7 @@ Friend Class MY_TQsha
         ' Paper node selected: after the remap in TreeView1_AfterSelect, IT_LEN3 holds the paper
         ' ID. Here an empty-type section is not reused; only a same-type section or a new one is
         ' used.
-        If MY_DATA1_ID = 0 And MY_DATA3_ID = 0 Then
+        If MY_DATA1_ID = 0 Then
             MY_DATA3_ID = IT_LEN3
             ha1 = "SELECT * FROM 大题描述 WHERE 试卷ID=" & CStr(MY_DATA3_ID)
             accesnej = READTABLE(ha1, sqlDATACONNSTRING)
