@@ -327,6 +327,11 @@ Friend Class MY_KIM
 
             If INSERTTABLE(my_sql, SQLDATACONNSTRING) Then
 
+                ' The units, questions and lesson plans filed under the old name follow the chapter.
+                For Each table As String In New String() {"KIMJX", "TQ", "JX"}
+                    INSERTTABLE("UPDATE " & table & " SET 章节='" & SqlText(Trim(Text1.Text)) & "' WHERE 年级='" & SqlText(Trim(Text2.Text)) & "' AND 章节='" & SqlText(kim) & "' AND 科目='" & SqlText(MY_KIM_CONS) & "'", SQLDATACONNSTRING)
+                Next
+
                 MsgBox("编辑数据成功更新远程题库", 0, "成功存库")
 
             Else
