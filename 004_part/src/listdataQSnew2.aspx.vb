@@ -261,10 +261,11 @@ Partial Public Class listdataQSnew2
             ' Score bands run from high to low. Each middle band includes its lower bound and
             ' excludes its upper bound. The first band is at or above sc1 and the last is below
             ' sc11. The bands only tile the range without gaps or overlap when sc1 to sc11
-            ' descend.
+            ' descend. Each count takes every subject's score of every student, and each rate is
+            ' that count over students times subjects.
             MY_KIM2(7, 0) = Trim(sc1.Text) & "分以上"
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= Val(Trim(sc1.Text)) Then
                         fs = fs + 1
@@ -276,8 +277,8 @@ Partial Public Class listdataQSnew2
             MYPPPSTRING(1) = Trim(sc1.Text) & "分以上"
             MYPPPDATA(1) = fs
             MY_KIM2(8, 0) = Trim(sc1.Text) & "--" & Trim(sc2.Text)
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= Val(Trim(sc2.Text)) And Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) < Val(Trim(sc1.Text)) Then
                         fs = fs + 1
@@ -288,8 +289,8 @@ Partial Public Class listdataQSnew2
             MYPPPSTRING(2) = Trim(sc1.Text) & "--" & Trim(sc2.Text)
             MYPPPDATA(2) = fs
             MY_KIM2(9, 0) = Trim(sc2.Text) & "--" & Trim(sc3.Text)
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= Val(Trim(sc3.Text)) And Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) < Val(Trim(sc2.Text)) Then
                         fs = fs + 1
@@ -300,8 +301,8 @@ Partial Public Class listdataQSnew2
             MYPPPSTRING(3) = Trim(sc2.Text) & "--" & Trim(sc3.Text)
             MYPPPDATA(3) = fs
             MY_KIM2(10, 0) = Trim(sc3.Text) & "--" & Trim(sc4.Text)
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= Val(Trim(sc4.Text)) And Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) < Val(Trim(sc3.Text)) Then
                         fs = fs + 1
@@ -312,8 +313,8 @@ Partial Public Class listdataQSnew2
             MYPPPSTRING(4) = Trim(sc3.Text) & "--" & Trim(sc4.Text)
             MYPPPDATA(4) = fs
             MY_KIM2(11, 0) = Trim(sc4.Text) & "--" & Trim(sc5.Text)
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= Val(Trim(sc5.Text)) And Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) < Val(Trim(sc4.Text)) Then
                         fs = fs + 1
@@ -324,8 +325,8 @@ Partial Public Class listdataQSnew2
             MYPPPSTRING(5) = Trim(sc4.Text) & "--" & Trim(sc5.Text)
             MYPPPDATA(5) = fs
             MY_KIM2(12, 0) = Trim(sc5.Text) & "--" & Trim(sc6.Text)
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= Val(Trim(sc6.Text)) And Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) < Val(Trim(sc5.Text)) Then
                         fs = fs + 1
@@ -336,8 +337,8 @@ Partial Public Class listdataQSnew2
             MYPPPSTRING(6) = Trim(sc5.Text) & "--" & Trim(sc6.Text)
             MYPPPDATA(6) = fs
             MY_KIM2(13, 0) = Trim(sc6.Text) & "--" & Trim(sc7.Text)
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= Val(Trim(sc7.Text)) And Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) < Val(Trim(sc6.Text)) Then
                         fs = fs + 1
@@ -348,8 +349,8 @@ Partial Public Class listdataQSnew2
             MYPPPSTRING(7) = Trim(sc6.Text) & "--" & Trim(sc7.Text)
             MYPPPDATA(7) = fs
             MY_KIM2(14, 0) = Trim(sc7.Text) & "--" & Trim(sc8.Text)
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= Val(Trim(sc8.Text)) And Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) < Val(Trim(sc7.Text)) Then
                         fs = fs + 1
@@ -360,8 +361,8 @@ Partial Public Class listdataQSnew2
             MYPPPSTRING(8) = Trim(sc7.Text) & "--" & Trim(sc8.Text)
             MYPPPDATA(8) = fs
             MY_KIM2(15, 0) = Trim(sc8.Text) & "--" & Trim(sc9.Text)
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= Val(Trim(sc9.Text)) And Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) < Val(Trim(sc8.Text)) Then
                         fs = fs + 1
@@ -372,8 +373,8 @@ Partial Public Class listdataQSnew2
             MYPPPSTRING(9) = Trim(sc8.Text) & "--" & Trim(sc9.Text)
             MYPPPDATA(9) = fs
             MY_KIM2(16, 0) = Trim(sc9.Text) & "--" & Trim(sc10.Text)
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= Val(Trim(sc10.Text)) And Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) < Val(Trim(sc9.Text)) Then
                         fs = fs + 1
@@ -384,8 +385,8 @@ Partial Public Class listdataQSnew2
             MYPPPSTRING(10) = Trim(sc9.Text) & "--" & Trim(sc10.Text)
             MYPPPDATA(10) = fs
             MY_KIM2(17, 0) = Trim(sc10.Text) & "--" & Trim(sc11.Text)
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= Val(Trim(sc11.Text)) And Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) < Val(Trim(sc10.Text)) Then
                         fs = fs + 1
@@ -396,8 +397,8 @@ Partial Public Class listdataQSnew2
             MYPPPSTRING(11) = Trim(sc10.Text) & "--" & Trim(sc11.Text)
             MYPPPDATA(11) = fs
             MY_KIM2(18, 0) = Trim(sc11.Text) & "分以下"
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) < Val(Trim(sc11.Text)) Then
                         fs = fs + 1
@@ -408,8 +409,8 @@ Partial Public Class listdataQSnew2
             MYPPPSTRING(12) = Trim(sc11.Text) & "分以下"
             MYPPPDATA(12) = fs
             MY_KIM2(19, 0) = "及格人数"
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= VV3(KIMCOUN) Then
                         fs = fs + 1
@@ -418,8 +419,8 @@ Partial Public Class listdataQSnew2
             Next
             MY_KIM2(19, NB) = Str(fs)
             MY_KIM2(20, 0) = "及格率"
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= VV3(KIMCOUN) Then
                         fs = fs + 1
@@ -428,11 +429,11 @@ Partial Public Class listdataQSnew2
                 If MY_CJTS.Rows.Count <> 0 Then
                 End If
             Next
-            MY_KIM2(20, NB) = Str(Math.Round(fs / MY_CJTS.Rows.Count * 100, 1)) & "%"
-            DATA_hgl = Math.Round(fs / MY_CJTS.Rows.Count * 100, 1)
+            MY_KIM2(20, NB) = Str(Math.Round(fs / (MY_CJTS.Rows.Count * Session("qs_kim_coun")) * 100, 1)) & "%"
+            DATA_hgl = Math.Round(fs / (MY_CJTS.Rows.Count * Session("qs_kim_coun")) * 100, 1)
             MY_KIM2(21, 0) = "良好人数"
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= VV2(KIMCOUN) Then
                         fs = fs + 1
@@ -441,8 +442,8 @@ Partial Public Class listdataQSnew2
             Next
             MY_KIM2(21, NB) = Str(fs)
             MY_KIM2(22, 0) = "良好率"
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= VV2(KIMCOUN) Then
                         fs = fs + 1
@@ -451,10 +452,10 @@ Partial Public Class listdataQSnew2
                 If MY_CJTS.Rows.Count <> 0 Then
                 End If
             Next
-            MY_KIM2(22, NB) = Str(Math.Round(fs / MY_CJTS.Rows.Count * 100, 1)) & "%"
+            MY_KIM2(22, NB) = Str(Math.Round(fs / (MY_CJTS.Rows.Count * Session("qs_kim_coun")) * 100, 1)) & "%"
             MY_KIM2(23, 0) = "优秀人数"
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= VV1(KIMCOUN) Then
                         fs = fs + 1
@@ -463,8 +464,8 @@ Partial Public Class listdataQSnew2
             Next
             MY_KIM2(23, NB) = Str(fs)
             MY_KIM2(24, 0) = "优秀率"
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= VV1(KIMCOUN) Then
                         fs = fs + 1
@@ -473,11 +474,11 @@ Partial Public Class listdataQSnew2
                 If MY_CJTS.Rows.Count <> 0 Then
                 End If
             Next
-            MY_KIM2(24, NB) = Str(Math.Round(fs / MY_CJTS.Rows.Count * 100, 1)) & "%"
-            DATA_ISL = Math.Round(fs / MY_CJTS.Rows.Count * 100, 1)
+            MY_KIM2(24, NB) = Str(Math.Round(fs / (MY_CJTS.Rows.Count * Session("qs_kim_coun")) * 100, 1)) & "%"
+            DATA_ISL = Math.Round(fs / (MY_CJTS.Rows.Count * Session("qs_kim_coun")) * 100, 1)
             MY_KIM2(25, 0) = "差生人数"
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) < VV4(KIMCOUN) Then
                         fs = fs + 1
@@ -486,8 +487,8 @@ Partial Public Class listdataQSnew2
             Next
             MY_KIM2(25, NB) = Str(fs)
             MY_KIM2(26, 0) = "差生率"
+            fs = 0
             For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-                fs = 0
                 For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                     If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) < VV4(KIMCOUN) Then
                         fs = fs + 1
@@ -496,8 +497,8 @@ Partial Public Class listdataQSnew2
                 If MY_CJTS.Rows.Count <> 0 Then
                 End If
             Next
-            MY_KIM2(26, NB) = Str(Math.Round(fs / MY_CJTS.Rows.Count * 100, 1)) & "%"
-            DATA_ZXR = Math.Round(fs / MY_CJTS.Rows.Count * 100, 1)
+            MY_KIM2(26, NB) = Str(Math.Round(fs / (MY_CJTS.Rows.Count * Session("qs_kim_coun")) * 100, 1)) & "%"
+            DATA_ZXR = Math.Round(fs / (MY_CJTS.Rows.Count * Session("qs_kim_coun")) * 100, 1)
             ' DATA_ZXR is the divisor in the composite, so a class with no weak students is scored
             ' as if its weak rate were 1.
             If DATA_ZXR = 0 Then
@@ -640,8 +641,8 @@ Partial Public Class listdataQSnew2
         ' basis as the class average at 459.
         ALL_PJF = Math.Round(DATA_pjf / MY_CJTS.Rows.Count, 2)
         If ALL_PJF = 0 Then ALL_PJF = 1
+        fs = 0
         For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-            fs = 0
             For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                 If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= VV3(KIMCOUN) Then
                     fs = fs + 1
@@ -649,10 +650,10 @@ Partial Public Class listdataQSnew2
             Next
         Next
         ' Percentages from 0 to 100, so the ratios at 742 compare like with like.
-        ALL_HGL = Math.Round(fs / MY_CJTS.Rows.Count * 100, 1)
+        ALL_HGL = Math.Round(fs / (MY_CJTS.Rows.Count * Session("qs_kim_coun")) * 100, 1)
         If ALL_HGL = 0 Then ALL_HGL = 1
+        fs = 0
         For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-            fs = 0
             For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                 If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) >= VV1(KIMCOUN) Then
                     fs = fs + 1
@@ -661,10 +662,10 @@ Partial Public Class listdataQSnew2
             If MY_CJTS.Rows.Count <> 0 Then
             End If
         Next
-        ALL_ISL = Math.Round(fs / MY_CJTS.Rows.Count * 100, 1)
+        ALL_ISL = Math.Round(fs / (MY_CJTS.Rows.Count * Session("qs_kim_coun")) * 100, 1)
         If ALL_ISL = 0 Then ALL_ISL = 1
+        fs = 0
         For KIMCOUN As Integer = 1 To Session("qs_kim_coun")
-            fs = 0
             For mscj As Integer = 0 To MY_CJTS.Rows.Count - 1
                 If Val(MY_CJTS.Rows(mscj).Item(M_KMNAME(KIMCOUN)).ToString) < VV4(KIMCOUN) Then
                     fs = fs + 1
@@ -673,7 +674,7 @@ Partial Public Class listdataQSnew2
             If MY_CJTS.Rows.Count <> 0 Then
             End If
         Next
-        ALL_ZXR = Math.Round(fs / MY_CJTS.Rows.Count * 100, 1)
+        ALL_ZXR = Math.Round(fs / (MY_CJTS.Rows.Count * Session("qs_kim_coun")) * 100, 1)
         If ALL_ZXR = 0 Then ALL_ZXR = 1
     End Sub
 
