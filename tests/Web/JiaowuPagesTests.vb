@@ -189,6 +189,7 @@ Partial Public Class JiaowuPagesTests
         b.Post("Linkbutton7")
         Dim subjects = Browser.Rx(b.Html, "<input[^>]*name=""(CheckBoxList1\$\d+)""[^>]*>(?:(?!<input).)*?<label[^>]*>(语文|数学)</label>")
         Assert.AreEqual(2, subjects.Count)
+        Dim list = b.Html
         b.Post("", F("DropDownList4", "第一学期", "DropDownList5", "中段", "DropDownList1", grade, "DropDownList2", "(1)", subjects(0).Groups(1).Value, Nothing, subjects(1).Groups(1).Value, Nothing, "Button1", Nothing))
         Dim rows = b.Rows()
         Dim head = rows.First(Function(r) r.Contains("总分")).ToList()
@@ -199,6 +200,13 @@ Partial Public Class JiaowuPagesTests
             Assert.AreEqual(st.Value(1), row(head.IndexOf("级名")), st.Key)
             Assert.AreEqual(st.Value(1), row(head.IndexOf("班名")), st.Key)
         Next
+        ' 班级对比 counts every subject's scores: 良好 (75 and up) is 3 of the 语文 scores and 2 of the 数学 ones.
+        b.Html = list
+        b.Post("", F("DropDownList4", "第一学期", "DropDownList5", "中段", "DropDownList1", grade, "DropDownList2", "(1)", subjects(0).Groups(1).Value, Nothing, subjects(1).Groups(1).Value, Nothing, "TextBox1", "30", "Button4", Nothing))
+        rows = b.Rows()
+        Dim column = rows.First(Function(r) r.Contains("项目")).ToList().IndexOf(grade & "（1）")
+        Assert.AreEqual("5", rows.First(Function(r) r(0) = "良好人数")(column))
+        Assert.AreEqual("83.3%", rows.First(Function(r) r(0) = "良好率")(column))
     End Sub
 
     <Test>
