@@ -83,6 +83,23 @@ Public Class QuestionsDrawingTests
     End Sub
 
     <Test>
+    Public Sub ChapterRenamedInMY_KIMTakesItsUnitsQuestionsAndLessonPlansAlong()
+        Dim grade = NewGrade()
+        For Each table In {"TQ", "JX"}
+            Sql("INSERT INTO " & table & " (科目,年级,章节,单元) VALUES ('数学科','" & grade & "','第一章','第一单元')")
+        Next
+        Dim chapters = OpenShown("MY_KIM")
+        Dim tree = Find(Of TreeView)(chapters, "TreeView1")
+        tree.SelectedNode = tree.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = grade).Nodes(0)
+        Find(Of Button)(chapters, "MY_EDIT").PerformClick()
+        Find(Of TextBox)(chapters, "Text1").Text = "第一章有理数"
+        Find(Of Button)(chapters, "MY_SAVE").PerformClick()
+        For Each table In {"KIMJX", "TQ", "JX"}
+            Assert.AreEqual(1, Rows("SELECT * FROM " & table & " WHERE 年级='" & grade & "' AND 章节='第一章有理数'").Count, table)
+        Next
+    End Sub
+
+    <Test>
     Public Sub QuestionAddedInMY_TQAfterADeleteTakesANewNumber()
         Dim grade = NewGrade()
         For n = 1 To 3
@@ -103,7 +120,11 @@ Public Class QuestionsDrawingTests
     <Test>
     Public Sub LessonPlanSavedInMY_JXFindsTheQuestionTickedInMY_TQ_JXLX()
         Dim grade = NewGrade()
-        Assert.IsTrue(ixlelix.Module1.INSERTTABLE("INSERT INTO TQ (科目,年级,章节,单元,题目类型,题目号码) VALUES ('数学科','" & grade & "','第一章','第一单元','选择题',1)", ixlelix.Module1.SQLDATACONNSTRING))
+        Dim tq = OpenShown("MY_TQ")
+        Find(Of ComboBox)(tq, "CoBKIM").SelectedItem = grade
+        Find(Of Button)(tq, "MY_ADD").PerformClick()
+        Find(Of RichTextBox)(tq, "MY_LYSH").Text = "计算：(-3)+5=？"
+        Find(Of Button)(tq, "MY_SAVE").PerformClick()
         Dim key = "tree_id" & Str(Id("SELECT ID FROM TQ WHERE 年级='" & grade & "'"))
         Dim plan = OpenShown("MY_JX")
         Find(Of ComboBox)(plan, "CoBKIM").SelectedItem = grade
@@ -126,6 +147,8 @@ Public Class QuestionsDrawingTests
         Assert.IsFalse(leaf.Checked)
         leaf.Checked = True
         demo.GetType().GetMethod("TreeView1_AfterCheck", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(demo, {leaf.TreeView, New TreeViewEventArgs(leaf, TreeViewAction.ByMouse)})
+        ' The ticked question is shown.
+        Assert.AreEqual("计算：(-3)+5=？", Find(Of RichTextBox)(demo, "MY_LYSH").Text.TrimEnd())
         demo.Dispose()
 
         demo = OpenShown("MY_TQ_JXLX")
@@ -154,6 +177,50 @@ Public Class QuestionsDrawingTests
         Dim img As Bitmap = ixlelix.Module1.MYPSET_XY(3, 4, 2, Color.Red)
         Assert.AreEqual(Color.Red.ToArgb(), img.GetPixel(260, 160).ToArgb())
         Assert.AreEqual(0, img.GetPixel(250, 160).A)
+    End Sub
+
+    <Test>
+    Public Sub SelectionDraggedUpwardsInMY_LINEIsCopiedAndCutFromWhereItWasDrawn()
+        Dim board = OpenShown("MY_LINE")
+        ' A red 40 × 30 patch at (100, 100) on a blue board, selected from its lower-right corner to its upper-left one.
+        Dim g = Graphics.FromImage(ixlelix.Module1.bmp)
+        g.Clear(Color.Blue)
+        g.FillRectangle(Brushes.Red, 100, 100, 40, 30)
+        Find(Of ToolStrip)(board, "Toolbar1").Items("ak14").PerformClick()
+        Dim box = Find(Of PictureBox)(board, "PictureBox1")
+        Dim mouse = Sub(handler As String, x As Integer, y As Integer) GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+        mouse("OnMouseDown", 140, 130)
+        mouse("OnMouseMove", 100, 100)
+        mouse("OnMouseUp", 100, 100)
+        Dim edit As ToolStripMenuItem = Find(Of MenuStrip)(board, "MenuStrip1").Items("编辑ToolStripMenuItem")
+        For Each item In {"复制ToolStripMenuItem", "剪切ToolStripMenuItem"}
+            edit.DropDownItems(item).PerformClick()
+            Dim copied As Bitmap = ixlelix.Module1.copybmp
+            Assert.AreEqual(New Size(40, 30), copied.Size, item)
+            Assert.AreEqual(Color.Red.ToArgb(), copied.GetPixel(0, 0).ToArgb(), item)
+            Assert.AreEqual(Color.Red.ToArgb(), copied.GetPixel(39, 29).ToArgb(), item)
+        Next
+        ' The cut leaves the background colour in the selection and the board next to it as it was.
+        Dim cut As Bitmap = ixlelix.Module1.bmp
+        Assert.AreEqual(ixlelix.Module1.MYBMPBACKCOLO.ToArgb(), cut.GetPixel(100, 100).ToArgb())
+        Assert.AreEqual(ixlelix.Module1.MYBMPBACKCOLO.ToArgb(), cut.GetPixel(139, 129).ToArgb())
+        Assert.AreEqual(Color.Blue.ToArgb(), cut.GetPixel(150, 140).ToArgb())
+    End Sub
+
+    <Test>
+    Public Sub SizeBoxOfMY_LINELeftAtZeroOrTextKeepsTheDrawingBoard()
+        Dim board = OpenShown("MY_LINE")
+        Dim width = Find(Of ToolStrip)(board, "listTool").Items("IMAGEWITDHBOX")
+        Dim validated = board.GetType().GetMethod("IMAGEWITDHBOX_Validated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each entry In {"0", "宽"}
+            Dim drawn = ixlelix.Module1.bmp
+            width.Text = entry
+            validated.Invoke(board, {width, EventArgs.Empty})
+            Assert.AreSame(drawn, ixlelix.Module1.bmp, entry)
+            width.Text = "300"
+            validated.Invoke(board, {width, EventArgs.Empty})
+            Assert.AreEqual(300, ixlelix.Module1.bmp.Width, entry)
+        Next
     End Sub
 
     <Test>
