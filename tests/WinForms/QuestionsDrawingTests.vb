@@ -212,15 +212,14 @@ Public Class QuestionsDrawingTests
         Dim board = OpenShown("MY_LINE")
         Dim width = Find(Of ToolStrip)(board, "listTool").Items("IMAGEWITDHBOX")
         Dim validated = board.GetType().GetMethod("IMAGEWITDHBOX_Validated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        For Each entry In {"0", "宽"}
-            Dim drawn = ixlelix.Module1.bmp
-            width.Text = entry
-            validated.Invoke(board, {width, EventArgs.Empty})
-            Assert.AreSame(drawn, ixlelix.Module1.bmp, entry)
-            width.Text = "300"
-            validated.Invoke(board, {width, EventArgs.Empty})
-            Assert.AreEqual(300, ixlelix.Module1.bmp.Width, entry)
-        Next
+        Dim drawn = ixlelix.Module1.bmp
+        ' Val makes the text 0.
+        width.Text = "宽"
+        validated.Invoke(board, {width, EventArgs.Empty})
+        Assert.AreSame(drawn, ixlelix.Module1.bmp)
+        width.Text = "300"
+        validated.Invoke(board, {width, EventArgs.Empty})
+        Assert.AreEqual(300, ixlelix.Module1.bmp.Width)
     End Sub
 
     <Test>
