@@ -1250,7 +1250,8 @@ Friend Class MY_LINE
     ''' </summary>
     Private Sub 新图象ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 新图象ToolStripMenuItem.Click
         LOCO_TO_IMAGE_LINE = False
-        bmp = New Bitmap(PictureBox1.Size.Width, PictureBox1.Size.Height)
+        ' A box of no area keeps the bitmap it has, which is cleared below.
+        If PictureBox1.Size.Width > 0 And PictureBox1.Size.Height > 0 Then bmp = New Bitmap(PictureBox1.Size.Width, PictureBox1.Size.Height)
         X0 = bmp.Width / 2
         Y0 = bmp.Height / 2
         Dim g = System.Drawing.Graphics.FromImage(bmp)

@@ -217,6 +217,7 @@ Public Class QuestionsDrawingTests
         width.Text = "宽"
         validated.Invoke(board, {width, EventArgs.Empty})
         Assert.AreSame(drawn, ixlelix.Module1.bmp)
+        CType(Find(Of MenuStrip)(board, "MenuStrip1").Items("文件ToolStripMenuItem"), ToolStripMenuItem).DropDownItems("新图象ToolStripMenuItem").PerformClick()
         width.Text = "300"
         validated.Invoke(board, {width, EventArgs.Empty})
         Assert.AreEqual(300, ixlelix.Module1.bmp.Width)
