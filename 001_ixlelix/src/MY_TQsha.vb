@@ -399,7 +399,7 @@ Friend Class MY_TQsha
         On Error Resume Next
         If (oforNode.Checked And oforNode.GetNodeCount(False) = 0) Then
             ID_STR_NAME = oforNode.StateImageKey
-            TreeView2_AfterSelect(Me.TreeView2, New System.Windows.Forms.TreeViewEventArgs(Me.TreeView2.Nodes(ID_STR_NAME), System.Windows.Forms.TreeViewAction.Unknown))
+            TreeView2_AfterSelect(Me.TreeView2, New System.Windows.Forms.TreeViewEventArgs(oforNode, System.Windows.Forms.TreeViewAction.Unknown))
         End If
 
 

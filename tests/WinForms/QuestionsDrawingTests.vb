@@ -63,6 +63,10 @@ Public Class QuestionsDrawingTests
         Dim papers = OpenShown("MY_TQsha")
         Find(Of ComboBox)(papers, "ComboBox1").SelectedItem = grade
         Dim bank = Find(Of TreeView)(papers, "TreeView2")
+        ' Ticking the question shows it too.
+        bank.Nodes.Find(key, True)(0).Checked = True
+        papers.GetType().GetMethod("TreeView2_AfterCheck", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(papers, {bank, New TreeViewEventArgs(bank.Nodes.Find(key, True)(0), TreeViewAction.ByMouse)})
+        Assert.AreEqual(question, Find(Of RichTextBox)(papers, "MY_LYSH").Text.TrimEnd())
         bank.SelectedNode = bank.Nodes.Find(key, True)(0)
         Assert.AreEqual(question, Find(Of RichTextBox)(papers, "MY_LYSH").Text.TrimEnd())
     End Sub
