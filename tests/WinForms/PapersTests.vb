@@ -55,6 +55,7 @@ Public Class PapersTests
     ''' its questions into the first section at 5 points each; gives the paper's ID.
     ''' </summary>
     Private Function BuildPaper(ByVal grade As String, ByVal name As String) As Integer
+        Dim auto As Form = Nothing
         Steps.Add(New KeyValuePair(Of String, Action(Of Form))("my_TQ_auto1", Sub(f)
                                                                                   Find(Of TextBox)(f, "Text1").Text = name
                                                                                   Find(Of ComboBox)(f, "CoBKIM").SelectedItem = grade
@@ -62,6 +63,7 @@ Public Class PapersTests
                                                                                   Find(Of Button)(f, "Command1").PerformClick()
                                                                               End Sub))
         Steps.Add(New KeyValuePair(Of String, Action(Of Form))("MY_TQ_auto", Sub(f)
+                                                                                 auto = f
                                                                                  Dim root = Find(Of TreeView)(f, "TreeView1").Nodes(0)
                                                                                  root.Checked = True
                                                                                  f.GetType().GetMethod("TreeView1_AfterCheck", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {root.TreeView, New TreeViewEventArgs(root, TreeViewAction.ByMouse)})
@@ -71,6 +73,9 @@ Public Class PapersTests
                                                                              End Sub))
         Open("my_TQ_auto1").ShowDialog()
         Assert.AreEqual(0, Steps.Count)
+        ' Closing only hides the program's one MY_TQ_auto: shown again, it can keep the score typed for the paper before,
+        ' and typing the same leaves Command1 off. Disposed, the next paper gets a new one.
+        auto.Dispose()
         Return ixlelix.Module1.MY_DATA3_ID
     End Function
 
@@ -106,6 +111,45 @@ Public Class PapersTests
         Assert.AreEqual(0, Rows("SELECT * FROM 大题描述 WHERE 试卷ID=" & paper).Count)
         Assert.AreEqual(0, Rows("SELECT * FROM 试题库 WHERE 试卷ID=" & paper).Count)
         Assert.AreEqual(0, tree.Nodes.Count)
+    End Sub
+
+    <Test>
+    Public Sub QuestionWithIDAbove32767DeletedInMY_TQshaAfterSelectingAnotherIsTheOneRemoved()
+        Dim grade = NewGrade("第一章", "第一单元", 2)
+        Dim paper = BuildPaper(grade, "单元测验")
+        Dim first = Rows("SELECT * FROM 试题库 WHERE 试卷ID=" & paper & " ORDER BY ID")(0)
+        Sql("SET IDENTITY_INSERT 试题库 ON INSERT INTO 试题库 (ID,试卷ID,试题ID,题库ID) VALUES (40000," & paper & "," & first("试题ID") & "," & first("题库ID") & ") SET IDENTITY_INSERT 试题库 OFF")
+        Dim papers = Open("MY_TQsha")
+        papers.Show()
+        Find(Of ComboBox)(papers, "CoBKIM").SelectedItem = grade
+        Dim tree = Find(Of TreeView)(papers, "TreeView1")
+        tree.SelectedNode = tree.Nodes.Find("TREEKEY3" & Str(first("ID")), True)(0)
+        tree.SelectedNode = tree.Nodes.Find("TREEKEY3" & Str(40000), True)(0)
+        CType(papers.GetType().GetProperty("删除题目", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(papers), ToolStripMenuItem).PerformClick()
+        Assert.AreEqual(0, Rows("SELECT * FROM 试题库 WHERE ID=40000").Count)
+        Assert.AreEqual(2, Rows("SELECT * FROM 试题库 WHERE 试卷ID=" & paper).Count)
+    End Sub
+
+    <Test>
+    Public Sub QuestionTickedAndAddedInMY_TQshaOnASelectedPaperJoinsThatPapersSectionOfItsType()
+        Dim grade = NewGrade("第一章", "第一单元", 2)
+        Dim paper = BuildPaper(grade, "周测试卷")
+        Dim ticked = Rows("SELECT * FROM TQ WHERE 年级='" & grade & "' ORDER BY ID")(0)("ID")
+        Dim papers = Open("MY_TQsha")
+        papers.Show()
+        Find(Of ComboBox)(papers, "CoBKIM").SelectedItem = grade
+        Find(Of ComboBox)(papers, "ComboBox1").SelectedItem = grade
+        Dim tree = Find(Of TreeView)(papers, "TreeView1")
+        tree.SelectedNode = tree.Nodes.Find("TREEKEY1" & Str(paper), False)(0)
+        Dim leaf = Find(Of TreeView)(papers, "TreeView2").Nodes.Find("tree_id" & Str(ticked), True)(0)
+        leaf.Checked = True
+        papers.GetType().GetMethod("TreeView2_AfterCheck", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(papers, {leaf.TreeView, New TreeViewEventArgs(leaf, TreeViewAction.ByMouse)})
+        CType(papers.GetType().GetProperty("新增题目", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(papers), ToolStripMenuItem).PerformClick()
+        Dim section = Rows("SELECT * FROM 大题描述 WHERE 试卷ID=" & paper & " ORDER BY ID")(0)
+        Assert.AreEqual({"3", "15"}, {CStr(section("题目数量")), CStr(section("大题分数"))})
+        Dim questions = Rows("SELECT * FROM 试题库 WHERE 试卷ID=" & paper & " ORDER BY ID")
+        Assert.AreEqual(3, questions.Count)
+        Assert.AreEqual({section("ID"), ticked}, {questions(2)("试题ID"), questions(2)("题库ID")})
     End Sub
 
     <Test>
