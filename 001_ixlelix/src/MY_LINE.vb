@@ -702,8 +702,8 @@ Friend Class MY_LINE
     ''' This fires whenever the box size changes, including from Load, the size boxes and Open.
     ''' Unless a loaded file is being shown or the box has no area (a size box holding 0 or text),
     ''' it replaces bmp with a blank bitmap of the new size, discarding the drawing; otherwise it
-    ''' only recentres. The check boxes follow the box edge 70
-    ''' px to the right, in rows 52 to 172, 30 px apart.
+    ''' only recentres. The check boxes follow the box edge 70 px to the right, in rows 52 to 172,
+    ''' 30 px apart.
     ''' </summary>
     Private Sub PictureBox1_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Resize
         Dim dx As Point
